@@ -1,0 +1,60 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStripButton6lastpage As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator47 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButton6PreviousPage As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton6nextpage As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator48 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents FontStyleToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RotateXPSPagesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator49 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButton6AutoSpeechHtml As System.Windows.Forms.ToolStripButton
+    Friend WithEvents AudioWaveToTextToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator50 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem1TypingEcho As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1Typingandspeak As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SentencePressFullStopButtonToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ByLetterToolStripMenuItemByletter As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ParagraphPressEnterKeyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator51 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SpeakWhenTextMatchDictionaryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SkipSingleCharactersToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RichTextDocumentToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RichTextDocumentWithDictionaryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator52 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ChangeDocumentSizeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WatermarkToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WordWrapToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RightToLeftToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ClearAllTextToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator53 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSplitButton1Findrtftext As System.Windows.Forms.ToolStripSplitButton
+    Friend WithEvents ToolStripTextBox1findtext As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents BackgroundColorToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SelectAllToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LeftToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AlignRightToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AlignCenterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator54 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem1Alignment As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1Left As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1Right As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1Center As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents WordsCountToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator55 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButton6iepopup As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStrip7wpfflowdoc As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripSplitButton1 As System.Windows.Forms.ToolStripSplitButton
+    Friend WithEvents TTS2ToolStripComboBox2 As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents TTSresultGroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents SplitContainer7Result As System.Windows.Forms.SplitContainer
+    Friend WithEvents ToolStripTextBox1Result As System.Windows.Forms.TextBox
+    Friend WithEvents ToolStrip7InputText As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripButton9TextDictPast As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripLabel8 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents speckspeedToolStripProgressBar2 As System.Windows.Forms.ToolStripProgressBar
+    Friend WithEvents speedToolStripLabel9 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents TableLayoutPanel2 As System.Windows.Forms.TableLayoutPanel
+
+End Class
