@@ -255,4 +255,15 @@ Partial Public Class Form1
 #Region "Def sapi event handling"
 #End Region
 
+    Public Enum TabPageCtrlRichWebPaf
+        startpage
+        richtext
+        webpage
+        nullpage
+        pdfpage
+        wpfpage
+        wpfflowdocxpage
+        epubpage
+    End Enum
+
 End Class
