@@ -335,6 +335,7 @@ Partial Public Class Form1
             Dim ItemLoad As String = ToolStripComboBox2eBook.Items(ToolStripComboBox2eBook.SelectedIndex).ToString
             Dim data_path As String = Application.StartupPath & "\eBook\" & ItemLoad & "\data.xml"
             newBook.WriteXml(data_path)
+            dsEbook = newBook
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
