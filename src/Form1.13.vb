@@ -100,6 +100,42 @@ Partial Public Class Form1
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Loads the English word list into DicDatabase and the word list box, and lists the
+    ''' dictionaries (the folders under StartupPath\dictionaries) in ToolStripDictionaries.
+    ''' </summary>
+    Sub LoadEnglsihWordLiast()
+        Try
+            DicDatabase = New ArrayList
+            Dim reader As New StreamReader(Application.StartupPath & "\dictionaries\English\English Word List.txt", System.Text.Encoding.Default)
+            Do While reader.Peek >= 0
+                Dim word As String = reader.ReadLine.Trim
+                If word.Length > 0 Then DicDatabase.Add(word)
+            Loop
+            reader.Close()
+            ListBox1EnglishWord.Items.Clear()
+            ListBox1EnglishWord.Items.AddRange(DicDatabase.ToArray)
+            ToolStripDictionaries.Items.Clear()
+            For Each folder As String In Directory.GetDirectories(Application.StartupPath & "\dictionaries")
+                ToolStripDictionaries.Items.Add(Path.GetFileName(folder))
+            Next
+            ToolStripDictionaries.SelectedIndex = ToolStripDictionaries.Items.IndexOf("English")
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Selects the first list word that starts with the word box's text and refreshes the
+    ''' prediction and guess lists for it.
+    ''' </summary>
+    Sub WordsListClicked()
+        Dim i As Integer = ListBox1EnglishWord.FindString(TextBox1MouseKey.Text)
+        If i <> ListBox.NoMatches Then ListBox1EnglishWord.SelectedIndex = i
+        ListboxWordPrediction(TextBox1MouseKey.Text)
+        ListboxWordGuess(TextBox1MouseKey.Text)
+    End Sub
+
 
     Private Sub ToolStripButton27_Click_1(sender As System.Object, e As System.EventArgs)
         Try

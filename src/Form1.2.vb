@@ -326,7 +326,7 @@ Partial Public Class Form1
     End Function
 
 
-    Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.FormClosing
         Try
 
         Catch ex As Exception
@@ -344,7 +344,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub Form1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Form1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Try
             ' KeyData includes modifiers, so Shift+Insert or Ctrl+Escape do not match. The key is
             ' handled only while FlowLayoutPanel1 is visible.

@@ -10,9 +10,15 @@ Imports System.Data.OleDb
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' KeyPreview lets the form see key presses before the focused control does.
         Me.KeyPreview = True
+        BookmarkPath = Application.StartupPath & "\bookmark"
+        IEFavPath = Application.StartupPath & "\iefav"
+        LogPath = Application.StartupPath & "\log"
+        eDictionaries = Application.StartupPath & "\eDictionaries"
+        MyDocumentPath = System.Environment.GetFolderPath(System.Environment.SpecialFolder.Personal) & "\TxtReaderXpress"
+        MyDocumentPathEbook = MyDocumentPath & "\eBook"
         TabControl2.Visible = False
         Try
             Splitter4.Width = 1
@@ -538,4 +544,22 @@ Partial Public Class Form1
 
         End Try
     End Sub
+
+    ''' <summary>
+    ''' The encoding chosen under Text File (*.txt) Encoding; for "System Default" the file's byte
+    ''' order mark decides, and a file without one is read as Encoding.Default.
+    ''' </summary>
+    Function GetTextEncodingFormat(ByVal sPath As String) As Encoding
+        Dim i As Integer = EncodingListToolStripComboBox2.SelectedIndex
+        If i > 0 Then Return Encoding.GetEncoding(CInt(EncodingArray(i)))
+        Dim bom(3) As Byte
+        Using fs As New FileStream(sPath, FileMode.Open, FileAccess.Read)
+            fs.Read(bom, 0, 4)
+        End Using
+        If bom(0) = &HEF AndAlso bom(1) = &HBB AndAlso bom(2) = &HBF Then Return Encoding.UTF8
+        If bom(0) = &HFF AndAlso bom(1) = &HFE AndAlso bom(2) = 0 AndAlso bom(3) = 0 Then Return Encoding.UTF32
+        If bom(0) = &HFF AndAlso bom(1) = &HFE Then Return Encoding.Unicode
+        If bom(0) = &HFE AndAlso bom(1) = &HFF Then Return Encoding.BigEndianUnicode
+        Return Encoding.Default
+    End Function
 End Class
