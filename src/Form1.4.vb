@@ -309,9 +309,7 @@ Partial Public Class Form1
 
 
                     If tabpg.Tag = "wpf" Then
-                        Dim wpfEH As Integration.ElementHost = tabpg.Controls(0)
-                        Dim wpfUserCntrl As WpfUserControl = wpfEH.Child
-                        If wpfUserCntrl.GetContinuePageReading = True Then
+                        If WpfContinuePageReading(tabpg) = True Then
                             speakcontinuepageread_xps()
                         End If
                     End If
@@ -327,6 +325,12 @@ Partial Public Class Form1
 
         End Try
     End Sub
+    ' The WPF read of spDotNet_StateChanged stands apart, so the state handler runs under Mono.
+    Private Function WpfContinuePageReading(ByVal tabpg As TabPage) As Boolean
+        Dim wpfEH As Integration.ElementHost = tabpg.Controls(0)
+        Dim wpfUserCntrl As WpfUserControl = wpfEH.Child
+        Return wpfUserCntrl.GetContinuePageReading
+    End Function
 
     ''' <summary>
     ''' Each progress event steps the title through "--", "\", "|" and "/". Any other title, such as

@@ -367,16 +367,7 @@ Partial Public Class Form1
                     End With
 
 
-                    Dim ehs As New ElementHost
-                    Dim sp As New StartPage
-                    ehs.Child = sp
-                    With ehs
-                        .Dock = DockStyle.Fill
-
-                        .Parent = t
-                        .ContextMenuStrip = Nothing
-                    End With
-                    sp.setStartUp()
+                    CreateStartPageHost(t)
                     SwitchTooboxWebRich(TabPageCtrlRichWebPaf.startpage)
 
 
@@ -514,19 +505,7 @@ Partial Public Class Form1
                         .ImageIndex = 12
                     End With
 
-                    Dim ehs As New ElementHost
-                    Dim wpfc As New WpfUserControl
-                    ehs.Child = wpfc
-                    With ehs
-                        .Dock = DockStyle.Fill
-
-                    End With
-
-                    t.Controls.Add(ehs)
-                    wpfc.OpenDocument(sPath)
-                    AddHandler wpfc.WowTextSelected, AddressOf WpsToSpeech
-                    AddHandler wpfc.PageViewNo, AddressOf WpsPageViewNo
-                    AddHandler wpfc.XpsDocPath, AddressOf wpsXpsDocPath
+                    CreateWpfPageHost(t, sPath)
 
                     addintoRecentList(sPath)
 
@@ -539,18 +518,7 @@ Partial Public Class Form1
                         .ImageIndex = 12
                     End With
 
-                    Dim ehs As New ElementHost
-                    Dim wpfc As New docxControl2
-                    ehs.Child = wpfc
-                    With ehs
-                        .Dock = DockStyle.Fill
-
-                    End With
-
-                    t.Controls.Add(ehs)
-                    wpfc.openWordDocx(sPath)
-
-                    AddHandler wpfc.WowTextSelected, AddressOf WpsToSpeech
+                    CreateDocxPageHost(t, sPath)
                     addintoRecentList(sPath)
 
                 Case Else
@@ -562,6 +530,49 @@ Partial Public Class Form1
         End Try
 
 
+    End Sub
+    ' The WPF parts of CreateTabPageClient stand in methods of their own: under Mono a method that
+    ' names a WPF type fails as a whole, and the WinForms tabs must still open there.
+    Private Sub CreateStartPageHost(ByVal t As TabPage)
+        Dim ehs As New ElementHost
+        Dim sp As New StartPage
+        ehs.Child = sp
+        With ehs
+            .Dock = DockStyle.Fill
+
+            .Parent = t
+            .ContextMenuStrip = Nothing
+        End With
+        sp.setStartUp()
+    End Sub
+    Private Sub CreateWpfPageHost(ByVal t As TabPage, ByVal sPath As String)
+        Dim ehs As New ElementHost
+        Dim wpfc As New WpfUserControl
+        ehs.Child = wpfc
+        With ehs
+            .Dock = DockStyle.Fill
+
+        End With
+
+        t.Controls.Add(ehs)
+        wpfc.OpenDocument(sPath)
+        AddHandler wpfc.WowTextSelected, AddressOf WpsToSpeech
+        AddHandler wpfc.PageViewNo, AddressOf WpsPageViewNo
+        AddHandler wpfc.XpsDocPath, AddressOf wpsXpsDocPath
+    End Sub
+    Private Sub CreateDocxPageHost(ByVal t As TabPage, ByVal sPath As String)
+        Dim ehs As New ElementHost
+        Dim wpfc As New docxControl2
+        ehs.Child = wpfc
+        With ehs
+            .Dock = DockStyle.Fill
+
+        End With
+
+        t.Controls.Add(ehs)
+        wpfc.openWordDocx(sPath)
+
+        AddHandler wpfc.WowTextSelected, AddressOf WpsToSpeech
     End Sub
     Private Sub LinkClicked2(ByVal sender As Object, ByVal e As EventArgs)
         Dim lnk As HtmlElement = WebBrowser1.Document.ActiveElement

@@ -308,14 +308,7 @@ Partial Public Class Form1
 
                     If NoViewer Then
 
-                        Dim Elementhost1 As Windows.Forms.Integration.ElementHost
-                        Elementhost1 = s.Controls(0)
-
-                        Dim WpfUserControl As WpfUserControl = Elementhost1.Child
-
-                        Readtext = WpfUserControl.GetXpsSelectText()
-
-                        WpfUserControl = Nothing
+                        ReadXpsSelectText(s)
 
                     Else
                         s.Focus()
@@ -334,14 +327,7 @@ Partial Public Class Form1
 
                 Case "wpfflowdocxpage"
 
-                    Dim Elementhost2 As Windows.Forms.Integration.ElementHost
-                    Elementhost2 = s.Controls(0)
-
-                    Dim WpfUserControl2 As docxControl2 = Elementhost2.Child
-
-                    Readtext = WpfUserControl2.GetXpsSelectText()
-
-                    WpfUserControl2 = Nothing
+                    ReadDocxSelectText(s)
 
 
                 Case "ePubPage"
@@ -359,6 +345,27 @@ Partial Public Class Form1
 
         End Try
 
+    End Sub
+    ' The WPF reads of GetTextFromTabPageNow stand apart, so its WinForms tabs are read under Mono.
+    Private Sub ReadXpsSelectText(ByVal s As TabPage)
+        Dim Elementhost1 As Windows.Forms.Integration.ElementHost
+        Elementhost1 = s.Controls(0)
+
+        Dim WpfUserControl As WpfUserControl = Elementhost1.Child
+
+        Readtext = WpfUserControl.GetXpsSelectText()
+
+        WpfUserControl = Nothing
+    End Sub
+    Private Sub ReadDocxSelectText(ByVal s As TabPage)
+        Dim Elementhost2 As Windows.Forms.Integration.ElementHost
+        Elementhost2 = s.Controls(0)
+
+        Dim WpfUserControl2 As docxControl2 = Elementhost2.Child
+
+        Readtext = WpfUserControl2.GetXpsSelectText()
+
+        WpfUserControl2 = Nothing
     End Sub
 
     Public Sub GetStartToPlaySpeechOld(Optional ByVal ReadFromPointer As Boolean = False)
