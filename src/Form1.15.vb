@@ -332,6 +332,7 @@ Partial Public Class Form1
             speechRecoContext = SpeechRecognizer.CreateRecoContext
             ' Dictation is loaded into grammar 1. Activation happens in the next block.
             grammar = speechRecoContext.CreateGrammar(1)
+            grammar.DictationLoad()
         Catch ex As Exception
 
         End Try
@@ -350,7 +351,7 @@ Partial Public Class Form1
         ToolStripLabel7StatueText.Text = "ready"
     End Sub
 
-    Public Sub OnHypothesis(ByVal StreamNumber As Integer, ByVal StreamPosition As Object, ByVal Result As SpeechLib.ISpeechRecoResult)
+    Public Sub OnHypothesis(ByVal StreamNumber As Integer, ByVal StreamPosition As Object, ByVal Result As SpeechLib.ISpeechRecoResult) Handles speechRecoContext.Hypothesis
         SyncLock Me
             Dim recoPhrase As SpeechLib.ISpeechPhraseInfo = Result.PhraseInfo
 
@@ -361,7 +362,7 @@ Partial Public Class Form1
             ToolStripLabel7StatueText.Text = "Done."
         End SyncLock
     End Sub
-    Private Sub OnRecognition(ByVal StreamNumber As Integer, ByVal StreamPosition As Object, ByVal RecognitionType As SpeechLib.SpeechRecognitionType, ByVal Result As SpeechLib.ISpeechRecoResult)
+    Private Sub OnRecognition(ByVal StreamNumber As Integer, ByVal StreamPosition As Object, ByVal RecognitionType As SpeechLib.SpeechRecognitionType, ByVal Result As SpeechLib.ISpeechRecoResult) Handles speechRecoContext.Recognition
         Dim recoPhrase As SpeechLib.ISpeechPhraseInfo = Result.PhraseInfo
         ' Start element 0 with count -1 takes every element of the phrase. True applies
         ' replacements, so the display form of the text is used.
@@ -371,11 +372,10 @@ Partial Public Class Form1
         ' well.
         Dim ctab As TabPage = DirectCast(TabControl1.Controls(TabControl1.SelectedIndex), TabPage)
         Dim activeWindowTextbox As RichTextBox = DirectCast(ctab.Controls(0), RichTextBox)
-        ' Phrases are appended with no separator. For example, "hello" followed by "world" ends up
-        ' as "helloworld".
-        activeWindowTextbox.AppendText(currentText)
+        ' Each phrase is followed by one space, so "hello" then "world" gives "hello world ".
+        activeWindowTextbox.AppendText(currentText & " ")
     End Sub
-    Private Sub OnAudioStreamEnd(ByVal StreamNumber As Integer, ByVal StreamPosition As Object, ByVal someBool As Boolean)
+    Private Sub OnAudioStreamEnd(ByVal StreamNumber As Integer, ByVal StreamPosition As Object, ByVal someBool As Boolean) Handles speechRecoContext.EndStream
         ' Dictation is deactivated before it is unloaded at the end of the file. The grammar
         ' object itself stays in the field until the next transcription replaces it.
         grammar.DictationSetState(SpeechLib.SpeechRuleState.SGDSInactive)

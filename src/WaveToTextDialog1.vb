@@ -35,6 +35,13 @@ Public Class WaveToTextDialog1
 
     Sub TranscribeAudioFile(ByVal fName As String)
         Try
+            ' Each recognized phrase is appended to the editor, followed by one space.
+            recognizer = New SpeechRecognizer()
+            grammar = New DictationGrammar()
+            AddHandler recognizer.SpeechRecognized, Sub(s, e) RichTextBox1.AppendText(e.Result.Text & " ")
+            recognizer.LoadGrammar(grammar)
+            recognizer.SetInputToWaveFile(fName)
+            recognizer.RecognizeAsync(RecognizeMode.Multiple)
         Catch ex As System.Runtime.InteropServices.COMException
             System.Diagnostics.Debug.WriteLine(ex.ToString)
         End Try
@@ -66,6 +73,8 @@ Public Class WaveToTextDialog1
                 ProgressBar1.Visible = True
                 TranscribeAudioFile(Label2.Text)
                 GroupBox2.Enabled = True
+                SplitContainer1.Panel2Collapsed = False
+                LoadTheDictionaries()
             Else
                 MsgBox("Sorry, where is the wave file?", MsgBoxStyle.Question, "File Not Found")
             End If
