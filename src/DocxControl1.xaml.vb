@@ -91,8 +91,9 @@ Public Class docxControl1
         Dim ImageCallparameter As Uri
         Dim DocURI As Uri
         Dim docPart As PackagePart
+        Dim oPackage As Package = Nothing
         Try
-            Dim oPackage As Package = Package.Open(filename)
+            oPackage = Package.Open(filename)
 
             ' The relationships part maps r:embed ids to the target paths of the images.
             ImageCallparameter = New Uri("/word/_rels/document.xml.rels", UriKind.Relative)
@@ -103,7 +104,7 @@ Public Class docxControl1
 
             ' This relies on XElement.ToString indenting its output so that each element lands on
             ' its own line.
-            Dim doc_s() As String = str.Split(vbCrLf)
+            Dim doc_s() As String = str.Split(vbLf)
             Dim tmptxt As String = ""
             Dim tmpPTxt As String = ""
             For i = 0 To doc_s.Count - 1
@@ -123,12 +124,12 @@ Public Class docxControl1
                 ' A closing paragraph tag flushes the text gathered since the previous one into a
                 ' single 20-point paragraph.
                 If tmp.StartsWith("</w:p>") Then
-                    If tmpPTxt.Length = "-2" Then
+                    If tmpPTxt.Length > 0 Then
                         Dim xfile As String = ""
                         Dim jpgPicUri As Uri
                         Dim imgPart As PackagePart
                         Dim p1 As XElement = XElement.Load(New StreamReader(oPackage.GetPart(ImageCallparameter).GetStream))
-                        Dim PictureDatas As String() = p1.ToString.Split(vbCrLf)
+                        Dim PictureDatas As String() = p1.ToString.Split(vbLf)
                         For j = 0 To PictureDatas.Count - 1
                             Dim PictureData As String = PictureDatas(j)
                             If PictureData.IndexOf(tmpPTxt, 0) <> -1 Then
@@ -137,10 +138,10 @@ Public Class docxControl1
                             End If
                         Next
                         jpgPicUri = New Uri("/word/" & xfile, UriKind.Relative)
-                        imgPart = oPackage.GetPart(ImageCallparameter)
+                        imgPart = oPackage.GetPart(jpgPicUri)
                         Dim tmpParagraph As New Windows.Documents.Paragraph
 
-                        Dim imgBmp As New System.Windows.Media.Imaging.BitmapImage(jpgPicUri)
+                        Dim imgBmp = System.Windows.Media.Imaging.BitmapFrame.Create(imgPart.GetStream, Windows.Media.Imaging.BitmapCreateOptions.None, Windows.Media.Imaging.BitmapCacheOption.OnLoad)
                         Dim myImage = New System.Windows.Controls.Image
                         myImage.Source = imgBmp
                         myFlowDocument.Blocks.Add(New Windows.Documents.BlockUIContainer(myImage))
@@ -150,11 +151,11 @@ Public Class docxControl1
                         myrun21.FontSize = Double.Parse(20)
                         tmpParagraph.Inlines.Add(myrun21)
                         myFlowDocument.Blocks.Add(tmpParagraph)
-                        ' Both buffers are cleared only in this branch, so the next paragraph
-                        ' starts empty.
-                        tmptxt = ""
-                        tmpPTxt = ""
                     End If
+                    ' Both buffers are cleared after each paragraph, so the next paragraph
+                    ' starts empty.
+                    tmptxt = ""
+                    tmpPTxt = ""
                 End If
             Next
             ' The viewer's document is replaced only after the whole part has been read, so any
@@ -162,6 +163,8 @@ Public Class docxControl1
             FlowDocumentScrollViewer1.Document = myFlowDocument
         Catch ex As System.Exception
             MsgBox(ex.Message & ex.StackTrace)
+        Finally
+            If oPackage IsNot Nothing Then oPackage.Close()
         End Try
     End Sub
 
@@ -261,6 +264,10 @@ Public Class docxControl1
         GetXpsSelectText1()
     End Sub
 
+
+    Public Function GetXpsSelectText() As String
+        Return FlowDocumentScrollViewer1.Selection.Text.Trim
+    End Function
 
     Private Sub GetXpsSelectText1()
         Try

@@ -562,7 +562,7 @@ Partial Public Class Form1
     End Sub
     Private Sub CreateDocxPageHost(ByVal t As TabPage, ByVal sPath As String)
         Dim ehs As New ElementHost
-        Dim wpfc As New docxControl2
+        Dim wpfc As New docxControl1
         ehs.Child = wpfc
         With ehs
             .Dock = DockStyle.Fill

@@ -507,15 +507,15 @@ Partial Public Class Form1
 
         Try
             Dim pdftexe As String = "pdftotext.exe"
-            ' The converter is looked up in the application folder. With the default
-            ' UseShellExecute, WorkingDirectory is where the executable is found.
-            Dim pathincxpdftotext As String = Application.StartupPath & "\"
+            ' The converter is started by its full path in the application folder, which is also
+            ' the working directory (Mono looks for a bare name in the current directory only).
+            Dim pathincxpdftotext As String = Application.StartupPath
             ' Both paths are quoted so that spaces in them survive as single arguments.
             Dim argus As String = Chr(34) & spath & "" & Chr(34) & " " & Chr(34) & saveto & Chr(34)
             Dim proStartInfo As New ProcessStartInfo
             With proStartInfo
                 .WorkingDirectory = pathincxpdftotext
-                .FileName = pdftexe
+                .FileName = pathincxpdftotext & "\" & pdftexe
                 .Arguments = argus
                 .CreateNoWindow = True
                 .WindowStyle = ProcessWindowStyle.Minimized

@@ -361,7 +361,7 @@ Partial Public Class Form1
         Dim Elementhost2 As Windows.Forms.Integration.ElementHost
         Elementhost2 = s.Controls(0)
 
-        Dim WpfUserControl2 As docxControl2 = Elementhost2.Child
+        Dim WpfUserControl2 As docxControl1 = Elementhost2.Child
 
         Readtext = WpfUserControl2.GetXpsSelectText()
 

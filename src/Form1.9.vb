@@ -398,7 +398,7 @@ Partial Public Class Form1
             pinfo.FileName = """" & AdobeReader & "\AcroRd32.exe"""
             ' /t prints the file without user interaction. The XPS writer name is passed twice, as
             ' printer and as driver, followed by the XPSPort: port.
-            pinfo.Arguments = "/n /t """ & spath & """""Microsoft XPS Document Writer""""Microsoft XPS Document Writer""""XPSPort:"""
+            pinfo.Arguments = "/n /t """ & spath & """ ""Microsoft XPS Document Writer"" ""Microsoft XPS Document Writer"" ""XPSPort:"""
 
 
             Dim p As Process = Process.Start(pinfo)

@@ -30,7 +30,7 @@ Public Class XPSorRTFDialog
     End Property
 
 
-    Dim TheConvertFormat As String = "xps"
+    Dim TheConvertFormat As String = ".xps"
     ''' <summary>
     ''' The radio handlers store the format with a leading dot, e.g. ".rtf".
     ''' </summary>
