@@ -288,7 +288,7 @@ Partial Public Class Form1
                     str = str.Replace(">", "")
                     ' Results are appended on a new line, so earlier lookups stay in the box.
                     ToolStripTextBox1Result.Text += vbCrLf + str
-                    If str.Length < 0 Then
+                    If str.Length <= 0 Then
                         MsgBox("Can not found in google translate.", MsgBoxStyle.Information)
                     End If
                 Else
@@ -314,7 +314,7 @@ Partial Public Class Form1
                     ToolStripTextBox1Result.Text += vbCrLf + str.Trim.Replace(input.ToString, "")
 
                     Me.ToolStripLabel7StatueText.Text = ""
-                    If str.Length < 0 Then
+                    If str.Length <= 0 Then
                         MsgBox("Can not found in google dictionary.", MsgBoxStyle.Information)
                     End If
                 End If

@@ -69,7 +69,7 @@ Partial Public Class Form1
             Dim TranslateFrom As String = GoogleGetCodeID(ToolStripComboBox2GoogleTransFrom.SelectedIndex)
             Dim TranslateTo As String = GoogleGetCodeID(ToolStripComboBox2GoogleTransTo.SelectedIndex)
             Dim CacheNameFrom As String = ToolStripComboBox2GoogleTransFrom.Items(ToolStripComboBox2GoogleTransFrom.SelectedIndex).ToString
-            Dim CacheNameTo As String = ToolStripComboBox2GoogleTransFrom.Items(ToolStripComboBox2GoogleTransTo.SelectedIndex).ToString
+            Dim CacheNameTo As String = ToolStripComboBox2GoogleTransTo.Items(ToolStripComboBox2GoogleTransTo.SelectedIndex).ToString
             ' The check treats an empty code as no source language chosen. The target code is not
             ' checked.
             If TranslateFrom.Length <= 0 Then
@@ -276,6 +276,7 @@ Partial Public Class Form1
         Try
             If ListBox1EnglishWord.SelectedItem Is Nothing Then
                 MsgBox("Please select a word.", vbInformation)
+                Exit Sub
             End If
             Dim s As String = ListBox1EnglishWord.Items(ListBox1EnglishWord.SelectedIndex).ToString
             Dim TransFrom As String = GoogleGetCodeID(ToolStripComboBox2GoogleTransFrom.SelectedIndex) '"en", "fr"
@@ -388,7 +389,8 @@ Partial Public Class Form1
                     ' searchTxt exactly. "hello : a greeting" with searchTxt "hello" becomes "a
                     ' greeting".
                     descr = descr.Replace(searchTxt & " :", "").Trim
-                    ' The text is appended, so earlier results stay in the box.
+                    ' The text is appended on a new line, so earlier results stay in the box.
+                    If descr.Length > 0 And ToolStripTextBox1Result.TextLength > 0 Then descr = vbCrLf & descr
                     ToolStripTextBox1Result.AppendText(descr)
                     ' Valid is overwritten for each description match, so the last one decides the
                     ' result.

@@ -61,9 +61,9 @@ Partial Public Class Form1
             Panel2Left.Width = 15
             Splitter3.Enabled = False
             ToolStripProgressBar1.Visible = False
-            ToolStripComboBox2GoogleTransFrom.Visible = False
-            ToolStripComboBox2GoogleTransTo.Visible = False
-            ToolStripDropDownButton11GoogleTranslate.Visible = False
+            ' The translate bar starts in translate mode (from/to combos and its Tools menu); no
+            ' control raises that handler, and Tools > Dictionary switches to dictionary mode.
+            ToolStripMenuItem11_Click(Nothing, Nothing)
             ' The bookmark, favourites and document folders are created if missing, so later file
             ' operations can assume they exist.
             If Directory.Exists(BookmarkPath) = False Then
@@ -77,6 +77,9 @@ Partial Public Class Form1
             LoadEnglsihWordLiast()
             GetSampleEncoding()
             listAllGoogleDictionaryLang()
+            listAllGoogleTransCode()
+            ComputeLocalizationDefault()
+            LoadLocalizationXML()
             ToolStripComboBox2GoogleTransFrom.AutoSize = False
             ToolStripComboBox2GoogleTransFrom.Width = 120
             ToolStripComboBox2GoogleTransTo.AutoSize = False
