@@ -373,7 +373,7 @@ Partial Public Class Form1
             Dim row As DataRow = dataTable2.NewRow
             ' The dialogs are created only to read their designer captions and are disposed
             ' without being shown.
-            Dim F1 As New RegisterForm2
+            Dim F1 As New ActivationForm2
             row("A1") = F1.GroupBox2.Text
             row("A2") = F1.Text
             row("A3") = F1.Label5.Text

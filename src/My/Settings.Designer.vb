@@ -62,6 +62,46 @@ Namespace My
                 Return CType(Me("TxtReaderXpress_localhost_authservice"),String)
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://www.briroza.example/ProductActivation4/trx_activationV4.asmx")>  _
+        Public ReadOnly Property TxtReaderXpress_briroza_net_ProductActivation4_trx_activationV4() As String
+            Get
+                Return CType(Me("TxtReaderXpress_briroza_net_ProductActivation4_trx_activationV4"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://localhost/briroza/ProductActivation/trx_activationV4.asmx")>  _
+        Public ReadOnly Property TxtReaderXpress_local_briroza_net_ProductActivation_trx_activationV4() As String
+            Get
+                Return CType(Me("TxtReaderXpress_local_briroza_net_ProductActivation_trx_activationV4"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://www.briroza.example/demoregister/OnlineDemoregister/trx_demoregisterV4.asmx")>  _
+        Public ReadOnly Property TxtReaderXpress_briroza_net_demoregister_OnlineDemoregister_trx_demoregisterV4() As String
+            Get
+                Return CType(Me("TxtReaderXpress_briroza_net_demoregister_OnlineDemoregister_trx_demoregisterV4"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://localhost/briroza/demoregister/OnlineDemoregister/trx_demoregisterV4.asmx")>  _
+        Public ReadOnly Property TxtReaderXpress_local_briroza_net_demoregister_OnlineDemoregister_trx_demoregisterV4() As String
+            Get
+                Return CType(Me("TxtReaderXpress_local_briroza_net_demoregister_OnlineDemoregister_trx_demoregisterV4"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
