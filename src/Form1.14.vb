@@ -288,8 +288,9 @@ Partial Public Class Form1
 
             End Select
 
-            If selectedtext.Length < 0 Then
+            If selectedtext.Length <= 0 Then
                 MsgBox("Please select a word from wordlist", MsgBoxStyle.Question, "Search Online")
+                Exit Sub
             End If
             Dim language As String = GoogleDictionaryLang(ToolStripComboBox2GoogleDictionaryLang.SelectedIndex)
             Dim url As StringBuilder = New StringBuilder()
@@ -553,6 +554,10 @@ Partial Public Class Form1
             row("T126") = ToolStripButton6nextpage.Text
             row("T127") = ToolStripButton6PreviousPage.Text
             row("T128") = ToolStripDropDownButton12.Text
+            ' Slots with no caption (C6, C7, C9, C10, T21, T22, ...) get an empty string, as T05 does.
+            For Each col As DataColumn In dataTable2.Columns
+                If row.IsNull(col) Then row(col) = ""
+            Next
 
             ' The table holds exactly one row, and loaders read captions from Rows(0).
             dataTable2.Rows.Add(row)
