@@ -40,8 +40,7 @@ Partial Public Class Form1
                 ' one. For example, "5" becomes index 4.
                 treemain.ExportWPSpageToPicture(pageno - 1, savepath)
 
-                ' The number shown is the same zero-based index that was passed to the export.
-                MsgBox("Page No : " & pageno - 1 & vbNewLine & "Output : " & savepath, MsgBoxStyle.Information, "Successful export xps page to image file")
+                MsgBox("Page No : " & pageno & vbNewLine & "Output : " & savepath, MsgBoxStyle.Information, "Successful export xps page to image file")
 
             End If
         Catch ex As Exception
@@ -94,7 +93,7 @@ Partial Public Class Form1
             If saveFileDialog1.ShowDialog() = DialogResult.OK Then
                 Dim savepath As String = saveFileDialog1.FileName
                 treemain.ExportWPSpageToXPSdoc(pageno - 1, savepath)
-                MsgBox("Page No : " & pageno - 1 & vbNewLine & "Output : " & savepath, MsgBoxStyle.Information, "Successful export xps page to xps file")
+                MsgBox("Page No : " & pageno & vbNewLine & "Output : " & savepath, MsgBoxStyle.Information, "Successful export xps page to xps file")
 
             End If
         Catch ex As Exception

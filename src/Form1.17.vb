@@ -297,7 +297,6 @@ Partial Public Class Form1
     End Sub
     Sub Addepubpagearray(ByVal src As String)
 
-        ' clearepubpagearray must run first. Until then the list is Nothing and Add throws.
         epubpagearray.Add(src)
     End Sub
 

@@ -345,11 +345,12 @@ Partial Public Class Form1
                         .OpenEpubFile = sPath
                         .OpenUseCache = epubcache
                         AddHandler epuuc.SelectedText, AddressOf WpsToSpeech
+                        AddHandler epuuc.sPubTitle, AddressOf UpdateEPubTitle
                     End With
 
                     t.Controls.Add(epuuc)
 
-                    SwitchTooboxWebRich(TabPageCtrlRichWebPaf.startpage)
+                    SwitchTooboxWebRich(TabPageCtrlRichWebPaf.epubpage)
                     addintoRecentList(sPath)
 
 
@@ -483,6 +484,7 @@ Partial Public Class Form1
                     SwitchTooboxWebRich(TabPageCtrlRichWebPaf.webpage)
                     AddHandler wb.DocumentCompleted, AddressOf DocumentCompleted
                     AddHandler wb.NewWindow, AddressOf NewWindow
+                    AddHandler wb.ProgressChanged, AddressOf ProgressChanged
 
 
                     AddHandler wb.Navigating, AddressOf Navigating

@@ -177,9 +177,9 @@ Partial Public Class Form1
                 MsgBox("You currently working offline. To connect, please click Work Offline on Internet Explorer file menu.", vbInformation, "")
             End If
             With ToolStripLabel7StatueText
-                .Text = bsb.Url.ToString
+                .Text = e.Url.ToString
             End With
-            TextBox1sPath.Text = bsb.Url.ToString
+            TextBox1sPath.Text = e.Url.ToString
         Catch ex As Exception
 
         End Try
@@ -232,12 +232,9 @@ Partial Public Class Form1
             If e.Url.ToString.ToLower.EndsWith(".xps") Then
                 tp.ImageIndex = 12
             End If
-            ' The mouse-up and link hooks go on the browser of the selected tab. The sender is
-            ' used only for the tab caption, tooltip and image.
-            Dim tpage As TabPage
-            tpage = TabControl1.Controls(TabControl1.SelectedIndex)
+            ' The mouse-up and link hooks go on the browser whose document has completed.
             Dim bsb As WebBrowser
-            bsb = tpage.Controls(0)
+            bsb = axw
             Dim doc As HtmlDocument = bsb.Document
             Dim ok As HtmlElement
             Dim bdylink As HtmlElement = bsb.Document.Body

@@ -230,7 +230,7 @@ Partial Public Class Form1
     ''' Public and writable from outside the form. totalepubpage is a separate Integer, not a view
     ''' of epubpagearray.Count, so each changes only when code sets it.
     ''' </summary>
-    Public epubpagearray As System.Collections.ArrayList
+    Public epubpagearray As New System.Collections.ArrayList
     Public totalepubpage As Integer
     Private flquickwordisvisible As Boolean
     Private flfoldermanagerisvisible As Boolean

@@ -114,6 +114,7 @@ Public Class ePubPageViewerUserControl
         AddHandler epub.epubfolderpath, AddressOf Me.epubfolderpath
         AddHandler epub.epubpagemousein, AddressOf Me.epubpagemousein1
         AddHandler epub.epubpagemouseout, AddressOf Me.epubpagemouseout1
+        AddHandler epub.epubtitle, AddressOf Me.UpdateTitle
 
         Panel1ePubCtrl.Controls.Add(eHost)
     End Sub
