@@ -14,7 +14,12 @@ Public Class RegeditClass1
     'Hey What is that RegeditCreateDemoCounter () doing?
     '=> In the Registry, there is a Key named with count and the Value is a string form word numbers like   1,2,3,4.   
 
-    Public Shared fRegistryPermission As New RegistryPermission(RegistryPermissionAccess.Write Or RegistryPermissionAccess.Read, "HKEY_LOCAL_MACHINE")
+    Public Shared fRegistryPermission As New RegistryPermission(RegistryPermissionAccess.Read, "HKEY_LOCAL_MACHINE")
+
+    Shared Sub New()
+        ' Mono takes one access kind per call, and refused Write Or Read here for the whole class.
+        fRegistryPermission.AddPathList(RegistryPermissionAccess.Write, "HKEY_LOCAL_MACHINE")
+    End Sub
     Public Shared RegKeyUseByTxtReaderXpress As String = ("HKEY_LOCAL_MACHINE\SOFTWARE\TxtReaderXpress")
     Public Shared RegKeyUseByAdobePDF As String = ("HKEY_CURRENT_USER\SOFTWARE\Adobe\Acrobat Reader")
 
