@@ -422,7 +422,7 @@ Partial Public Class Form1
 #Region "XPS, Docx File"
     Sub BrowseXPSFile()
         Try
-            Dim filed As New OpenFileDialog
+            Dim filed As New Windows.Forms.OpenFileDialog
             With filed
                 .Title = "XPS eBook"
                 .Filter = "XPS eBook(*.xps)|*.xps"
@@ -444,7 +444,7 @@ Partial Public Class Form1
     End Sub
     Sub BrowseDocxFile()
         Try
-            Dim filed As New OpenFileDialog
+            Dim filed As New Windows.Forms.OpenFileDialog
             With filed
                 .Title = "docX eBook"
                 .Filter = "docX eBook(*.docx)|*.docx"
@@ -477,7 +477,7 @@ Partial Public Class Form1
     'Convert PDF to Text file use external pdftotext
     Private Sub PdfToTextDocumentToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PdfToTextDocumentToolStripMenuItem.Click
         Try
-            Dim filed As New OpenFileDialog
+            Dim filed As New Windows.Forms.OpenFileDialog
             With filed
                 .Title = "Pdf Document Convert to Plain Text File Format Document"
                 .Filter = "Pdf Document(*.pdf)|*.pdf"
@@ -537,7 +537,7 @@ Partial Public Class Form1
     Private Sub EPubEBookDocumentToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EPubEBookDocumentToolStripMenuItem.Click
 
         Try
-            Dim filed As New OpenFileDialog
+            Dim filed As New Windows.Forms.OpenFileDialog
             With filed
                 .Title = "ePub eBook"
                 .Filter = "ePub eBook(*.epub)|*.epub"
