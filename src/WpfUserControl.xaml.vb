@@ -48,7 +48,6 @@ Public Class WpfUserControl
             DocumentViewer1.Document = xpsDoc.GetFixedDocumentSequence()
             documentpath = path
             rotateangle = 0
-            RaiseEvent XpsDocPath(path)
 
             Dim folder As String = System.Windows.Forms.Application.StartupPath & "\xps\" & getXPSfilename
             Directory.CreateDirectory(folder)
@@ -61,6 +60,13 @@ Public Class WpfUserControl
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Form1 attaches its handlers after OpenDocument returns, so the path is handed on once shown.
+    ''' </summary>
+    Private Sub WpfUserControl_Loaded(ByVal sender As Object, ByVal e As RoutedEventArgs) Handles Me.Loaded
+        If documentpath.Length > 0 Then RaiseEvent XpsDocPath(documentpath)
     End Sub
 
     Public ReadOnly Property getXPSfilename() As String
