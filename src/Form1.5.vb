@@ -150,7 +150,8 @@ Partial Public Class Form1
             Select Case e.KeyChar
                 Case " "
                     ' A space speaks the field previourWord, which RichSetWordsData sets and
-                    ' clears.
+                    ' clears while prediction is on; with it off, the word before the caret.
+                    If Not EnableToolStripMenuItem.Checked Then previourWord = RichTextBox1.Text.Substring(0, RichTextBox1.SelectionStart).Split(" "c, ChrW(10)).Last()
                     Richtextreadwordifnotfoundindictionary(previourWord)
                 Case "."
                 Case Chr(13)
@@ -162,9 +163,9 @@ Partial Public Class Form1
                     ' this key silently.
                     Dim pos As Integer = RichTextBox1.SelectionStart
                     Dim pracheck As String = RichTextBox1.Text.Substring(pos - 1, 1).Trim()
+                    ' The paragraph is the line holding the caret, taken here as it now stands.
+                    RichTextparagraph = (RichTextBox1.Text & ChrW(10)).Substring(RichTextBox1.Text.LastIndexOf(ChrW(10), pos - 1) + 1).Split(ChrW(10))(0)
                     If pracheck = "." Then
-                        ' RichTextparagraph was stored by RichTextAutoText from the paragraph
-                        ' around the caret.
                         Richtextreadwordifnotfoundindictionary(RichTextparagraph)
                     Else
                         Richtextreadwordifnotfoundindictionary(RichTextparagraph)
@@ -872,14 +873,13 @@ Partial Public Class Form1
 
 
     ''' <summary>
-    ''' The parameter hides the field previourWord, and being ByVal, clearing it changes only the
-    ''' local copy.
+    ''' Speaks the word and clears the field previourWord, so it is not spoken twice.
     ''' </summary>
     Sub Richtextreadwordifnotfoundindictionary(ByVal previourWord As String)
         Try
 
             TypeWhileSpeech2(previourWord, 100, 0)
-            previourWord = ""
+            Me.previourWord = ""
         Catch ex As Exception
 
         End Try

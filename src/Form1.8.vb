@@ -113,12 +113,14 @@ Partial Public Class Form1
     Public Sub LoadInstallTTs()
 
         Try
-
+            spDotNet = New Speech.Synthesis.SpeechSynthesizer
+            spDotNet2 = New Speech.Synthesis.SpeechSynthesizer
+            spDotNet3 = New Speech.Synthesis.SpeechSynthesizer
         Catch ex As Exception
         End Try
         
         Try
-
+            spDotNetTTs = New ArrayList
         Catch ex As Exception
             ShowMessage(ex.Message, "Get Voice")
         End Try
@@ -255,7 +257,7 @@ Partial Public Class Form1
         Dim screen2string As Object
         Dim Quest As String
         Try
-
+            Readtext = ""
             s = TabControl1.Controls(TabControl1.SelectedIndex)
 
             Select Case s.Tag
@@ -270,7 +272,7 @@ Partial Public Class Form1
 
                     ' These page types are shown in the browser but their text may not be copied
                     ' out this way, so the user is asked to copy it by hand.
-                    If Me.TextBox1sPath.Text.ToLower.EndsWith(".xpss") Or Me.TextBox1sPath.Text.ToLower.EndsWith(".pdf") Then
+                    If Me.TextBox1sPath.Text.ToLower.EndsWith(".xps") Or Me.TextBox1sPath.Text.ToLower.EndsWith(".pdf") Then
                         Quest = "Please highlight the text then right click mouse and copy." & vbCrLf & vbCrLf
                         Quest += "Click YES if you understand."
 
