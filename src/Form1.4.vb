@@ -62,7 +62,7 @@ Partial Public Class Form1
 
         End Try
     End Sub
-    Private Sub Form1_Resize(sender As Object, e As EventArgs)
+    Private Sub Form1_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         flowlayoutrelocation()
     End Sub
 

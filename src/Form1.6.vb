@@ -13,7 +13,7 @@ Partial Public Class Form1
         Dim r As String = ""
         Try
             Dim results = From dd As DivDictionary In DictionaryDatabase _
-                          Where dd.getdivNameWord = word _
+                          Where dd.getdivWord = word _
                           Select dd
 
             ' When several entries share the word, the last match wins. No match or an exception
