@@ -83,7 +83,13 @@ Public Class ePubPageViewerUserControl
     ''' </summary>
     Private Sub ePubPageViewerUserControl_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         FlowLayoutPanel1.Visible = False
-        CreateCtrl()
+        ' The WPF chapter list cannot load under Mono; its failure is shown and the page viewer
+        ' still opens, as the start page's is caught in CreateTabPageClient.
+        Try
+            CreateCtrl()
+        Catch ex As Exception
+            Form1.ShowMessage(ex.Message, "ePub")
+        End Try
         WebBrowser1.Dock = DockStyle.Fill
         addepubpageSrc(Form1.epubpagearray)
         Form1.clearepubpagearray()
