@@ -162,6 +162,7 @@ Partial Class CacheDictionaryDialog1
         'ListBox1
         '
         Me.ListBox1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.ListBox1.IntegralHeight = False
         Me.ListBox1.Name = "ListBox1"
         Me.ListBox1.TabIndex = 1
         '

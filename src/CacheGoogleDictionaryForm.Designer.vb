@@ -51,6 +51,7 @@ Partial Class CacheGoogleDictionaryForm
         Me.ToolStripComboBox1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ToolStripComboBox1.Name = "ToolStripComboBox1"
         Me.ToolStripComboBox1.Size = New System.Drawing.Size(200, 25)
+        Me.ToolStripComboBox1.Sorted = True
         '
         'ToolStripButton1Save
         '

@@ -59,6 +59,7 @@ Partial Class DictionaryLiteDialog1
         'ListBox1
         '
         Me.ListBox1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.ListBox1.IntegralHeight = False
         Me.ListBox1.Name = "ListBox1"
         Me.ListBox1.TabIndex = 0
         '

@@ -594,6 +594,9 @@ Partial Public Class Form1
             Next
             ' Selecting the prompt raises SelectedIndexChanged with index 0.
             ToolStripComboBox2localization.SelectedIndex = 0
+            ' The designer hides the small combo until there are languages to choose from.
+            ToolStripComboBox2localization.DropDownWidth = 150
+            ToolStripComboBox2localization.Visible = True
 
 
         Catch ex As Exception
