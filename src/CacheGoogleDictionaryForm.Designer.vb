@@ -73,6 +73,7 @@ Partial Class CacheGoogleDictionaryForm
         '
         'ColumnWord
         '
+        Me.ColumnWord.DataPropertyName = "Word"
         Me.ColumnWord.HeaderText = "Word"
         Me.ColumnWord.Name = "ColumnWord"
         Me.ColumnWord.ReadOnly = True
@@ -80,6 +81,7 @@ Partial Class CacheGoogleDictionaryForm
         'ColumnMeaning
         '
         Me.ColumnMeaning.FillWeight = 200.0!
+        Me.ColumnMeaning.DataPropertyName = "Meaning"
         Me.ColumnMeaning.HeaderText = "Meaning"
         Me.ColumnMeaning.Name = "ColumnMeaning"
         '

@@ -43,7 +43,9 @@ Public Class CacheGoogleDictionaryForm
 
     Private Sub ToolStripComboBox1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripComboBox1.SelectedIndexChanged
         Try
-            DataGridView1.Rows.Clear()
+            Dim table As New DataTable
+            table.Columns.Add("Word")
+            table.Columns.Add("Meaning")
             Dim meanings As New Dictionary(Of String, String)
             Dim dicFile As String = DictionaryFolder() & "\" & ToolStripComboBox1.Text & ".txt"
             If File.Exists(dicFile) Then
@@ -59,12 +61,14 @@ Public Class CacheGoogleDictionaryForm
             For Each word In TheWords
                 Dim meaning As String = ""
                 meanings.TryGetValue(word.ToString, meaning)
-                DataGridView1.Rows.Add(word.ToString, meaning)
+                table.Rows.Add(word.ToString, meaning)
                 meanings.Remove(word.ToString)
             Next
             For Each entry In meanings
-                DataGridView1.Rows.Add(entry.Key, entry.Value)
+                table.Rows.Add(entry.Key, entry.Value)
             Next
+            DataGridView1.AutoGenerateColumns = False
+            DataGridView1.DataSource = table
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Me.Text)
         End Try
