@@ -126,6 +126,7 @@ Partial Class WaveToTextDialog1
         'GroupBox6
         '
         Me.GroupBox6.Controls.Add(Me.WebBrowser1)
+        Me.GroupBox6.Dock = System.Windows.Forms.DockStyle.Fill
         Me.GroupBox6.Location = New System.Drawing.Point(19, 122)
         Me.GroupBox6.Name = "GroupBox6"
         Me.GroupBox6.Size = New System.Drawing.Size(109, 150)
@@ -215,6 +216,7 @@ Partial Class WaveToTextDialog1
         '
         Me.GroupBox2.Controls.Add(Me.GroupBox5)
         Me.GroupBox2.Controls.Add(Me.Button3)
+        Me.GroupBox2.Dock = System.Windows.Forms.DockStyle.Top
         Me.GroupBox2.Enabled = False
         Me.GroupBox2.Location = New System.Drawing.Point(43, 16)
         Me.GroupBox2.Name = "GroupBox2"
@@ -258,7 +260,7 @@ Partial Class WaveToTextDialog1
         Me.SplitContainer1.Panel2.Controls.Add(Me.GroupBox6)
         Me.SplitContainer1.Panel2.Controls.Add(Me.GroupBox2)
         Me.SplitContainer1.Size = New System.Drawing.Size(717, 284)
-        Me.SplitContainer1.SplitterDistance = 551
+        Me.SplitContainer1.SplitterDistance = 420
         Me.SplitContainer1.TabIndex = 4
         '
         'WaveToTextDialog1

@@ -1,0 +1,122 @@
+Imports System.Linq
+Imports TxtReaderXpress
+
+''' <summary>
+''' Audio to text: a WAV file through the recognizer menu and through the Wave Audio File To Text
+''' dialog, live dictation and the Voice to Text dialog with the microphone stand-in
+''' (SPEECH_MICROPHONE_WAV). pocketsphinx on espeak-ng's voice is rough, so only "hello world" is
+''' asked of it.
+''' </summary>
+Public Class RecognitionTests
+
+    ''' <summary>A WAV of the sentence spoken by espeak-ng.</summary>
+    Private Shared Function Speech(ByVal sentence As String) As String
+        Dim wav As String = Path.Combine(Path.GetTempPath, Path.GetRandomFileName & ".wav")
+        Process.Start(New ProcessStartInfo("espeak-ng", "-v en-us -s 140 -w """ & wav & """ """ & sentence & """") With {.UseShellExecute = False}).WaitForExit()
+        Return wav
+    End Function
+
+    ''' <summary>Lets the program run until the condition holds, for at most 30 seconds.</summary>
+    Private Shared Sub WaitFor(ByVal condition As Func(Of Boolean))
+        Dim until As Date = Date.Now.AddSeconds(30)
+        Do Until condition() OrElse Date.Now > until
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+    End Sub
+
+    Private Shared Function NewRichTextTab(ByVal f As Form1) As RichTextBox
+        f.RichTextDocumentToolStripMenuItem1.PerformClick()
+        Return SelectedRichText(f)
+    End Function
+
+    Private Shared Function SelectedRichText(ByVal f As Form1) As RichTextBox
+        Return DirectCast(f.TabControl1.SelectedTab.Controls(0), RichTextBox)
+    End Function
+
+    ''' <summary>Runs the job with the microphone stand-in hearing "hello world".</summary>
+    Private Shared Sub WithMicrophone(ByVal job As Action(Of Form1))
+        Environment.SetEnvironmentVariable("SPEECH_MICROPHONE_WAV", Speech("hello world"))
+        Try
+            ResourceTests.WithForm1(job)
+        Finally
+            Environment.SetEnvironmentVariable("SPEECH_MICROPHONE_WAV", Nothing)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub WaveFileFromTheRecognizerMenuGoesIntoTheDocument()
+        Dim wav As String = Speech("hello world")
+        ResourceTests.WithForm1(Sub(f)
+                                    Dim rtb As RichTextBox = NewRichTextTab(f)
+                                    ' Mono's open dialog: type the path as the file name, then Open.
+                                    ResourceTests.Answer(Sub(d)
+                                                             d.Controls.OfType(Of ComboBox).First(Function(c) c.GetType Is GetType(ComboBox) AndAlso c.Text = "").Text = wav
+                                                             ResourceTests.Press(d, "Open")
+                                                         End Sub)
+                                    f.AudioWaveToTextToolStripMenuItem.PerformClick()
+                                    WaitFor(Function() rtb.Text.Contains("hello"))
+                                    Assert.Contains("hello world ", rtb.Text)
+                                    Assert.Equal("Done.", f.ToolStripLabel7StatueText.Text)
+                                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub WaveToTextDialogTranscribesAndOpensTheText()
+        Dim wav As String = Speech("hello world")
+        Dim checkPanelOpen As Boolean
+        ResourceTests.WithForm1(Sub(f)
+                                    ResourceTests.Answer(Sub(d)
+                                                             Dim w As WaveToTextDialog1 = DirectCast(d, WaveToTextDialog1)
+                                                             w.Label2.Text = wav
+                                                             w.Button2.PerformClick()
+                                                             WaitFor(Function() w.RichTextBox1.Text.Contains("hello"))
+                                                             checkPanelOpen = Not w.SplitContainer1.Panel2Collapsed AndAlso w.GroupBox2.Enabled
+                                                             w.OK_Button.PerformClick()
+                                                         End Sub)
+                                    f.ToolStripMenuItem7.PerformClick()
+                                    Assert.Contains("hello world", SelectedRichText(f).Text)
+                                    Assert.True(checkPanelOpen)
+                                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DictationFromTheMicrophoneAppendsToTheRichTextTab()
+        WithMicrophone(Sub(f)
+                           Dim rtb As RichTextBox = NewRichTextTab(f)
+                           rtb.Text = "Dictated:"
+                           f.ToolStripSplitButtonRecognition.PerformButtonClick()
+                           WaitFor(Function() rtb.Text.Contains("hello"))
+                           f.ToolStripButton29.PerformClick()
+                           Assert.StartsWith("Dictated:hello world ", rtb.Text)
+                           Assert.True(f.ToolStripSplitButtonRecognition.Enabled)
+                       End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub VoiceToTextDialogTakesDictationAndOpensTheText()
+        WithMicrophone(Sub(f)
+                           ResourceTests.Answer(Sub(d)
+                                                    Dim v As VoiceToTextDialog1 = DirectCast(d, VoiceToTextDialog1)
+                                                    v.Button1.PerformClick()
+                                                    WaitFor(Function() v.RichTextBox1.Text.Contains("hello"))
+                                                    v.OK_Button.PerformClick()
+                                                End Sub)
+                           f.ToolStripMenuItem8.PerformClick()
+                           Assert.Contains("hello world", SelectedRichText(f).Text)
+                       End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SpokenPcCommandsEditTheDocumentOnlyAsWholePhrases()
+        ResourceTests.WithForm1(Sub(f)
+                                    Dim rtb As RichTextBox = NewRichTextTab(f)
+                                    For Each phrase In {"Hello", "PC Enter", "pc space", "pc tab", "pc enter please"}
+                                        f.VoiceText(phrase)
+                                    Next
+                                    Assert.Equal("hello " & vbLf & " " & vbTab & "pc enter please ", rtb.Text)
+                                    Assert.Equal(rtb.TextLength, rtb.SelectionStart)
+                                End Sub)
+    End Sub
+
+End Class
