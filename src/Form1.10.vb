@@ -104,8 +104,13 @@ Partial Public Class Form1
                     If findtext.Length > 0 Then
                         ' Each click resumes from findnexttext, just past the previous match, so
                         ' repeated clicks walk forward through the text. For example, "cat" found
-                        ' at index 10 makes the next search start at 13.
+                        ' at index 10 makes the next search start at 13. Past the last match, or
+                        ' past the end of a shorter document, the search wraps to the top.
+                        If findnexttext > rtb.TextLength Then findnexttext = 0
                         Idx = rtb.Find(findtext, findnexttext, RichTextBoxFinds.WholeWord)
+                        If Idx < 0 Then Idx = rtb.Find(findtext, 0, RichTextBoxFinds.WholeWord)
+                        ' Mono's Find does not select the match, so it is selected here.
+                        If Idx >= 0 Then rtb.Select(Idx, findtext.Length)
                         findnexttext = Idx + findtext.Length
                         rtb.Focus()
                     End If
@@ -171,13 +176,11 @@ Partial Public Class Form1
                 Case "rtf"
                     Dim rtb As RichTextBox
                     rtb = tp.Controls(0)
-                    ' Only spaces separate words, so line breaks and tabs do not split them. Empty
-                    ' text still splits into one piece, so it reports 1 word.
-                    Dim words() As String = rtb.Text.Split(New [Char]() {" "c})
+                    ' Spaces, tabs and line breaks separate words; empty text has no word. The
+                    ' letters are the characters of the words, so "ab cd" gives 2 words, 4 letters.
+                    Dim words() As String = rtb.Text.Split(New [Char]() {" "c, ControlChars.Tab, ControlChars.Cr, ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
                     Dim wrd As Integer = words.Count()
-                    ' The letter count is the length minus the number of pieces. For example, "ab
-                    ' cd" gives 2 words and 5 - 2 = 3 letters.
-                    Dim letter As Integer = rtb.TextLength - wrd
+                    Dim letter As Integer = String.Concat(words).Length
                     Dim msg As String = "Word : " & wrd & vbCrLf & "Letter : " & letter
                     MsgBox(msg, MsgBoxStyle.Information, "Word Count")
 
@@ -299,7 +302,11 @@ Partial Public Class Form1
 
     Private Sub PrintPreviewToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintPreviewToolStripMenuItem.Click
         ReadFile()
+        ' Mono's preview leaves its own print controller on the document, so the printer's one is
+        ' put back for the next print.
+        Dim printer As System.Drawing.Printing.PrintController = PrintDocument1.PrintController
         PrintPreviewDialog1.ShowDialog()
+        PrintDocument1.PrintController = printer
     End Sub
 
     Private Sub PrintToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintToolStripMenuItem.Click

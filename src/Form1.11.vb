@@ -221,6 +221,7 @@ Partial Public Class Form1
 
          writer.Flush()
          writer.Close()
+         BookmarkCreate()
 
       Catch ex As Exception
       End Try
@@ -288,7 +289,7 @@ Partial Public Class Form1
             selectionID = rictexbox.SelectionStart
          End If
 
-         Dim rtfFileName As String = PageTabPage.Text
+         Dim rtfFileName As String = Path.GetFileName(PageTabPage.Text)
 
          Dim dataSet As DataSet = New DataSet("RtfBookmark")
          Dim dataTable As DataTable = New DataTable(rtfFileName)

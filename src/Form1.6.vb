@@ -402,6 +402,9 @@ Partial Public Class Form1
                         ' nothing here. Everything else is read as plain text in the encoding
                         ' GetTextEncodingFormat detects.
                         If sPath.ToLower.EndsWith("rtf") Then
+                            ' The box's window is made before the text loads: Mono lays the box's
+                            ' font over all the text when it makes the window, on the tab's first show.
+                            Dim hwnd As IntPtr = rtb.Handle
                             rtb.LoadFile(sPath, RichTextBoxStreamType.RichText)
 
                         ElseIf sPath.ToLower.EndsWith("x") Then
@@ -432,6 +435,9 @@ Partial Public Class Form1
                     AddHandler rtf.KeyUp, AddressOf RichTextAutoText
 
                     AddHandler rtf.Click, AddressOf Rtf_Click
+                    AddHandler rtf.MouseDown, AddressOf RTF_MouseDown
+                    AddHandler rtf.DragEnter, AddressOf RichTextBox1_DragEnter
+                    AddHandler rtf.DragDrop, AddressOf richTextBox1_DragDrop
 
 
                     ' The label is added after the RichTextBox, so the editor stays at

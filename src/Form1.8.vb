@@ -48,6 +48,7 @@ Partial Public Class Form1
                 Case "rtf"
                     SwitchTooboxWebRich(TabPageCtrlRichWebPaf.richtext)
                     Me.TextBox1sPath.ReadOnly = True
+                    Me.Timer1TypingSpeed.Start()
                 Case "web"
                     SwitchTooboxWebRich(TabPageCtrlRichWebPaf.webpage)
                     Me.TextBox1sPath.ReadOnly = False

@@ -466,7 +466,9 @@ Partial Public Class Form1
                         ' The format follows the path's ending, matched case-sensitively. A path
                         ' ending in anything but .txt or .rtf is not written.
                         If spath.EndsWith(".txt") Then
-                            rtf1.SaveFile(spath, RichTextBoxStreamType.PlainText)
+                            ' Plain text is written in the system encoding as the box holds it
+                            ' (Mono's PlainText save writes ASCII and breaks lines where they wrap).
+                            File.WriteAllText(spath, rtf1.Text, System.Text.Encoding.Default)
                         End If
                         If spath.EndsWith(".rtf") Then
                             rtf1.SaveFile(spath, RichTextBoxStreamType.RichText)
@@ -499,7 +501,7 @@ Partial Public Class Form1
                         ' supplies .rtf or .txt.
                         If sfile.FileName.EndsWith("txt") Then
 
-                            rtf1.SaveFile(sfile.FileName, RichTextBoxStreamType.PlainText)
+                            File.WriteAllText(sfile.FileName, rtf1.Text, System.Text.Encoding.Default)
                         End If
 
                         If sfile.FileName.EndsWith("rtf") Then

@@ -551,6 +551,7 @@ Partial Class Form1
         '
         'TabControl1
         '
+        Me.TabControl1.ContextMenuStrip = Me.ContextMenuStrip1TabPageCtrl
         Me.TabControl1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TabControl1.HotTrack = True
         Me.TabControl1.ImageList = Me.ImageList1
