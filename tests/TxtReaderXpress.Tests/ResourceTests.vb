@@ -7,12 +7,14 @@ Imports TxtReaderXpress
 ''' <summary>
 ''' The eBook resource library in Form1's Resource panel: StartupPath\eBook\&lt;name&gt;\data.xml.
 ''' </summary>
+<Collection("Form1")>
 Public Class ResourceTests
 
     Private ReadOnly eBookRoot As String = Path.Combine(Application.StartupPath, "eBook")
 
     ''' <summary>Shows a Form1 as the program does and runs the job on it.</summary>
     Friend Shared Sub WithForm1(ByVal job As Action(Of Form1))
+        ProgramHost.StartAsTheProgram()
         Dim f As New Form1()
         f.Show()
         Application.DoEvents()
@@ -21,6 +23,18 @@ Public Class ResourceTests
         Finally
             f.Dispose()
         End Try
+    End Sub
+
+    ''' <summary>Runs the job on a Form1 behind its trial check, asked as Timer_auth asks it and
+    ''' answered with Cancel (the one-hour demo, as a user without a key does).</summary>
+    Friend Shared Sub WithDemo(ByVal job As Action(Of Form1))
+        WithForm1(Sub(f)
+                      f.Timer_auth.Stop()
+                      Answer(Sub(d) DirectCast(d, demo_startup).Cancel_Button.PerformClick())
+                      f.auth_load()
+                      Assert.True(f.Timer_demo.Enabled)
+                      job(f)
+                  End Sub)
     End Sub
 
     ''' <summary>Answers the next modal dialog (InputBox, MsgBox or a form) with the given action.</summary>
@@ -54,6 +68,7 @@ Public Class ResourceTests
     Private Function NewResource(ByVal f As Form1, ByVal name As String) As String
         Dim folder As String = Path.Combine(eBookRoot, name)
         If Directory.Exists(folder) Then Directory.Delete(folder, True)
+        If Not f.FlowLayoutPanel2eBookresource.Visible Then f.ToolStripButton9.PerformClick()
         Answer(Sub(d) Press(d, "OK", name))
         f.ToolStripMenuItem1eBookNew.PerformClick()
         f.ToolStripComboBox2eBook.SelectedItem = name
@@ -83,7 +98,7 @@ Public Class ResourceTests
 
     <Fact>
     Public Sub NewResourceWritesDataXmlWithCounterAndStarterLink()
-        WithForm1(Sub(f)
+        WithDemo(Sub(f)
                       Dim folder As String = NewResource(f, "t-new")
                       Dim ds As DataSet = Tables(folder)
                       Assert.Equal("1", ds.Tables("counter").Rows(0)("TableCounter"))
@@ -95,7 +110,7 @@ Public Class ResourceTests
 
     <Fact>
     Public Sub AddedItemIsStoredEncodedAndReopensFromTheCombo()
-        WithForm1(Sub(f)
+        WithDemo(Sub(f)
                       Dim folder As String = NewResource(f, "t-add")
                       AddItem(f, "C++ notes", "/tmp/a+b 100%.txt")
                       Assert.Equal("C%2b%2b+notes", Tables(folder).Tables("p3").Rows(0)("LinkTitle"))
@@ -112,7 +127,7 @@ Public Class ResourceTests
     Public Sub CurrentDocumentIsAddedWithItsTabNameAndPath()
         Dim doc As String = Path.Combine(Path.GetTempPath(), "resource current.txt")
         File.WriteAllText(doc, "current document")
-        WithForm1(Sub(f)
+        WithDemo(Sub(f)
                       Dim folder As String = NewResource(f, "t-current")
                       f.OpenTheFileToTabPage(doc, False)
                       Answer(Sub(d) DirectCast(d, eBookAddItemsForm).OK_Button.PerformClick())
@@ -127,7 +142,7 @@ Public Class ResourceTests
     Public Sub ClickingAnItemOpensItsLinkInATab()
         Dim doc As String = Path.Combine(Path.GetTempPath(), "resource link.txt")
         File.WriteAllText(doc, "linked document")
-        WithForm1(Sub(f)
+        WithDemo(Sub(f)
                       NewResource(f, "t-open")
                       AddItem(f, "linked", doc)
                       Dim item As eBookControl1 = Items(f).First(Function(c) c.Label1title.Text = "linked")
@@ -138,7 +153,7 @@ Public Class ResourceTests
 
     <Fact>
     Public Sub DeletedItemLeavesDataXmlAndStaysGoneAfterTheNextAdd()
-        WithForm1(Sub(f)
+        WithDemo(Sub(f)
                       Dim folder As String = NewResource(f, "t-delete")
                       AddItem(f, "kept", "/tmp/kept.txt")
                       Items(f).First(Function(c) c.Label1title.Text = "TxtReaderXpress").Button1Delete.PerformClick()
@@ -154,7 +169,7 @@ Public Class ResourceTests
 
     <Fact>
     Public Sub ResourceIsRenamedThenRemoved()
-        WithForm1(Sub(f)
+        WithDemo(Sub(f)
                       NewResource(f, "t-keep")
                       Dim folder As String = NewResource(f, "t-rename")
                       Dim renamed As String = Path.Combine(eBookRoot, "t-renamed")
