@@ -155,7 +155,10 @@ Partial Public Class Form1
                 TabControl1.Controls(TabControl1.SelectedIndex).Dispose()
                 createTabpage(Form1.TabPageCtrlRichWebPaf.startpage, "", False)
             ElseIf TabControl1.TabCount > 0 Then
-                TabControl1.Controls(TabControl1.SelectedIndex).Dispose()
+                ' Another tab, the first as .NET picks, is selected before the page goes: Mono
+                ' keeps the index of a removed selected tab, neither showing nor announcing the next.
+                TabControl1.SelectedIndex = If(TabControl1.SelectedIndex = 0, 1, 0)
+                p.Dispose()
             End If
         Catch ex As Exception
         End Try

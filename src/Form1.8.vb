@@ -48,6 +48,8 @@ Partial Public Class Form1
                 Case "rtf"
                     SwitchTooboxWebRich(TabPageCtrlRichWebPaf.richtext)
                     Me.TextBox1sPath.ReadOnly = True
+                    ' Each rich-text tab counts from its own length.
+                    TypingSpeedCounter = 0
                     Me.Timer1TypingSpeed.Start()
                 Case "web"
                     SwitchTooboxWebRich(TabPageCtrlRichWebPaf.webpage)

@@ -84,11 +84,15 @@ Public Class DocumentTests
                       Dim tabs As Integer = f.TabControl1.TabCount
                       f.TabControl1.SelectedTab = untitled
                       Assert.Equal(untitled.ToolTipText, f.TextBox1sPath.Text)
+                      ' Closing the selected tab shows the first one, then the file's tab once the first goes.
                       f.TabControl1.ContextMenuStrip.Items(0).PerformClick()
                       Assert.Equal(tabs - 1, f.TabControl1.TabCount)
                       Assert.DoesNotContain(untitled, f.TabControl1.TabPages.Cast(Of TabPage))
+                      Assert.Equal(0, f.TabControl1.SelectedIndex)
                       f.ToolStripButton8.PerformClick()
                       Assert.Equal(tabs - 2, f.TabControl1.TabCount)
+                      Assert.True(f.TabControl1.SelectedTab.Visible)
+                      Assert.Equal(txt, f.TextBox1sPath.Text)
                   End Sub)
     End Sub
 
@@ -165,6 +169,9 @@ Public Class DocumentTests
                       Assert.Equal(rtb.TextLength, rtb.SelectionLength)
                       f.ClearAllTextToolStripMenuItem.PerformClick()
                       Assert.Equal("", rtb.Text)
+                      Dim drop As New DragEventArgs(New DataObject("dropped"), 0, 0, 0, DragDropEffects.Move, DragDropEffects.None)
+                      GetType(Control).GetMethod("OnDragDrop", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(rtb, {drop})
+                      Assert.Equal("dropped", rtb.Text)
                   End Sub)
     End Sub
 
@@ -220,15 +227,18 @@ Public Class DocumentTests
                       f.PrintFormToolStripMenuItem.PerformClick()
                       Assert.Equal(2, pages)
                   End Sub)
-        Dim pdf As String = Nothing
+        ' cups-pdf writes the PDF into ~/PDF a moment after the job is sent.
+        Dim text As String = ""
         WaitFor(Function()
-                    pdf = If(Directory.Exists(pdfFolder), Directory.GetFiles(pdfFolder, "*.pdf").Except(before).FirstOrDefault, Nothing)
-                    Return pdf IsNot Nothing
+                    Threading.Thread.Sleep(200)
+                    For Each pdf In If(Directory.Exists(pdfFolder), Directory.GetFiles(pdfFolder, "*.pdf").Except(before), {})
+                        Dim p As New Process With {.StartInfo = New ProcessStartInfo("pdftotext", """" & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True}}
+                        p.Start()
+                        text &= p.StandardOutput.ReadToEnd
+                    Next
+                    Return text.Contains("Printed")
                 End Function)
-        Assert.NotNull(pdf)
-        Dim text As New Process With {.StartInfo = New ProcessStartInfo("pdftotext", """" & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True}}
-        text.Start()
-        Assert.Contains("Printed by TxtReaderXpress", text.StandardOutput.ReadToEnd)
+        Assert.Contains("Printed by TxtReaderXpress", text)
     End Sub
 
     <Fact>
