@@ -1,6 +1,8 @@
 Imports System.Runtime.InteropServices
 
 <Assembly: TestFramework("TxtReaderXpress.Tests.ProgramHost", "TxtReaderXpress.Tests")>
+' The program has one UI thread: tests drive Form1 one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
 ''' Puts the test process where the program stands when it starts, before any test runs: the test
