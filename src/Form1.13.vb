@@ -101,20 +101,11 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Loads the English word list into DicDatabase and the word list box, and lists the
-    ''' dictionaries (the folders under StartupPath\dictionaries) in ToolStripDictionaries.
+    ''' Lists the dictionaries (the folders under StartupPath\dictionaries) in ToolStripDictionaries
+    ''' and chooses English, which loads the English word list; the update item loads it again.
     ''' </summary>
-    Sub LoadEnglsihWordLiast()
+    Sub LoadEnglsihWordLiast() Handles UpdatedEnglishWordListToolStripMenuItem.Click
         Try
-            DicDatabase = New ArrayList
-            Dim reader As New StreamReader(Application.StartupPath & "\dictionaries\English\English Word List.txt", System.Text.Encoding.Default)
-            Do While reader.Peek >= 0
-                Dim word As String = reader.ReadLine.Trim
-                If word.Length > 0 Then DicDatabase.Add(word)
-            Loop
-            reader.Close()
-            ListBox1EnglishWord.Items.Clear()
-            ListBox1EnglishWord.Items.AddRange(DicDatabase.ToArray)
             ToolStripDictionaries.Items.Clear()
             For Each folder As String In Directory.GetDirectories(Application.StartupPath & "\dictionaries")
                 ToolStripDictionaries.Items.Add(Path.GetFileName(folder))
@@ -126,14 +117,52 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
+    ''' Loads the chosen dictionary's words (its *.txt files, one word a line, in the encoding
+    ''' chosen in its menu) into DicDatabase and the word list box.
+    ''' </summary>
+    Private Sub ToolStripDictionaries_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ToolStripDictionaries.SelectedIndexChanged
+        Try
+            Dim enc As Encoding = Encoding.Default
+            If ComboBox1Encoding.SelectedIndex > 0 Then enc = Encoding.GetEncoding(CInt(EncodingArray(ComboBox1Encoding.SelectedIndex)))
+            DicDatabase = New ArrayList
+            For Each file As String In Directory.GetFiles(Application.StartupPath & "\dictionaries\" & ToolStripDictionaries.Text, "*.txt")
+                Dim reader As New StreamReader(file, enc)
+                Do While reader.Peek >= 0
+                    Dim word As String = reader.ReadLine.Trim
+                    If word.Length > 0 Then DicDatabase.Add(word)
+                Loop
+                reader.Close()
+            Next
+            ListBox1EnglishWord.Items.Clear()
+            ListBox1EnglishWord.Items.AddRange(DicDatabase.ToArray)
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' Selects the first list word that starts with the word box's text and refreshes the
     ''' prediction and guess lists for it.
     ''' </summary>
-    Sub WordsListClicked()
+    Sub WordsListClicked() Handles TextBox1MouseKey.TextChanged
         Dim i As Integer = ListBox1EnglishWord.FindString(TextBox1MouseKey.Text)
         If i <> ListBox.NoMatches Then ListBox1EnglishWord.SelectedIndex = i
         ListboxWordPrediction(TextBox1MouseKey.Text)
         ListboxWordGuess(TextBox1MouseKey.Text)
+    End Sub
+
+    ''' <summary>
+    ''' A clicked list word goes to the word box.
+    ''' </summary>
+    Private Sub ListBoxWord_Click(sender As Object, e As EventArgs) Handles ListBox1EnglishWord.Click, ListBox1WordPrediction.Click
+        TextBox1MouseKey.Text = CType(sender, ListBox).Text
+    End Sub
+
+    ''' <summary>
+    ''' The chosen list word's meaning in the chosen dictionary shows in the result box.
+    ''' </summary>
+    Private Sub ListBoxWord_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListBox1EnglishWord.SelectedIndexChanged, ListBox1WordPrediction.SelectedIndexChanged, ListBox1GuessWords.SelectedIndexChanged
+        ToolStripTextBox1Result.Text = RichAutoCompleteMeaning(CType(sender, ListBox).Text)
     End Sub
 
 

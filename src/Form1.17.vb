@@ -659,15 +659,15 @@ Partial Public Class Form1
                 ' first one loaded wins. Only the selected dictionary is searched, not the English
                 ' default list.
                 Dim newsearch1 = From div As DivDictionary In autocompleteDictionaryDatabase Where div.getdivWord = searching Select div
-                ' With no match, FirstOrDefault gives a default structure, so the result is
-                ' Nothing rather than "". If the list was never loaded, the exception is caught
-                ' and "" is returned.
+                ' With no match, FirstOrDefault gives a default structure, whose Nothing
+                ' translation is returned as "". If the list was never loaded, the exception is
+                ' caught and "" is returned.
                 newsearch = newsearch1.FirstOrDefault.getdivTranslate
             Catch ex As Exception
 
             End Try
 
-            Return newsearch
+            Return If(newsearch, "")
         End Get
 
 

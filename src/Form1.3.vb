@@ -98,6 +98,15 @@ Partial Public Class Form1
             'Error
         End Try
         Try
+            ' The pop-up's dictionaries are the folders under eDictionaries; the first is chosen.
+            autocompleteDictionaryEnglishDefaultDatabase = New ArrayList
+            loaddefualtautocompleteDictionaryEnglishDefaultDatabase()
+            Dim eDictionaryFolders As String() = Directory.GetDirectories(eDictionaries)
+            Array.Sort(eDictionaryFolders)
+            For Each folder As String In eDictionaryFolders
+                ComboBox1AutocompleteDictionary.Items.Add(Path.GetFileName(folder))
+            Next
+            ComboBox1AutocompleteDictionary.SelectedIndex = 0
         Catch ex8 As Exception
 
         End Try

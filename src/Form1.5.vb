@@ -748,8 +748,9 @@ Partial Public Class Form1
             If (masked_item.Length > 0) Then
                 ' This is a case-insensitive prefix match. With show-all unchecked, the loop keeps
                 ' only items that also match case as typed; "the" keeps "there" but drops "The".
-                Dim db_query1 = From item In autocompleteDictionaryDatabase _
-                                Where DirectCast(item, String).StartsWith(masked_item, StringComparison.CurrentCultureIgnoreCase) _
+                Dim db_query1 = From div As DivDictionary In autocompleteDictionaryDatabase _
+                                Let item As String = div.getdivWord _
+                                Where item.StartsWith(masked_item, StringComparison.CurrentCultureIgnoreCase) _
                                 Select item
 
                 Dim query1 = From elem In db_query1 _
@@ -929,7 +930,7 @@ Partial Public Class Form1
             If (masked_item.Length > 0) Then
                 ' The query runs lazily inside the For Each. A failing cast or lookup there throws
                 ' before the rebinding, so the catch leaves the old list shown.
-                Dim db_query1 = From word As DivDictionary In DictionaryDatabase _
+                Dim db_query1 = From word As DivDictionary In autocompleteDictionaryDatabase _
                                 Let item As DivDictionary = DirectCast(word, DivDictionary) _
                                 Where item.getdivWord.StartsWith(masked_item, StringComparison.CurrentCultureIgnoreCase) _
                                 Select item

@@ -12,7 +12,7 @@ Partial Public Class Form1
 
         Dim r As String = ""
         Try
-            Dim results = From dd As DivDictionary In DictionaryDatabase _
+            Dim results = From dd As DivDictionary In autocompleteDictionaryDatabase _
                           Where dd.getdivWord = word _
                           Select dd
 
