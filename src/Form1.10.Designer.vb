@@ -16,6 +16,11 @@ Partial Class Form1
         Me.ToolStripTextBox1Result.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.ToolStripTextBox1Result.Size = New System.Drawing.Size(277, 75)
         Me.ToolStripTextBox1Result.TabIndex = 0
+        ' Mono widens the groups by its larger font; the table stays as wide as the panel that holds it.
+        Me.TableLayoutPanel3Dictionary.MaximumSize = New System.Drawing.Size(354, 0)
+        ' Mono sizes a ToolStripTextBox to its text; the minimum width keeps these boxes usable.
+        Me.ToolStripTextBox1findtext.TextBox.MinimumSize = New System.Drawing.Size(100, 0)
+        Me.ToolStripTextBox1_wpspageno.TextBox.MinimumSize = New System.Drawing.Size(30, 0)
         '
         'GroupBox4
         '
@@ -25,7 +30,7 @@ Partial Class Form1
         Me.GroupBox4.Location = New System.Drawing.Point(6, 16)
         Me.GroupBox4.Name = "GroupBox4"
         Me.GroupBox4.Padding = New System.Windows.Forms.Padding(0)
-        Me.GroupBox4.Size = New System.Drawing.Size(342, 54)
+        Me.GroupBox4.Size = New System.Drawing.Size(342, 94)
         Me.GroupBox4.TabIndex = 1
         Me.GroupBox4.TabStop = False
         Me.GroupBox4.Text = "Word"
@@ -36,7 +41,7 @@ Partial Class Form1
         Me.Panel2.Dock = System.Windows.Forms.DockStyle.Fill
         Me.Panel2.Location = New System.Drawing.Point(0, 13)
         Me.Panel2.Name = "Panel2"
-        Me.Panel2.Size = New System.Drawing.Size(162, 41)
+        Me.Panel2.Size = New System.Drawing.Size(342, 40)
         Me.Panel2.TabIndex = 0
         '
         'ToolStrip7InputText
@@ -66,11 +71,11 @@ Partial Class Form1
         'GroupBox3
         '
         Me.GroupBox3.Controls.Add(Me.Panel1)
-        Me.GroupBox3.Dock = System.Windows.Forms.DockStyle.Right
-        Me.GroupBox3.Location = New System.Drawing.Point(162, 13)
+        Me.GroupBox3.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.GroupBox3.Location = New System.Drawing.Point(0, 53)
         Me.GroupBox3.Name = "GroupBox3"
         Me.GroupBox3.Padding = New System.Windows.Forms.Padding(0)
-        Me.GroupBox3.Size = New System.Drawing.Size(180, 41)
+        Me.GroupBox3.Size = New System.Drawing.Size(342, 41)
         Me.GroupBox3.TabIndex = 1
         Me.GroupBox3.TabStop = False
         Me.GroupBox3.Text = "Translate"
@@ -81,7 +86,7 @@ Partial Class Form1
         Me.Panel1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.Panel1.Location = New System.Drawing.Point(0, 13)
         Me.Panel1.Name = "Panel1"
-        Me.Panel1.Size = New System.Drawing.Size(180, 28)
+        Me.Panel1.Size = New System.Drawing.Size(342, 28)
         Me.Panel1.TabIndex = 0
         '
         'ToolStrip6
@@ -90,7 +95,7 @@ Partial Class Form1
         Me.ToolStrip6.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripComboBox2GoogleDictionaryLang, Me.ToolStripComboBox2GoogleTransFrom, Me.ToolStripComboBox2GoogleTransTo, Me.ToolStripDropDownButton11GoogleTranslate})
         Me.ToolStrip6.Location = New System.Drawing.Point(0, 0)
         Me.ToolStrip6.Name = "ToolStrip6"
-        Me.ToolStrip6.Size = New System.Drawing.Size(180, 25)
+        Me.ToolStrip6.Size = New System.Drawing.Size(342, 25)
         Me.ToolStrip6.TabIndex = 0
         Me.ToolStrip6.Text = "ToolStrip6"
         '

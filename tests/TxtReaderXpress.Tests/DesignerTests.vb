@@ -28,4 +28,22 @@ Public Class DesignerTests
                                 End Sub)
     End Sub
 
+    <Fact>
+    Public Sub QuickWordPanelShowsTheWordBoxTranslateBarTabsAndResultWithinItsBounds()
+        ResourceTests.WithForm1(Sub(f)
+                                    f.Timer_auth.Stop()
+                                    f.ToolStripButton2.PerformClick()
+                                    Application.DoEvents()
+                                    Dim panel As Control = f.FlowLayoutPanel2Quickword
+                                    Dim visible As Rectangle = panel.RectangleToScreen(panel.ClientRectangle)
+                                    For Each item As ToolStripItem In New ToolStripItem() {f.TextBox1MouseKey, f.ToolStripButton9TextDictPast, f.ToolStripComboBox2GoogleTransFrom, f.ToolStripComboBox2GoogleTransTo, f.ToolStripDropDownButton11GoogleTranslate, f.ToolStripSplitButton1}
+                                        Assert.Equal(ToolStripItemPlacement.Main, item.Placement)
+                                        Assert.True(visible.Contains(item.Owner.RectangleToScreen(item.Bounds)), item.Name)
+                                    Next
+                                    For Each c As Control In New Control() {f.TabControl4, f.ToolStripTextBox1Result}
+                                        Assert.True(visible.Contains(c.RectangleToScreen(c.ClientRectangle)), c.Name)
+                                    Next
+                                End Sub)
+    End Sub
+
 End Class
