@@ -6,7 +6,9 @@ Imports TxtReaderXpress
 ''' </summary>
 Public Class FolderManagerTests
 
+    ''' <summary>The root node tagged tag, with the Folder Manager panel shown as a user opens it.</summary>
     Private Shared Function Root(ByVal f As Form1, ByVal tag As String) As TreeNode
+        If Not f.FlowLayoutPanel2FileManager.Visible Then f.ToolStripButton6.PerformClick()
         Return f.TreeView1FolderManager.Nodes.Cast(Of TreeNode).First(Function(n) CStr(n.Tag) = tag)
     End Function
 
@@ -43,7 +45,7 @@ Public Class FolderManagerTests
 
     <Fact>
     Public Sub MyDocumentListsTheProgramsFolder()
-        ResourceTests.WithForm1(Sub(f)
+        ResourceTests.WithDemo(Sub(f)
                                     Dim myDoc As TreeNode = Root(f, "MyDocument")
                                     SelectNode(f, myDoc)
                                     Dim n As TreeNode = Child(myDoc, "TxtReaderXpress")
@@ -55,7 +57,7 @@ Public Class FolderManagerTests
     <Fact>
     Public Sub FolderNodeListsSubfoldersAndSupportedFilesOnly()
         Dim folder As String = TestFolder()
-        ResourceTests.WithForm1(Sub(f)
+        ResourceTests.WithDemo(Sub(f)
                                     Dim n As TreeNode = OpenTestFolder(f)
                                     Assert.Equal("folder", Child(n, "sub").Tag)
                                     Assert.Equal("files", Child(n, "a.txt").Tag)
@@ -71,7 +73,7 @@ Public Class FolderManagerTests
     <Fact>
     Public Sub FileOpensFromTheTreeAndShowsUnderRecentFiles()
         Dim doc As String = Path.Combine(TestFolder(), "a.txt")
-        ResourceTests.WithForm1(Sub(f)
+        ResourceTests.WithDemo(Sub(f)
                                     SelectNode(f, Child(OpenTestFolder(f), "a.txt"))
                                     Assert.Equal(doc, f.TabControl1.SelectedTab.ToolTipText)
                                     Dim recent As TreeNode = Root(f, "RecentFiles")
@@ -82,7 +84,7 @@ Public Class FolderManagerTests
 
     <Fact>
     Public Sub EachPanelButtonShowsItsPanelAndHidesTheOthers()
-        ResourceTests.WithForm1(Sub(f)
+        ResourceTests.WithDemo(Sub(f)
                                     Dim panels = {f.FlowLayoutPanel2Quickword, f.FlowLayoutPanel2FileManager, f.FlowLayoutPanel2eBookresource}
                                     Dim buttons = {f.ToolStripButton2, f.ToolStripButton6, f.ToolStripButton9}
                                     For i As Integer = 0 To 2

@@ -7,7 +7,6 @@ Imports TxtReaderXpress
 ''' <summary>
 ''' The eBook resource library in Form1's Resource panel: StartupPath\eBook\&lt;name&gt;\data.xml.
 ''' </summary>
-<Collection("Form1")>
 Public Class ResourceTests
 
     Private ReadOnly eBookRoot As String = Path.Combine(Application.StartupPath, "eBook")
