@@ -23,7 +23,8 @@ Public Class ProgramHost
     End Sub
 
     Friend Shared Sub StartAsTheProgram()
-        Dim exe As String = Path.Combine(Path.GetDirectoryName(GetType(ProgramHost).Assembly.Location), "TxtReaderXpress.exe")
+        ' CodeBase, not Location: the runner loads a shadow copy of the tests from a temporary folder.
+        Dim exe As String = Path.Combine(Path.GetDirectoryName(New Uri(GetType(ProgramHost).Assembly.CodeBase).LocalPath), "TxtReaderXpress.exe")
         If Application.ExecutablePath <> exe Then mono_runtime_set_main_args(1, New String() {exe})
         AppDomain.CurrentDomain.SetPrincipalPolicy(System.Security.Principal.PrincipalPolicy.WindowsPrincipal)
         Threading.Thread.CurrentPrincipal = New System.Security.Principal.WindowsPrincipal(System.Security.Principal.WindowsIdentity.GetCurrent())
