@@ -7,6 +7,7 @@ Imports TxtReaderXpress
 ''' (SPEECH_MICROPHONE_WAV). pocketsphinx on espeak-ng's voice is rough, so only "hello world" is
 ''' asked of it.
 ''' </summary>
+<Collection("Form1")>
 Public Class RecognitionTests
 
     ''' <summary>A WAV of the sentence spoken by espeak-ng.</summary>
@@ -38,7 +39,7 @@ Public Class RecognitionTests
     Private Shared Sub WithMicrophone(ByVal job As Action(Of Form1))
         Environment.SetEnvironmentVariable("SPEECH_MICROPHONE_WAV", Speech("hello world"))
         Try
-            ResourceTests.WithForm1(job)
+            ResourceTests.WithDemo(job)
         Finally
             Environment.SetEnvironmentVariable("SPEECH_MICROPHONE_WAV", Nothing)
         End Try
@@ -47,7 +48,7 @@ Public Class RecognitionTests
     <Fact>
     Public Sub WaveFileFromTheRecognizerMenuGoesIntoTheDocument()
         Dim wav As String = Speech("hello world")
-        ResourceTests.WithForm1(Sub(f)
+        ResourceTests.WithDemo(Sub(f)
                                     Dim rtb As RichTextBox = NewRichTextTab(f)
                                     ' Mono's open dialog: type the path as the file name, then Open.
                                     ResourceTests.Answer(Sub(d)
@@ -65,18 +66,25 @@ Public Class RecognitionTests
     Public Sub WaveToTextDialogTranscribesAndOpensTheText()
         Dim wav As String = Speech("hello world")
         Dim checkPanelOpen As Boolean
-        ResourceTests.WithForm1(Sub(f)
+        Dim checkedWords As Integer
+        ResourceTests.WithDemo(Sub(f)
                                     ResourceTests.Answer(Sub(d)
                                                              Dim w As WaveToTextDialog1 = DirectCast(d, WaveToTextDialog1)
                                                              w.Label2.Text = wav
                                                              w.Button2.PerformClick()
                                                              WaitFor(Function() w.RichTextBox1.Text.Contains("hello"))
                                                              checkPanelOpen = Not w.SplitContainer1.Panel2Collapsed AndAlso w.GroupBox2.Enabled
+                                                             ' Start Checking needs the word list that processing began to load.
+                                                             Dim dic As ArrayList = DirectCast(GetType(WaveToTextDialog1).GetField("EnglishDic", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(w), ArrayList)
+                                                             WaitFor(Function() dic.Count > 0)
+                                                             If dic.Count > 0 Then w.Button3.PerformClick()
+                                                             checkedWords = w.ListBox1EnglishWord.Items.Count
                                                              w.OK_Button.PerformClick()
                                                          End Sub)
                                     f.ToolStripMenuItem7.PerformClick()
                                     Assert.Contains("hello world", SelectedRichText(f).Text)
                                     Assert.True(checkPanelOpen)
+                                    Assert.True(checkedWords > 0)
                                 End Sub)
     End Sub
 
@@ -90,6 +98,22 @@ Public Class RecognitionTests
                            f.ToolStripButton29.PerformClick()
                            Assert.StartsWith("Dictated:hello world ", rtb.Text)
                            Assert.True(f.ToolStripSplitButtonRecognition.Enabled)
+                       End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DictationWithTheSelectedDictionaryTypesOnlyItsWords()
+        WithMicrophone(Sub(f)
+                           Dim rtb As RichTextBox = NewRichTextTab(f)
+                           ResourceTests.Answer(Sub(m) m.Close())
+                           f.ToolStripMenuItemEnglishDictionary.PerformClick()
+                           ResourceTests.Answer(Sub(m) m.Close())
+                           f.ToolStripSplitButtonRecognition.PerformButtonClick()
+                           WaitFor(Function() rtb.TextLength > 0)
+                           f.ToolStripButton29.PerformClick()
+                           Dim words As String() = File.ReadAllLines(Path.Combine(Application.StartupPath, "dictionaries", "English", "English Word List.txt"))
+                           Assert.NotEmpty(rtb.Text.Split({" "c}, StringSplitOptions.RemoveEmptyEntries))
+                           Assert.All(rtb.Text.Split({" "c}, StringSplitOptions.RemoveEmptyEntries), Sub(w) Assert.Contains(w, words))
                        End Sub)
     End Sub
 
@@ -109,12 +133,12 @@ Public Class RecognitionTests
 
     <Fact>
     Public Sub SpokenPcCommandsEditTheDocumentOnlyAsWholePhrases()
-        ResourceTests.WithForm1(Sub(f)
+        ResourceTests.WithDemo(Sub(f)
                                     Dim rtb As RichTextBox = NewRichTextTab(f)
                                     For Each phrase In {"Hello", "PC Enter", "pc space", "pc tab", "pc enter please"}
                                         f.VoiceText(phrase)
                                     Next
-                                    Assert.Equal("hello " & vbLf & " " & vbTab & "pc enter please ", rtb.Text)
+                                    Assert.Equal("hello " & vbLf & " " & vbTab & "pc enter please ", rtb.Text.Replace(vbCr, ""))
                                     Assert.Equal(rtb.TextLength, rtb.SelectionStart)
                                 End Sub)
     End Sub
