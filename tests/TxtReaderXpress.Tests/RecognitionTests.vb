@@ -107,8 +107,11 @@ Public Class RecognitionTests
                            Dim rtb As RichTextBox = NewRichTextTab(f)
                            ResourceTests.Answer(Sub(m) m.Close())
                            f.ToolStripMenuItemEnglishDictionary.PerformClick()
-                           ResourceTests.Answer(Sub(m) m.Close())
-                           f.ToolStripSplitButtonRecognition.PerformButtonClick()
+                           ' A start that fails shows its error modally: closed here, so the test fails rather than waits.
+                           Using guard As New Timer With {.Interval = 500, .Enabled = True}
+                               AddHandler guard.Tick, Sub() Application.OpenForms.OfType(Of Form).Where(Function(m) m.Modal).ToList.ForEach(Sub(m) m.Close())
+                               f.ToolStripSplitButtonRecognition.PerformButtonClick()
+                           End Using
                            WaitFor(Function() rtb.TextLength > 0)
                            f.ToolStripButton29.PerformClick()
                            Dim words As String() = File.ReadAllLines(Path.Combine(Application.StartupPath, "dictionaries", "English", "English Word List.txt"))
