@@ -319,8 +319,7 @@ Partial Class Form1
         '
         Me.ToolStripMenuItem9.Name = "ToolStripMenuItem9"
         Me.ToolStripMenuItem9.Size = New System.Drawing.Size(174, 22)
-        Me.ToolStripMenuItem9.Text = "ToolStripMenuItem9"
-        Me.ToolStripMenuItem9.Visible = False
+        Me.ToolStripMenuItem9.Text = "Search Online"
         '
         'CopySelectedTextToolStripMenuItem
         '

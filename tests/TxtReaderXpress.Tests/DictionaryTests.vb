@@ -64,6 +64,35 @@ Public Class DictionaryTests
     End Sub
 
     <Fact>
+    Public Sub SearchOnlineShowsTheMeaningOfTheSelectedListWordOrSaysItIsNotFound()
+        UseServer()
+        WithForm1(Sub(f)
+                                    Dim search = f.ContextMenuStrip1Dictionary.Items.OfType(Of ToolStripMenuItem).Single(Function(i) i.Text = "Search Online")
+                                    Assert.True(search.Available)
+                                    f.ToolStripComboBox2GoogleDictionaryLang.SelectedItem = "English - French"
+                                    f.TabControl4.SelectedIndex = 0
+                                    f.ListBox1EnglishWord.SelectedItem = "house"
+                                    f.ToolStripTextBox1Result.Text = ""
+                                    search.PerformClick()
+                                    Assert.Equal("maison", f.ToolStripTextBox1Result.Text)
+                                    f.TextBox1MouseKey.Text = "wind"
+                                    f.TabControl4.SelectedIndex = 1
+                                    f.ListBox1WordPrediction.SelectedItem = "window"
+                                    f.ToolStripTextBox1Result.Text = ""
+                                    search.PerformClick()
+                                    Assert.Equal("fenêtre", f.ToolStripTextBox1Result.Text)
+                                    f.ToolStripComboBox2GoogleDictionaryLang.SelectedItem = "English dictionary"
+                                    Dim caption As String = Nothing
+                                    ResourceTests.Answer(Sub(d)
+                                                             caption = d.Text
+                                                             d.Close()
+                                                         End Sub)
+                                    search.PerformClick()
+                                    Assert.Equal("Online Service", caption)
+                                End Sub)
+    End Sub
+
+    <Fact>
     Public Sub CacheDictionaryWritesADictionaryThatTheAutocompleteComboLists()
         UseServer()
         Dim folder As String = Path.Combine(eDictionaries, "Cache-Test")
