@@ -21,7 +21,7 @@ Public Class docxControl1
         Dim result As String = ""
         Try
             ' Define the regular expression and find matches.
-            Dim myRegex As System.Text.RegularExpressions.Regex = New System.Text.RegularExpressions.Regex("<w:t(.|\n)*?<word>/w:t>", System.Text.RegularExpressions.RegexOptions.IgnoreCase Or System.Text.RegularExpressions.RegexOptions.Compiled)
+            Dim myRegex As System.Text.RegularExpressions.Regex = New System.Text.RegularExpressions.Regex("<w:t(\s[^>]*)?>(?<word>(.|\n)*?)</w:t>", System.Text.RegularExpressions.RegexOptions.IgnoreCase Or System.Text.RegularExpressions.RegexOptions.Compiled)
             Dim sourceStr As String = txt
             Dim mc As System.Text.RegularExpressions.MatchCollection = myRegex.Matches(sourceStr)
 
@@ -31,7 +31,7 @@ Public Class docxControl1
             For Each m In mc
                 ' Get each group in match.
                 g = m.Groups
-                result = g("word").Value
+                result = System.Net.WebUtility.HtmlDecode(g("word").Value)
             Next m
         Catch ex As System.Exception
         End Try
@@ -93,7 +93,7 @@ Public Class docxControl1
         Dim docPart As PackagePart
         Dim oPackage As Package = Nothing
         Try
-            oPackage = Package.Open(filename)
+            oPackage = Package.Open(filename, FileMode.Open, FileAccess.Read)
 
             ' The relationships part maps r:embed ids to the target paths of the images.
             ImageCallparameter = New Uri("/word/_rels/document.xml.rels", UriKind.Relative)
@@ -116,10 +116,10 @@ Public Class docxControl1
                 End If
                 If tmp.StartsWith("<w:t") Then
                     Dim cIndex As Integer = tmp.IndexOf(">", 0)
-                    ' Text after the first '>' is the run text with its closing tag removed, e.g.
-                    ' <w:t xml:space="preserve">Hello</w:t> gives "Hello". Each run is added with
-                    ' a leading space, so runs "Hel" and "lo" become " Hel lo".
-                    tmptxt = tmptxt & " " & tmp.Substring(cIndex + 1, tmp.Length - cIndex - 1).Replace("</w:t>", "")
+                    ' Text after the first '>' is the run text with its closing tag removed and its
+                    ' escapes decoded, e.g. <w:t xml:space="preserve">A &amp; B</w:t> gives "A & B".
+                    ' Each run is added with a leading space, so runs "Hel" and "lo" become " Hel lo".
+                    tmptxt = tmptxt & " " & System.Net.WebUtility.HtmlDecode(tmp.Substring(cIndex + 1, tmp.Length - cIndex - 1).Replace("</w:t>", ""))
                 End If
                 ' A closing paragraph tag flushes the text gathered since the previous one into a
                 ' single 20-point paragraph.
@@ -171,8 +171,9 @@ Public Class docxControl1
     Sub openWordDocxTest2(ByVal filename As String)
         Dim myFlowDocument = New FlowDocument()
         Dim doc As XElement = Nothing
+        Dim oPackage As Package = Nothing
         Try
-            Dim oPackage As Package = Package.Open(filename)
+            oPackage = Package.Open(filename, FileMode.Open, FileAccess.Read)
 
             Dim docUri As Uri = New Uri("/word/document.xml", UriKind.Relative)
             Dim docPart As PackagePart = oPackage.GetPart(docUri)
@@ -194,8 +195,8 @@ Public Class docxControl1
                 Dim drawings = p.Descendants(w + "drawing").Select(Function(pd) pd.NextNode).FirstOrDefault()
                 ' Only the first attribute of rFonts is used, whichever font slot comes first.
                 Dim fonts = PPR.Descendants(w + "rFonts").Select(Function(f) f.FirstAttribute).FirstOrDefault()
-                ' The w:val of w:sz is used unchanged as the WPF size, e.g. 24 gives FontSize 24.
-                ' A value that does not parse aborts the whole load.
+                ' The w:val of w:sz is in half-points, e.g. 24 gives FontSize 12. A value that does
+                ' not parse aborts the whole load.
                 Dim sz = PPR.Descendants(w + "sz").Select(Function(s) s.FirstAttribute).FirstOrDefault()
 
                 Dim tmpParagraph As New Windows.Documents.Paragraph
@@ -206,7 +207,7 @@ Public Class docxControl1
                 End If
 
                 If sz IsNot Nothing Then
-                    myrun21.FontSize = Double.Parse(sz.Value)
+                    myrun21.FontSize = Double.Parse(sz.Value) / 2
                 End If
                 tmpParagraph.Inlines.Add(myrun21)
                 myFlowDocument.Blocks.Add(tmpParagraph)
@@ -214,6 +215,8 @@ Public Class docxControl1
             FlowDocumentScrollViewer1.Document = myFlowDocument
         Catch ex As System.Exception
             MsgBox(ex.Message)
+        Finally
+            If oPackage IsNot Nothing Then oPackage.Close()
         End Try
     End Sub
     ''' <summary>
@@ -223,8 +226,9 @@ Public Class docxControl1
     Sub openWordDocxTest(ByVal filename As String)
         Dim myFlowDocument = New FlowDocument()
         Dim doc As XElement = Nothing
+        Dim oPackage As Package = Nothing
         Try
-            Dim oPackage As Package = Package.Open(filename)
+            oPackage = Package.Open(filename, FileMode.Open, FileAccess.Read)
 
             Dim docUri As Uri = New Uri("/word/document.xml", UriKind.Relative)
             Dim docPart As PackagePart = oPackage.GetPart(docUri)
@@ -245,7 +249,7 @@ Public Class docxControl1
                 End If
 
                 If sz IsNot Nothing Then
-                    myrun21.FontSize = Double.Parse(sz.Value)
+                    myrun21.FontSize = Double.Parse(sz.Value) / 2
                 End If
                 tmpParagraph.Inlines.Add(myrun21)
                 myFlowDocument.Blocks.Add(tmpParagraph)
@@ -253,6 +257,8 @@ Public Class docxControl1
             FlowDocumentScrollViewer1.Document = myFlowDocument
         Catch ex As System.Exception
             MsgBox(ex.Message)
+        Finally
+            If oPackage IsNot Nothing Then oPackage.Close()
         End Try
     End Sub
 

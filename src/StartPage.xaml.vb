@@ -118,8 +118,8 @@ Public Class StartPage
     Dim ePubCategories As ArrayList
     Dim XPSCategories As ArrayList
     ''' <summary>
-    ''' Stays True until the first selection change on either ePub combo box. Until then, those
-    ''' handlers leave the panel as ListAllePub built it.
+    ''' Stays True until docLoaded has listed the library. Until then, the ePub combo box handlers
+    ''' leave the panel as ListAllePub builds it.
     ''' </summary>
     Dim isStartUpLoad As Boolean = True
     Dim dsxps As DataSet
@@ -403,6 +403,7 @@ Public Class StartPage
         ListAllePub()
         ' Builds the author list from whatever ePubCategories holds once ListAllePub returns.
         BingAll()
+        isStartUpLoad = False
 
     End Sub
 
@@ -498,9 +499,8 @@ Public Class StartPage
                     If IO.Directory.Exists(dir) Then
                         Dim sb1 As New xpsLibraryButtonUserControl1
                         sb1.SetXpsCachePath = dir
-                        ' Only xpsbuttondetails is wired here. Subject-change events are wired
-                        ' only on buttons built by CreateXPSbuttonCtrl.
                         AddHandler sb1.xpsbuttondetails, AddressOf xpsbtndetails
+                        AddHandler sb1.xpssubjectchange, AddressOf xpsbtnnewsubject
 
                         Dim p1 As Forms.FlowLayoutPanel = cachexpsfiles.Child
                         p1.Controls.Add(sb1)
@@ -556,15 +556,19 @@ Public Class StartPage
     End Sub
 
     ''' <summary>
-    ''' Handles an XPS subject change. It records the path only when no entry yet carries this
-    ''' category, but adds the category to the combo whenever it is missing.
+    ''' Handles an XPS subject change. The path's entry takes the new category (or is recorded
+    ''' when the path is new), and the category is added to the combo whenever it is missing.
     ''' </summary>
     Public Sub xpsbtnnewsubject(ByVal paths As String, ByVal newsubject As String)
         Try
-            If xpsdetailchecksubjectexist(newsubject) = False Then
-                Dim xpsitemproperties As New DivXPSItems(paths, newsubject)
+            Dim xpsitemproperties As New DivXPSItems(paths, newsubject)
+            ' Both lists are only ever added to together, so a path's index is its entry's index.
+            Dim i As Integer = xpsCategoriesArray.IndexOf(paths)
+            If i = -1 Then
                 XPSCategories.Add(xpsitemproperties)
                 xpsCategoriesArray.Add(paths)
+            Else
+                XPSCategories(i) = xpsitemproperties
             End If
             If ComboBox1xpscategory.Items.IndexOf(newsubject) = -1 Then
                 ComboBox1xpscategory.Items.Add(newsubject)
@@ -639,7 +643,8 @@ Public Class StartPage
         Dim bx As Boolean = False
         ' Substring match: an id of "Art" also matches the subject "Martial Arts".
         Dim rs = (From div As DivEpubItems In ePubCategories Where div.getdivsubject.ToString.Contains(searchcategories) Select div)
-        Dim txt1 As String = rs.FirstOrDefault.getdivsubject.ToString
+        ' With no match, FirstOrDefault gives an empty item whose subject is Nothing.
+        Dim txt1 As String = If(rs.FirstOrDefault.getdivsubject, "")
         If txt1.Trim.Length > 0 Then
             bx = True
         End If
@@ -794,8 +799,6 @@ Public Class StartPage
                         Next
                     End If
             End Select
-            ' Cleared after the first selection change whatever branch ran. Every later change
-            ' rebuilds the panel.
             isStartUpLoad = False
             ' The header here counts controls shown, not folders on disk.
             gpePubLibrary.Header = "ePub Library ( " & cachefiles.Child.Controls.Count & " ebooks )"
@@ -852,7 +855,8 @@ Public Class StartPage
     Private Sub ComboBox1Authors_SelectionChanged(ByVal sender As System.Object, ByVal e As System.Windows.Controls.SelectionChangedEventArgs) Handles ComboBox1Authors.SelectionChanged
         Try
             CategorySeletedItem = New ArrayList
-            Dim searchcategories As String = ComboBox1Categories.Items(ComboBox1Categories.SelectedIndex).ToString
+            ' No category chosen yet counts as "List All".
+            Dim searchcategories As String = If(ComboBox1Categories.SelectedItem, "List All").ToString
             Dim searchauthors As String = ComboBox1Authors.Items(ComboBox1Authors.SelectedIndex).ToString
             Dim txt1 As String
             Select Case searchauthors

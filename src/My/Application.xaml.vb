@@ -81,19 +81,18 @@ Partial Class MyApplication
         Try
 
             ' IntPtr.Size is 4 in a 32-bit process and 8 in a 64-bit one, so the executable
-            ' matching the current bitness is relaunched. Relative paths resolve against the
-            ' current working directory.
+            ' matching the current bitness is relaunched from the program's own folder.
             Select Case IntPtr.Size().ToString
                 Case 4
-                    Process.Start(".\TxtReaderXpress 32bit.exe")
+                    Process.Start(System.Windows.Forms.Application.StartupPath & "\TxtReaderXpress 32bit.exe")
                 Case 8
-                    Process.Start(".\TxtReaderXpress.exe")
+                    Process.Start(System.Windows.Forms.Application.StartupPath & "\TxtReaderXpress.exe")
             End Select
         Catch ex As Exception
             ' If the first launch throws, the 64-bit name is tried once more, and any failure
             ' there is ignored.
             Try
-                Process.Start(".\TxtReaderXpress.exe")
+                Process.Start(System.Windows.Forms.Application.StartupPath & "\TxtReaderXpress.exe")
             Catch ex1 As Exception
 
             End Try
@@ -127,9 +126,9 @@ Partial Class MyApplication
         Catch ex As Exception
         End Try
         Try
-            ' The cache folder is deleted on every start. Errors such as locked files are ignored
-            ' so startup continues.
-            Dim cc As String = ".\cache\"
+            ' The cache folder beside the program is deleted on every start. Errors such as locked
+            ' files are ignored so startup continues.
+            Dim cc As String = System.Windows.Forms.Application.StartupPath & "\cache\"
             If System.IO.Directory.Exists(cc) Then
                 System.IO.Directory.Delete(cc, True)
             End If
