@@ -132,7 +132,8 @@ Public Class docxControl1
                         Dim PictureDatas As String() = p1.ToString.Split(vbLf)
                         For j = 0 To PictureDatas.Count - 1
                             Dim PictureData As String = PictureDatas(j)
-                            If PictureData.IndexOf(tmpPTxt, 0) <> -1 Then
+                            ' Matched with its quotes, so "rId1" does not find the line of "rId10".
+                            If PictureData.IndexOf("""" & tmpPTxt & """", 0) <> -1 Then
                                 xfile = GetPictureName(PictureData)
                                 Exit For
                             End If

@@ -111,7 +111,7 @@ Partial Class MyApplication
         clientname = My.User.Name.Split("\"c)
 
         Try
-            Dim ppp As String = ".\TxtReaderXpress.pdb"
+            Dim ppp As String = System.Windows.Forms.Application.StartupPath & "\TxtReaderXpress.pdb"
             If File.Exists(ppp) Then
                 With Form1
                     .Text = .Text & "-debug-"
