@@ -164,7 +164,7 @@ Partial Public Class Form1
 
     Public Sub TranslateText2(ByVal input As String, ByVal languagePair1 As String, ByVal languagePairTarget As String)
         Try
-            Dim translateUrl As String = System.String.Format("http://translate.google.com.my/translate_t?hl=en&ie=&text={0}&sl={1}&tl={2}#", input, languagePair1, languagePairTarget)
+            Dim translateUrl As String = System.String.Format("http://translate.google.com.my/translate_t?hl=en&ie=UTF-8&text={0}&sl={1}&tl={2}#", System.Web.HttpUtility.UrlEncode(input), languagePair1, languagePairTarget)
             Dim wClient As New System.Net.WebClient()
             wClient.Encoding = System.Text.Encoding.UTF8
 
@@ -189,7 +189,7 @@ Partial Public Class Form1
     Public Sub TranslateText(ByVal input As String, ByVal languagePair1 As String, ByVal languagePairTarget As String)
 
         Try
-            Dim translateUrl As String = System.String.Format("http://translate.google.com.my/translate_t?hl=en&ie=&text={0}&sl={1}&tl={2}#", input, languagePair1, languagePairTarget)
+            Dim translateUrl As String = System.String.Format("http://translate.google.com.my/translate_t?hl=en&ie=UTF-8&text={0}&sl={1}&tl={2}#", System.Web.HttpUtility.UrlEncode(input), languagePair1, languagePairTarget)
             ' Navigate returns at once. The translation is read later in web_DocumentCompleted.
             Me.WebBrowser1.Navigate(translateUrl)
             Exit Sub
@@ -267,7 +267,7 @@ Partial Public Class Form1
     Public Sub web_DocumentCompleted(ByVal sender As Object, ByVal e As WebBrowserDocumentCompletedEventArgs) Handles WebBrowser1.DocumentCompleted
 
         Try
-            If (WebBrowser1.ReadyState = "3") And WebBrowser1.StatusText.ToLower.Trim = "done" Then
+            If (WebBrowser1.ReadyState = WebBrowserReadyState.Complete) And WebBrowser1.StatusText.ToLower.Trim = "done" Then
                 If alreadygetresult = True Then Exit Sub
                 alreadygetresult = True
                 Dim str As String = WebBrowser1.DocumentText
@@ -311,7 +311,8 @@ Partial Public Class Form1
                     Dim input As New System.Text.StringBuilder()
                     input.Append("content=")
                     input.Append("""")
-                    ToolStripTextBox1Result.Text += vbCrLf + str.Trim.Replace(input.ToString, "")
+                    str = str.Trim.Replace(input.ToString, "")
+                    ToolStripTextBox1Result.Text += vbCrLf + str
 
                     Me.ToolStripLabel7StatueText.Text = ""
                     If str.Length <= 0 Then

@@ -363,13 +363,13 @@ Partial Public Class Form1
             Dim regex As New System.Text.RegularExpressions.Regex(pattern, RegexOptions.IgnoreCase)
             Dim match As MatchCollection = regex.Matches(responseFromServer)
             For index As Integer = 0 To match.Count - 1
-                For index2 As Integer = 0 To match(index).Groups.Count - 1
-                    MsgBox(index & " " & System.Web.HttpUtility.UrlDecode(match(index).Groups(index2).ToString))
-                Next
-                If match(index).Groups(1).ToString().Replace("""", String.Empty) = "description" Then
-                    Dim desc As String = System.Web.HttpUtility.HtmlDecode(match(index).Groups(3).ToString())
-                    MsgBox(desc)
+                ' Group 1 is the hidden field's value, the translation, here without its quotes.
+                Dim desc As String = System.Web.HttpUtility.HtmlDecode(match(index).Groups(1).ToString().Replace("""", String.Empty)).Trim
+                If desc.Length > 0 Then
+                    ' The text is appended on a new line, so earlier results stay in the box.
+                    If ToolStripTextBox1Result.TextLength > 0 Then desc = vbCrLf & desc
                     ToolStripTextBox1Result.AppendText(desc)
+                    Valid = True
                 End If
             Next
             reader.Close()
@@ -661,8 +661,10 @@ Partial Public Class Form1
     End Sub
     Public Sub SpeechRecognitionDotNetStart()
         Try
-            ' A new engine is made on every call. SetInputToDefaultAudioDevice throws when no
-            ' recording device exists, and the message box reports it.
+            ' A new engine is made on every call, and the one before it stops and is let go.
+            ' SetInputToDefaultAudioDevice throws when no recording device exists, and the message
+            ' box reports it.
+            If recognizer IsNot Nothing Then recognizer.Dispose()
             recognizer = New SpeechRecognitionEngine()
             dictationGrammar = New DictationGrammar()
             recognizer.SetInputToDefaultAudioDevice()

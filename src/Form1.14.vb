@@ -55,6 +55,7 @@ Partial Public Class Form1
 
         Dim lines() As String
         Dim FileString As String = MyStreamReader.ReadToEnd
+        MyStreamReader.Close()
         ' Every space is removed, so an entry written as two words becomes one word in the
         ' grammar.
         FileString = FileString.Replace(" ", "")
@@ -197,28 +198,28 @@ Partial Public Class Form1
             Dim RTBTP1 As RichTextBox = tpRTBTP1.Controls.Item(0)
             ' A command matches only when it is the whole recognised phrase; "pc enter please" is
             ' inserted as plain text.
+            ' Each phrase is appended, so the document keeps its formatting and pictures.
             Select Case txt
                 Case "pc enter"
-                    RTBTP1.Text = RTBTP1.Text + vbNewLine
+                    RTBTP1.AppendText(vbNewLine)
                 Case "pc new-line"
-                    RTBTP1.Text = RTBTP1.Text + vbNewLine
+                    RTBTP1.AppendText(vbNewLine)
                 Case "pc space"
 
-                    RTBTP1.Text = RTBTP1.Text + " "
+                    RTBTP1.AppendText(" ")
                 Case "pc tab"
-                    RTBTP1.Text = RTBTP1.Text + vbTab
+                    RTBTP1.AppendText(vbTab)
                 Case "pc date"
                     ' The date is formatted by the current culture.
-                    RTBTP1.Text = RTBTP1.Text + DateTime.Now.ToString
+                    RTBTP1.AppendText(DateTime.Now.ToString)
                 Case Else
                     ' Ordinary text always goes at the end of the document, not at the caret,
                     ' followed by one space so that successive phrases stay apart.
-                    RTBTP1.Text = RTBTP1.Text + txt + " "
+                    RTBTP1.AppendText(txt + " ")
 
 
             End Select
-            ' The caret is moved to the end because rewriting Text does not leave it after the
-            ' inserted words.
+            ' The caret is moved to the end, after the inserted words.
             RTBTP1.SelectionStart = RTBTP1.TextLength
             RTBTP1.SelectionLength = 0
         Catch ex As Exception

@@ -380,6 +380,8 @@ Partial Public Class Form1
         ' object itself stays in the field until the next transcription replaces it.
         grammar.DictationSetState(SpeechLib.SpeechRuleState.SGDSInactive)
         grammar.DictationUnload()
+        ' The wave file is closed, so it is not held until the next run.
+        fileStream.Close()
         ToolStripLabel7StatueText.Text = "Done."
     End Sub
 

@@ -10,7 +10,7 @@ Partial Public Class Form1
             If TableLayoutPanel2.RowStyles(1).Height > 0 Then
                 TableLayoutPanel2.RowStyles(0).Height = 32
                 TableLayoutPanel2.RowStyles(1).Height = 0
-                TableLayoutPanel2.RowStyles(2).Height = Panel1Center.Height - 147
+                TableLayoutPanel2.RowStyles(2).Height = Panel1Center.Height - 64
                 TableLayoutPanel2.RowStyles(3).Height = 32
                 TableLayoutPanel2.ColumnStyles(0).Width = 100
                 TableLayoutPanel2.Dock = DockStyle.Fill
@@ -19,7 +19,7 @@ Partial Public Class Form1
             Else
                 TableLayoutPanel2.RowStyles(0).Height = 32
                 TableLayoutPanel2.RowStyles(1).Height = 80
-                TableLayoutPanel2.RowStyles(2).Height = Panel1Center.Height - 64
+                TableLayoutPanel2.RowStyles(2).Height = Panel1Center.Height - 147
                 TableLayoutPanel2.RowStyles(3).Height = 32
                 TableLayoutPanel2.ColumnStyles(0).Width = 100
                 TableLayoutPanel2.Dock = DockStyle.Fill
@@ -35,7 +35,7 @@ Partial Public Class Form1
             If TableLayoutPanel2.RowStyles(1).Height > 0 Then
                 TableLayoutPanel2.RowStyles(0).Height = 32
                 TableLayoutPanel2.RowStyles(1).Height = 0
-                TableLayoutPanel2.RowStyles(2).Height = Panel1Center.Height - 147
+                TableLayoutPanel2.RowStyles(2).Height = Panel1Center.Height - 64
                 TableLayoutPanel2.RowStyles(3).Height = 32
                 TableLayoutPanel2.ColumnStyles(0).Width = 100
                 TableLayoutPanel2.Dock = DockStyle.Fill
@@ -51,7 +51,7 @@ Partial Public Class Form1
             If TableLayoutPanel2.RowStyles(1).Height = 0 Then
                 TableLayoutPanel2.RowStyles(0).Height = 32
                 TableLayoutPanel2.RowStyles(1).Height = 80
-                TableLayoutPanel2.RowStyles(2).Height = Panel1Center.Height - 64
+                TableLayoutPanel2.RowStyles(2).Height = Panel1Center.Height - 147
                 TableLayoutPanel2.RowStyles(3).Height = 32
                 TableLayoutPanel2.ColumnStyles(0).Width = 100
                 TableLayoutPanel2.Dock = DockStyle.Fill
@@ -501,7 +501,6 @@ Partial Public Class Form1
         Dim rtb As RichTextBox
         Dim tp As TabPage = TabControl1.Controls(TabControl1.SelectedIndex)
         rtb = tp.Controls(0)
-        MasterTxt = rtb.Text
 
         ' An edit before the end of the text clears the saved text, so the added part is found by
         ' comparing characters instead.
@@ -514,9 +513,9 @@ Partial Public Class Form1
         Try
 
             If OriginalText.Trim.Length > 0 Then
-                ' Removing the previous text leaves the newly typed part. For example, "Hello"
-                ' followed by "Hello world" gives " world".
-                AddedText = TtbTxt.Replace(OriginalText, "")
+                ' Cutting off the previous text leaves the newly typed part. For example, "Hello"
+                ' followed by "Hello world" gives " world"; a deletion adds nothing.
+                If TtbTxt.StartsWith(OriginalText) Then AddedText = TtbTxt.Substring(OriginalText.Length)
             Else
                 If rtb.TextLength > 0 Then
                     Try
@@ -550,12 +549,14 @@ Partial Public Class Form1
 
         Try
             ' The current text is saved so that the next change yields only what was added after
-            ' it.
+            ' it, or, once the saved text is cleared, the first character that differs from it.
             OriginalText = TtbTxt
+            MasterTxt = TtbTxt
 
-            ' In by-letter mode this method speaks nothing.
+            ' In by-letter mode this method speaks nothing. Typed text goes to the typing voice,
+            ' not to the document reader.
             If Not ByLetterToolStripMenuItemByletter.Checked Then
-                TypeWhileSpeech(AddedText)
+                TypeWhileSpeech2(AddedText)
                 Exit Sub
             End If
 

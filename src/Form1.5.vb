@@ -246,7 +246,8 @@ Partial Public Class Form1
                     Dim firstLineBackwardPoint As Integer = 0
                     Dim secondLineBackwardPoint As Integer = 0
                     Dim firstLineFrontPoint As Integer = 0
-                    Dim secondLineFrontPoint As Integer = 0
+                    ' The paragraph runs to the end of the text unless a line break follows the caret.
+                    Dim secondLineFrontPoint As Integer = RichTextBox1.TextLength
                     Dim SecondParagraphText As String = ""
                     Dim CountBackword As Integer = 0
 
@@ -426,7 +427,7 @@ Partial Public Class Form1
                             Dim secondParagraphFirstAutoWord = SecondParagraphText.Substring(decisionsecondPargraphStartPoint, decisionsecondPargraphLength)
 
                             Dim DdecisionsecondPargraphStartFinal = backwardwordStart + decisionsecondPargraphStartPoint + 1
-                            RichTextWordsDetectAction(secondParagraphFirstAutoWord, backwardwordStart + decisionsecondPargraphStartPoint, RichTextBox1.SelectionStart - DdecisionsecondPargraphStartFinal, e)
+                            RichTextWordsDetectAction(secondParagraphFirstAutoWord, DdecisionsecondPargraphStartFinal, RichTextBox1.SelectionStart - DdecisionsecondPargraphStartFinal, e)
 
 
                         End If

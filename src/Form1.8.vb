@@ -189,7 +189,8 @@ Partial Public Class Form1
     End Function
 
     Public Sub SendKeysToWindows()
-        Dim processId As Integer
+        ' The copy keystroke goes to this program's own window, where the text is selected.
+        Dim processId As Integer = Process.GetCurrentProcess.Id
         Try
             
 
@@ -287,6 +288,8 @@ Partial Public Class Form1
 
                     End If
 
+                    ' The clipboard is emptied first, so text copied earlier is not read as the page's.
+                    My.Computer.Clipboard.Clear()
                     GetHtmlTextFromAxWebbrower(s)
 
                     ' The text arrives through the clipboard, filled by the copy command in the
@@ -527,15 +530,17 @@ Partial Public Class Form1
                     Me.ToolStripSpWhileTypeComboBox2.Enabled = True
 
                 Case OrignAce
-                    If Me.spDotNet.State = System.Speech.Synthesis.SynthesizerState.Speaking Then
+                    ' A paused synthesizer is cancelled too, so its speech neither resumes later nor
+                    ' holds back the next read.
+                    If Me.spDotNet.State <> System.Speech.Synthesis.SynthesizerState.Ready Then
                         Me.spDotNet.SpeakAsyncCancelAll()
                     End If
 
-                    If Me.spDotNet2.State = System.Speech.Synthesis.SynthesizerState.Speaking Then
+                    If Me.spDotNet2.State <> System.Speech.Synthesis.SynthesizerState.Ready Then
                         Me.spDotNet2.SpeakAsyncCancelAll()
                     End If
 
-                    If Me.spDotNet3.State = System.Speech.Synthesis.SynthesizerState.Speaking Then
+                    If Me.spDotNet3.State <> System.Speech.Synthesis.SynthesizerState.Ready Then
                         spDotNet3.SpeakAsyncCancelAll()
                     End If
             End Select

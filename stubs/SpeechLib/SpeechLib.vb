@@ -100,6 +100,9 @@ Namespace SpeechLib
         Public Sub Open(FileName As String, Optional FileMode As SpeechStreamFileMode = SpeechStreamFileMode.SSFMOpenForRead, Optional DoEvents As Boolean = False)
             Me.FileName = FileName
         End Sub
+        ''' <summary>pocketsphinx reads the file by its name, so no handle is held here.</summary>
+        Public Sub Close()
+        End Sub
     End Class
 
     Public Class SpInProcRecoContext

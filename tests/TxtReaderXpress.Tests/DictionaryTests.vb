@@ -190,6 +190,25 @@ Public Class DictionaryTests
     End Sub
 
     <Fact>
+    Public Sub TranslatePageValueIsDecodedAndAppendedOnANewLine()
+        Dim page As String = Path.GetTempFileName()
+        Try
+            WithForm1(Sub(f)
+                                        f.ToolStripTextBox1Result.Text = "house"
+                                        File.WriteAllText(page, "<html><body>" & vbLf & "<INPUT type=hidden name=gtrans value=""maison &amp; toit"">" & vbLf & "</body></html>")
+                                        ' A message box would wait for a click: closed here, so the test fails rather than waits.
+                                        Using guard As New Timer With {.Interval = 300, .Enabled = True}
+                                            AddHandler guard.Tick, Sub() Application.OpenForms.OfType(Of Form).Where(Function(m) m.Modal).ToList.ForEach(Sub(m) m.Close())
+                                            Assert.True(f.GoogleTranslateNew(New Uri(page).AbsoluteUri))
+                                        End Using
+                                        Assert.Equal(New String() {"house", "maison & toit"}, f.ToolStripTextBox1Result.Lines)
+                                    End Sub)
+        Finally
+            File.Delete(page)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub LanguageFileLinesPairNamesWithCodesAndDictionaryPairs()
         WithForm1(Sub(f)
                                     Dim from = f.ToolStripComboBox2GoogleTransFrom

@@ -135,6 +135,21 @@ Public Class RecognitionTests
     End Sub
 
     <Fact>
+    Public Sub SpokenTextKeepsTheFormattingOfTheDocument()
+        ResourceTests.WithDemo(Sub(f)
+                                    Dim rtb As RichTextBox = NewRichTextTab(f)
+                                    rtb.Text = "Bold"
+                                    rtb.SelectAll()
+                                    rtb.SelectionFont = New Font(rtb.Font, FontStyle.Bold)
+                                    f.VoiceText("hello")
+                                    f.VoiceText("pc enter")
+                                    Assert.Equal("Boldhello " & vbLf, rtb.Text.Replace(vbCr, ""))
+                                    rtb.Select(0, 4)
+                                    Assert.True(rtb.SelectionFont.Bold)
+                                End Sub)
+    End Sub
+
+    <Fact>
     Public Sub SpokenPcCommandsEditTheDocumentOnlyAsWholePhrases()
         ResourceTests.WithDemo(Sub(f)
                                     Dim rtb As RichTextBox = NewRichTextTab(f)

@@ -155,6 +155,63 @@ Public Class SpeechTests
     End Sub
 
     <Fact>
+    Public Sub TypingAndSpeakSpeaksOnlyTheAddedTextWithTheTypingVoice()
+        WithDocument("Hello", Sub(f, rtf)
+                                  f.EnableToolStripMenuItem.PerformClick()
+                                  f.RichTextChanged(rtf, EventArgs.Empty)
+                                  rtf.AppendText(" world")
+                                  rtf.Select(rtf.TextLength, 0)
+                                  f.RichTextChanged(rtf, EventArgs.Empty)
+                                  Assert.Equal(" world", f.RichTextBox1Sentence.Text)
+                                  Assert.True(Pump(Function() f.ToolStripLabel7StatueText.Text.StartsWith("world :")))
+                                  Assert.Equal(rtf.TextLength, rtf.SelectionStart)
+                                  rtf.Select(rtf.TextLength - 1, 1)
+                                  rtf.SelectedText = ""
+                                  f.RichTextChanged(rtf, EventArgs.Empty)
+                                  Assert.Equal("", f.RichTextBox1Sentence.Text)
+                              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub StopWhileAReadIsPausedEndsItSoTheNextReadSpeaks()
+        WithDocument("One two three four five six seven eight nine ten.", Sub(f, rtf)
+                                                                                 f.ToolStripButton3.PerformClick()
+                                                                                 Assert.True(Pump(Function() rtf.SelectedText = "two"))
+                                                                                 f.ToolStripButton4.PerformClick()
+                                                                                 Assert.True(Pump(Function() f.ToolStripButton19.Enabled))
+                                                                                 ' Reading the result box while paused offers Stop.
+                                                                                 f.ToolStripTextBox1Result.Text = "one two three four five six seven eight"
+                                                                                 f.ToolStripSplitButton1.PerformButtonClick()
+                                                                                 Assert.True(Pump(Function() f.ToolStripButton5.Enabled))
+                                                                                 f.ToolStripButton5.PerformClick()
+                                                                                 Assert.True(Pump(Function() f.ToolStripButton3.Enabled))
+                                                                                 rtf.Select(0, 0)
+                                                                                 f.ToolStripButton3.PerformClick()
+                                                                                 Assert.True(Pump(Function() rtf.SelectedText = "One"))
+                                                                             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ReadOnAWebTabDoesNotReadTextCopiedEarlier()
+        WithDocument("", Sub(f, rtf)
+                             f.WebPageToolStripMenuItem.PerformClick()
+                             Clipboard.SetText("copied earlier")
+                             f.ToolStripButton3.PerformClick()
+                             Assert.Equal("", f.RichTextBox1Sentence.Text)
+                         End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SendKeysToWindowsActivatesThisProgramWithoutAnError()
+        WithDocument("copy me", Sub(f, rtf)
+                                    ' Mono's SendKeys copies nothing here, so only the activation is seen.
+                                    Dim shown As Integer = Application.OpenForms.OfType(Of ErrorDialog1).Count
+                                    f.SendKeysToWindows()
+                                    Assert.Equal(shown, Application.OpenForms.OfType(Of ErrorDialog1).Count)
+                                End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ResultTextAndSelectedListWordAreRead()
         WithDocument("", Sub(f, rtf)
                              f.ToolStripTextBox1Result.Text = "good morning"

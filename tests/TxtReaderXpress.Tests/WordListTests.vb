@@ -116,6 +116,25 @@ Public Class WordListTests
     End Sub
 
     <Fact>
+    Public Sub InsertKeyCompletesTheWordBeforeTheCaretInsideAParagraph()
+        WithForm1(Sub(f)
+                      f.ComboBox1AutocompleteDictionary.SelectedItem = "English-French"
+                      ' A paragraph with a line after it, then the last line of the text.
+                      For Each text As String In {"I say hel world" & vbLf & "next", "I say hel world"}
+                          f.RichTextDocumentToolStripMenuItem1.PerformClick()
+                          Dim rtf As RichTextBox = DirectCast(f.TabControl1.SelectedTab.Controls(0), RichTextBox)
+                          rtf.Text = text
+                          rtf.Select(9, 0)
+                          GetType(Control).GetMethod("OnKeyPress", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(rtf, New Object() {New KeyPressEventArgs("l"c)})
+                          Raise(rtf, "OnKeyUp", Keys.L)
+                          Assert.Equal({"hello"}, Words(f.ListBox1Autocomplete))
+                          Raise(f, "OnKeyDown", Keys.Insert)
+                          Assert.Equal(text.Replace("hel ", "hello "), rtf.Text)
+                      Next
+                  End Sub)
+    End Sub
+
+    <Fact>
     Public Sub PopUpMatchesWordStartsInTheTypedCaseUnlessShowAll()
         WithForm1(Sub(f)
                       f.ComboBox1AutocompleteDictionary.SelectedItem = "English-French"
