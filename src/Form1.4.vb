@@ -472,6 +472,9 @@ Partial Public Class Form1
             If Not ToolStrip1.Enabled Then
                 Exit Sub
             End If
+            ' A read left paused, its buttons since reset by another voice, is dropped, so the new
+            ' text is not queued behind it.
+            If spDotNet.State = SynthesizerState.Paused Then spDotNet.SpeakAsyncCancelAll()
             spDotNet.SelectVoice(spDotNetTTs(ToolStripSpWhileTypeComboBox2.SelectedIndex).ToString)
             spDotNet.Volume = vol
             spDotNet.Rate = CInt(speedToolStripLabel9.Text)

@@ -192,6 +192,23 @@ Public Class SpeechTests
     End Sub
 
     <Fact>
+    Public Sub ReadAfterAPausedReadThatAnotherVoiceEndedSpeaksAgain()
+        WithDocument("One two three four five six seven eight nine ten.", Sub(f, rtf)
+                                                                                 f.ToolStripButton3.PerformClick()
+                                                                                 Assert.True(Pump(Function() rtf.SelectedText = "two"))
+                                                                                 f.ToolStripButton4.PerformClick()
+                                                                                 Assert.True(Pump(Function() f.ToolStripButton19.Enabled))
+                                                                                 ' The result voice speaks and, done, offers Read again.
+                                                                                 f.ToolStripTextBox1Result.Text = "apple"
+                                                                                 f.ToolStripSplitButton1.PerformButtonClick()
+                                                                                 Assert.True(Pump(Function() f.ToolStripButton3.Enabled))
+                                                                                 rtf.Select(0, 0)
+                                                                                 f.ToolStripButton3.PerformClick()
+                                                                                 Assert.True(Pump(Function() rtf.SelectedText = "One"))
+                                                                             End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ReadOnAWebTabDoesNotReadTextCopiedEarlier()
         WithDocument("", Sub(f, rtf)
                              f.WebPageToolStripMenuItem.PerformClick()
