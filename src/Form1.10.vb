@@ -111,7 +111,8 @@ Partial Public Class Form1
                         If Idx < 0 Then Idx = rtb.Find(findtext, 0, RichTextBoxFinds.WholeWord)
                         ' Mono's Find does not select the match, so it is selected here.
                         If Idx >= 0 Then rtb.Select(Idx, findtext.Length)
-                        findnexttext = Idx + findtext.Length
+                        ' With no match anywhere, the next search starts again from the top.
+                        findnexttext = If(Idx >= 0, Idx + findtext.Length, 0)
                         rtb.Focus()
                     End If
             End Select
@@ -260,10 +261,12 @@ Partial Public Class Form1
 
 #Region " Print Document "
     ''' <summary>
-    ''' There is no Tag check and no Catch. With no tab open, or a first child that isn't a
-    ''' RichTextBox, the exception reaches the calling click handler.
+    ''' Runs at the start of every print job, so each job, the preview window's own Print button
+    ''' among them, prints the whole text. There is no Tag check and no Catch. With no tab open,
+    ''' or a first child that isn't a RichTextBox, the exception reaches the calling click
+    ''' handler, which then prints nothing.
     ''' </summary>
-    Private Sub ReadFile()
+    Private Sub ReadFile() Handles PrintDocument1.BeginPrint
         Dim tp As TabPage
         tp = TabControl1.Controls.Item(TabControl1.SelectedIndex)
         Dim rtb As RichTextBox
@@ -289,24 +292,29 @@ Partial Public Class Form1
     End Sub
 
     Private Sub printDocument1_EndPrint(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.EndPrint
-        ' Clearing here means every print or preview must call ReadFile first, as both menu
-        ' handlers do.
+        ' Clearing here is safe: ReadFile fills the text again when the next job begins.
         stringToPrint = ""
     End Sub
 
     Private Sub PrintFormToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintFormToolStripMenuItem.Click
-        ReadFile()
-        ' This prints straight to the default settings without showing PrintDialog1.
-        PrintDocument1.Print()
+        Try
+            ReadFile()
+            ' This prints straight to the default settings without showing PrintDialog1.
+            PrintDocument1.Print()
+        Catch ex As Exception
+        End Try
     End Sub
 
     Private Sub PrintPreviewToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintPreviewToolStripMenuItem.Click
-        ReadFile()
-        ' Mono's preview leaves its own print controller on the document, so the printer's one is
-        ' put back for the next print.
-        Dim printer As System.Drawing.Printing.PrintController = PrintDocument1.PrintController
-        PrintPreviewDialog1.ShowDialog()
-        PrintDocument1.PrintController = printer
+        Try
+            ReadFile()
+            ' Mono's preview leaves its own print controller on the document, so the printer's one
+            ' is put back for the next print.
+            Dim printer As System.Drawing.Printing.PrintController = PrintDocument1.PrintController
+            PrintPreviewDialog1.ShowDialog()
+            PrintDocument1.PrintController = printer
+        Catch ex As Exception
+        End Try
     End Sub
 
     Private Sub PrintToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintToolStripMenuItem.Click

@@ -205,7 +205,8 @@ Partial Public Class Form1
          Next
 
          ' The folder is keyed only by the base file name, so "a\notes.rtf" and "b\notes.txt"
-         ' share one bookmark folder and overwrite each other's position.
+         ' share one bookmark folder and overwrite each other's position; resume takes it only
+         ' for the file it names.
          Dim dir As String = (Application.StartupPath) & "\rtfbookmark\" & filename
          If Not Directory.Exists(dir) Then
             Directory.CreateDirectory(dir)
@@ -224,6 +225,7 @@ Partial Public Class Form1
          BookmarkCreate()
 
       Catch ex As Exception
+         ShowMessage(ex.Message, "Bookmark")
       End Try
    End Sub
 
@@ -258,8 +260,10 @@ Partial Public Class Form1
          ' throws, and the empty handler ends the resume with no message.
          Dim reader As New System.IO.StreamReader(dir)
          Dim selectionID As Integer = 0
+         Dim markedfile As String = ""
          Do While reader.Peek >= 0
             Dim line = reader.ReadLine()
+            If line.StartsWith("file=") Then markedfile = line.Substring(5)
 
             ' If several "bookmarkid=" lines exist, the last one wins. A non-numeric value makes
             ' CInt throw, which is also swallowed.
@@ -268,6 +272,9 @@ Partial Public Class Form1
             End If
          Loop
          reader.Close()
+         ' A document of the same name in another folder shares the bookmark file; its
+         ' position is not taken.
+         If Not String.Equals(markedfile, fullpath, StringComparison.OrdinalIgnoreCase) Then Return
 
          rictexbox.SelectionStart = selectionID
          ' Highlights five characters from the saved position so the reader can find the spot.

@@ -24,7 +24,7 @@ Partial Public Class Form1
 
             ' Each tab page holds an ElementHost as its first control, and that host's child is
             ' the WpfUserControl. A tab of another kind fails these casts, and the Catch ends the
-            ' action silently.
+            ' action with its message.
             Dim tabp As TabPage = TabControl1.Controls(TabControl1.SelectedIndex)
             Dim eh As Integration.ElementHost = tabp.Controls(0)
             Dim treemain As WpfUserControl = eh.Child
@@ -44,6 +44,7 @@ Partial Public Class Form1
 
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Export xps page to image file")
         End Try
     End Sub
     Private Sub ExportAllPageToFolderToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportAllPageToFolderToolStripMenuItem.Click
@@ -76,6 +77,9 @@ Partial Public Class Form1
                 MsgBox("Total Page : " & totalpagecount & vbNewLine & "Output : " & folder, MsgBoxStyle.Information, "Successful export all xps page to image file")
             End If
         Catch ex As Exception
+            ' A page that can't be written, such as in a folder denied or full, stops the export.
+            ToolStripLabel7StatueText.Text = "Failed." ' update label
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Export all xps page to image file")
         End Try
     End Sub
     Private Sub ExportXPSPageToSingleXPSDocumentToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportXPSPageToSingleXPSDocumentToolStripMenuItem.Click
@@ -97,6 +101,7 @@ Partial Public Class Form1
 
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Export xps page to xps file")
         End Try
     End Sub
     Private Sub ExportAllXPSPageToFolderToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportAllXPSPageToFolderToolStripMenuItem.Click
@@ -124,6 +129,8 @@ Partial Public Class Form1
                 MsgBox("Total Page : " & totalpagecount & vbNewLine & "Output : " & folder, MsgBoxStyle.Information, "Successful export all xps page to xps file")
             End If
         Catch ex As Exception
+            ToolStripLabel7StatueText.Text = "Failed." ' update label
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Export all xps page to xps file")
         End Try
     End Sub
     Private Sub MergeAllXPSDocumentFromFolderToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MergeAllXPSDocumentFromFolderToolStripMenuItem.Click
@@ -159,6 +166,8 @@ Partial Public Class Form1
 
             End If
         Catch ex As Exception
+            ToolStripLabel7StatueText.Text = "Failed." ' update label
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Merge All XPS Document")
         End Try
     End Sub
     Private Sub SaveCurrentXPSDocumentToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveCurrentXPSDocumentToolStripMenuItem.Click
@@ -183,6 +192,7 @@ Partial Public Class Form1
 
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Save xps document")
         End Try
     End Sub
 #End Region

@@ -118,9 +118,9 @@ Partial Public Class Form1
     Function GetComputerName() As String
         Dim computer As String = ""
         Try
-            Dim arr() As String
-            arr = My.User.Name.Trim().Split(New Char() {"\"c})
-            computer = arr(0).Trim().ToString()
+            ' The name is the computer's own: the user name starts with the domain for a domain
+            ' account.
+            computer = My.Computer.Name
         Catch ex As Exception
 
         End Try

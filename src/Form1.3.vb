@@ -505,9 +505,9 @@ Partial Public Class Form1
         ' string contains url to your rss feed.
 
         Dim request As System.Net.WebRequest = System.Net.WebRequest.Create("http://www.vendor.example/pad/TxtReaderXpresss_pad_file.xml")
-        'The WebProxy class contains propeties to control how requests
-        'are routed through proxy servers.
-        Dim proxy As New System.Net.WebProxy("http://www.vendor.example/pad/TxtReaderXpresss_pad_file.xml", True)
+        'The request goes through the system's proxy settings, as the licence
+        'requests do.
+        Dim proxy As System.Net.IWebProxy = System.Net.WebRequest.GetSystemWebProxy()
 
         request.Proxy = proxy
         ' The request gives up after 2000 ms. Any failure, including the timeout, makes this
@@ -520,6 +520,8 @@ Partial Public Class Form1
             reader = New System.Xml.XmlTextReader(response.GetResponseStream())
             Dim rssDataSet As System.Data.DataSet = New System.Data.DataSet()
             rssDataSet.ReadXml(reader)
+            reader.Close()
+            response.Close()
             ' Returns Nothing if the file has no Program_Info element.
             Return rssDataSet.Tables("Program_Info")
         Catch expa As Exception

@@ -210,17 +210,17 @@ Partial Public Class Form1
     Public ReadOnly Property arrayTabPageIndexfree() As Integer
         Get
             Dim tp As Integer
-            ' The loop returns on its first pass: 0 when arrayTabpage(0) is filled or empty, and
-            ' also 0 when the list is empty.
+            ' The first empty slot is returned. With every slot filled, or an empty list, the
+            ' slot past the end is returned, so a caller never reuses a filled one.
             For k As Integer = 0 To arrayTabpage.Count - 1 Step 1
                 Dim oby As Object = arrayTabpage(k)
                 If oby Is Nothing Then
                     tp = k
                     Return tp
                 End If
-                tp = 0
-                Return tp
             Next
+            tp = arrayTabpage.Count
+            Return tp
 
         End Get
 

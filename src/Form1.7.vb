@@ -189,10 +189,10 @@ Partial Public Class Form1
         Try
             With ToolStripProgressBar1
                 .Visible = True
-                .Value = e.CurrentProgress
-                ' Value is assigned before Maximum. ProgressBar rejects a Value above the current
-                ' Maximum, and the resulting exception is swallowed, leaving the bar as it was.
+                ' Maximum is set before Value, and Value is kept within 0 and Maximum, because
+                ' ProgressBar rejects a value outside them; loading ends with a progress of -1.
                 .Maximum = e.MaximumProgress
+                .Value = Math.Max(0, Math.Min(e.CurrentProgress, e.MaximumProgress))
             End With
             ' The bar hides only when progress reaches its maximum. Navigated also hides it.
             If e.CurrentProgress = e.MaximumProgress Then
@@ -347,9 +347,11 @@ Partial Public Class Form1
             doc = Nothing
 
         Catch ex As Exception
-            ' Any failure in this handler replaces spDotNet with a new synthesizer. Voice, volume
-            ' and rate are set again on every call, so nothing else needs to be restored.
+            ' Any failure in this handler replaces spDotNet with a new synthesizer, after the old
+            ' one is disposed. Voice, volume and rate are set again on every call, so nothing else
+            ' needs to be restored.
             Try
+                If spDotNet IsNot Nothing Then spDotNet.Dispose()
                 spDotNet = New System.Speech.Synthesis.SpeechSynthesizer
             Catch ex10 As Exception
             End Try

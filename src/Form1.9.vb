@@ -210,7 +210,7 @@ Partial Public Class Form1
 
     Sub openDocxToWps(ByVal spath As String, Optional ByVal exts As String = ".xps")
         Try
-            ' The extension is lowercased here, unlike in OpenTheFileToTabPage.
+            ' The extension is lowercased here, as in OpenTheFileToTabPage.
             Dim sExtnt As String = Path.GetExtension(spath).ToLower
             If sExtnt = ".docxx" Then
                 createTabpage(TabPageCtrlRichWebPaf.wpfflowdocxpage, spath, False)
@@ -298,9 +298,8 @@ Partial Public Class Form1
 
         End Try
         Try
-            ' The extension comparisons below are case-sensitive, so "A.PDF" gives ".PDF", which
-            ' matches no branch and opens nothing.
-            Dim sExtnt As String = Path.GetExtension(s)
+            ' The extension is compared in lower case, so "A.PDF" opens as ".pdf".
+            Dim sExtnt As String = Path.GetExtension(s).ToLower
 
             If sExtnt = ".epub" Then
                 createTabpage(TabPageCtrlRichWebPaf.epubpage, s, epubcache)
@@ -359,8 +358,8 @@ Partial Public Class Form1
                 End If
             End If
             ' This is checked separately from the extension chain, so any address starting with
-            ' "http" opens in a web tab.
-            If s.ToLower.StartsWith("http") Then
+            ' "http" opens in a web tab, unless the .htm or .html branch has opened it already.
+            If s.ToLower.StartsWith("http") AndAlso sExtnt <> ".htm" AndAlso sExtnt <> ".html" Then
                 createTabpage(TabPageCtrlRichWebPaf.webpage, s, False)
             End If
 
@@ -457,20 +456,20 @@ Partial Public Class Form1
             Dim spath As String = Me.TextBox1sPath.Text
             If spath.Length > 0 Then
                 ' This assumes TabControl1.Controls is in tab order. With no tab selected,
-                ' SelectedIndex is -1, the lookup throws, and the catch ignores the click.
+                ' SelectedIndex is -1, the lookup throws, and the catch shows its message.
                 Dim tprich As TabPage = Me.TabControl1.Controls(Me.TabControl1.SelectedIndex)
                 Select Case tprich.Tag
                     Case "rtf"
                         ' The rich text box is expected to be the first child of an "rtf" tab.
                         Dim rtf1 As RichTextBox = tprich.Controls(0)
-                        ' The format follows the path's ending, matched case-sensitively. A path
-                        ' ending in anything but .txt or .rtf is not written.
-                        If spath.EndsWith(".txt") Then
+                        ' The format follows the path's ending in any case. A path ending in
+                        ' anything but .txt or .rtf is not written.
+                        If spath.ToLower.EndsWith(".txt") Then
                             ' Plain text is written in the system encoding as the box holds it
                             ' (Mono's PlainText save writes ASCII and breaks lines where they wrap).
                             File.WriteAllText(spath, rtf1.Text, System.Text.Encoding.Default)
                         End If
-                        If spath.EndsWith(".rtf") Then
+                        If spath.ToLower.EndsWith(".rtf") Then
                             rtf1.SaveFile(spath, RichTextBoxStreamType.RichText)
                         End If
 
@@ -481,7 +480,8 @@ Partial Public Class Form1
             End If
 
         Catch ex As Exception
-
+            ' A file that can't be written, such as a read-only or locked one, is reported.
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Save")
         End Try
     End Sub
 
@@ -497,14 +497,14 @@ Partial Public Class Form1
                 Select Case tprich.Tag
                     Case "rtf"
                         Dim rtf1 As RichTextBox = tprich.Controls(0)
-                        ' The suffix is tested without the dot. The dialog filter normally
-                        ' supplies .rtf or .txt.
-                        If sfile.FileName.EndsWith("txt") Then
+                        ' The suffix is tested without the dot and in any case. The dialog filter
+                        ' normally supplies .rtf or .txt.
+                        If sfile.FileName.ToLower.EndsWith("txt") Then
 
                             File.WriteAllText(sfile.FileName, rtf1.Text, System.Text.Encoding.Default)
                         End If
 
-                        If sfile.FileName.EndsWith("rtf") Then
+                        If sfile.FileName.ToLower.EndsWith("rtf") Then
 
                             rtf1.SaveFile(sfile.FileName, RichTextBoxStreamType.RichText)
                         End If
@@ -518,6 +518,7 @@ Partial Public Class Form1
                 addintoRecentList(sfile.FileName)
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Save")
         End Try
     End Sub
 

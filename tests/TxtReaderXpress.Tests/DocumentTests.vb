@@ -242,6 +242,79 @@ Public Class DocumentTests
     End Sub
 
     <Fact>
+    Public Sub PrintAndPreviewOnATabWithoutRichTextPrintNothing()
+        WithForm1(Sub(f)
+                      Dim pages As Integer = 0
+                      AddHandler f.PrintDocument1.PrintPage, Sub() pages += 1
+                      ' The start page holds no rich text box.
+                      f.TabControl1.SelectedIndex = 0
+                      f.PrintFormToolStripMenuItem.PerformClick()
+                      f.PrintPreviewToolStripMenuItem.PerformClick()
+                      Assert.Equal(0, pages)
+                  End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PrintAfterThePreviewPrintsTheText()
+        WithForm1(Sub(f)
+                      f.RichTextDocumentToolStripMenuItem1.PerformClick()
+                      Doc(f).Text = "Printed from the preview"
+                      ResourceTests.Answer(Sub(d) d.Close())
+                      f.PrintPreviewToolStripMenuItem.PerformClick()
+                      ' The preview window's Print button prints the document again (Mono's button
+                      ' does nothing, so the print is started here); its page is kept as a picture.
+                      Dim printed As New Drawing.Printing.PreviewPrintController
+                      f.PrintDocument1.PrintController = printed
+                      f.PrintDocument1.Print()
+                      Dim page As New Bitmap(printed.GetPreviewPageInfo()(0).Image)
+                      Dim inked As Boolean = False
+                      For x As Integer = 100 To 400
+                          For y As Integer = 100 To 130
+                              Dim c As Color = page.GetPixel(x, y)
+                              If c.A > 0 AndAlso c.R < 128 Then inked = True
+                          Next
+                      Next
+                      Assert.True(inked)
+                  End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub UpperCaseExtensionsOpenAndSave()
+        Dim txt As String = NewFile("UPPER.TXT", Encoding.Default.GetBytes("loud words"))
+        WithForm1(Sub(f)
+                      f.OpenTheFileToTabPage(txt)
+                      Assert.Equal(txt, f.TabControl1.SelectedTab.ToolTipText)
+                      Assert.Equal("loud words", Doc(f).Text)
+                      Doc(f).AppendText(" saved")
+                      f.ToolStripButton2RtfSave.PerformClick()
+                  End Sub)
+        Assert.Equal("loud words saved", File.ReadAllText(txt))
+    End Sub
+
+    <Fact>
+    Public Sub SaveToALockedFileSaysSo()
+        Dim txt As String = NewFile("locked.txt", Encoding.Default.GetBytes("kept"))
+        WithForm1(Sub(f)
+                      f.OpenTheFileToTabPage(txt)
+                      Doc(f).AppendText(" edited")
+                      Using lock As New FileStream(txt, FileMode.Open, FileAccess.Read, FileShare.None)
+                          Assert.Contains("locked.txt", MessageOf(f.ToolStripButton2RtfSave))
+                      End Using
+                  End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FreeTabSlotIsTheFirstEmptyOne()
+        WithForm1(Sub(f)
+                      Dim slots As New ArrayList From {New TabPage, Nothing, New TabPage}
+                      GetType(Form1).GetField("arrayTabpage", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, slots)
+                      Assert.Equal(1, f.arrayTabPageIndexfree)
+                      slots(1) = New TabPage
+                      Assert.Equal(3, f.arrayTabPageIndexfree)
+                  End Sub)
+    End Sub
+
+    <Fact>
     Public Sub BookmarkResumesAndOpensFromTheFolderManager()
         Dim rtf As String = NewFile("bookmarked.rtf", Encoding.ASCII.GetBytes("{\rtf1\ansi Chapter one. The place to come back to.\par}"))
         Dim marks As String = Path.Combine(Application.StartupPath, "bookmark")
