@@ -45,7 +45,7 @@ Public Class ChangeXPSpaperSizeDialog1
 
     ''' <summary>
     ''' The box text is converted to Integer on read, so the caller should read this only after OK,
-    ''' when the box holds a number.
+    ''' which is taken only when both boxes hold numbers.
     ''' </summary>
     ReadOnly Property Getwidth() As Integer
         Get
@@ -67,6 +67,11 @@ Public Class ChangeXPSpaperSizeDialog1
 
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
+        ' Getwidth and Getheight convert the box text to Integer, so OK is taken only with numbers.
+        If Not IsNumeric(Me.TextBox1width.Text) OrElse Not IsNumeric(Me.TextBox1height.Text) Then
+            MsgBox("The width and height must be numbers.", MsgBoxStyle.Exclamation, Me.Text)
+            Exit Sub
+        End If
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Close()
 

@@ -38,12 +38,17 @@ Public Class RegeditClass1
             Else
                 key = RegistryKey.OpenBaseKey(Microsoft.Win32.RegistryHive.LocalMachine, RegistryView.Registry32)
             End If
-            key = key.OpenSubKey("SOFTWARE", True)
-            If (Not key.GetSubKeyNames.Contains("TxtReaderXpress")) Then
-                key.CreateSubKey("TxtReaderXpress")
-            End If
-            ' The key from CreateSubKey is not kept, so it is opened again here for write access.
-            key = key.OpenSubKey("TxtReaderXpress", True)
+            ' Each key is closed once the next one down has been opened from it.
+            Using basekey As RegistryKey = key
+                key = basekey.OpenSubKey("SOFTWARE", True)
+            End Using
+            Using software As RegistryKey = key
+                If (Not software.GetSubKeyNames.Contains("TxtReaderXpress")) Then
+                    software.CreateSubKey("TxtReaderXpress").Close()
+                End If
+                ' The key from CreateSubKey is not kept, so it is opened again here for write access.
+                key = software.OpenSubKey("TxtReaderXpress", True)
+            End Using
 
             ' Ticks count 100-nanosecond steps from 0001-01-01, so one day adds 864000000000.
             Dim login_date As DateTime = Date.Now
@@ -59,6 +64,7 @@ Public Class RegeditClass1
 
                 End If
             End If
+            key.Close()
 
         Catch ex As Exception
             ' A missing SOFTWARE key, missing rights or a null key all end here, so callers must

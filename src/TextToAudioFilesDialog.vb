@@ -2,10 +2,17 @@ Imports System.Speech
 Imports System.Speech.Synthesis
 Public Class TextToAudioFilesDialog
     ''' <summary>
-    ''' mp3 and aac output first renders to this single wave file, then an encoder reads it. Every
-    ''' run overwrites it, whatever name the user chose.
+    ''' mp3 and aac output first renders to this wave file, then an encoder reads it. Each run sets
+    ''' a new file in the temp folder, so an encoder still reading the last one is not disturbed;
+    ''' the file is removed when its encoder exits.
     ''' </summary>
     Private tmpPath As String = Environment.GetFolderPath(Environment.SpecialFolder.MyMusic) & "\audiobook.wav"
+
+    ''' <summary>
+    ''' True from the start of an mp3 or aac run until its wave file is handed to the encoder, so
+    ''' the end of a preview (ButtonSpeak) encodes nothing.
+    ''' </summary>
+    Private encodePending As Boolean = False
 
     ''' <summary>
     ''' WithEvents is what attaches the StateChanged, SpeakCompleted and SpeakProgress handlers
@@ -210,7 +217,9 @@ Public Class TextToAudioFilesDialog
 
             If RadioButton1mp3.Checked Then
 
+                tmpPath = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName() & ".wav")
                 sPath = tmpPath
+                encodePending = True
                 spDotNet.SetOutputToWaveFile(sPath)
 
                 If CheckBox1.Checked = True Then
@@ -223,7 +232,9 @@ Public Class TextToAudioFilesDialog
 
             If RadioButton1mp4.Checked Then
 
+                tmpPath = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName() & ".wav")
                 sPath = tmpPath
+                encodePending = True
                 spDotNet.SetOutputToWaveFile(sPath)
 
                 If CheckBox1.Checked = True Then
@@ -243,6 +254,7 @@ Public Class TextToAudioFilesDialog
             Button2.Enabled = True
             TextBox1.Enabled = True
             ProgressBar1.Visible = False
+            encodePending = False
 
             MsgBox(ex.Message)
 
@@ -265,8 +277,8 @@ Public Class TextToAudioFilesDialog
 
                     Case SynthesizerState.Ready
                         ' Output must be switched away from the wave file before the encoder opens
-                        ' it.
-                        spDotNet.SetOutputToNull()
+                        ' it; it goes back to the speakers for the next preview.
+                        spDotNet.SetOutputToDefaultAudioDevice()
                         Label1.Text = "completed.. ready for next task"
                         Button1.Enabled = True
                         Button2.Enabled = True
@@ -274,17 +286,18 @@ Public Class TextToAudioFilesDialog
                         ProgressBar1.Visible = False
 
 
-                        If RadioButton1mp3.Checked Then
+                        If RadioButton1mp3.Checked And encodePending Then
                             Dim mp3Out As String = Label2path.Text + TextBox1.Text + ".mp3"
                             ' waitFlag False starts the encoder and returns without waiting for it
                             ' to exit.
                             ConvertWavMP3(tmpPath, mp3Out, False, "lame.exe")
                         End If
 
-                        If RadioButton1mp4.Checked Then
+                        If RadioButton1mp4.Checked And encodePending Then
                             Dim mp4Out As String = Label2path.Text + TextBox1.Text + ".aac"
                             ConvertWavMP3(tmpPath, mp4Out, False, "faac.exe")
                         End If
+                        encodePending = False
 
                     Case SynthesizerState.Speaking
                         Label1.Text = "please wait.. Compatibility mode is have to wait TTS Engine completed reading"
@@ -303,22 +316,23 @@ Public Class TextToAudioFilesDialog
 
         Try
 
-            spDotNet.SetOutputToNull()
+            spDotNet.SetOutputToDefaultAudioDevice()
             Label1.Text = "completed.. ready for next task"
 
             If RadioButton1Wave.Checked Then
 
             End If
 
-            If RadioButton1mp3.Checked Then
+            If RadioButton1mp3.Checked And encodePending Then
                 Dim mp3Out As String = Label2path.Text + TextBox1.Text + ".mp3"
                 ConvertWavMP3(tmpPath, mp3Out, False, "lame.exe")
             End If
 
-            If RadioButton1mp4.Checked Then
+            If RadioButton1mp4.Checked And encodePending Then
                 Dim mp4Out As String = Label2path.Text + TextBox1.Text + ".aac"
                 ConvertWavMP3(tmpPath, mp4Out, False, "faac.exe")
             End If
+            encodePending = False
 
 
             Button1.Enabled = True
@@ -419,6 +433,14 @@ Public Class TextToAudioFilesDialog
             End If
 
             mp3Process = Process.Start(mp3encoder)
+            ' The run's wave file is removed once the encoder has read it and exited.
+            mp3Process.EnableRaisingEvents = True
+            AddHandler mp3Process.Exited, Sub()
+                                              Try
+                                                  IO.File.Delete(input)
+                                              Catch ex As Exception
+                                              End Try
+                                          End Sub
             If waitFlag Then
                 mp3Process.WaitForExit()
             End If

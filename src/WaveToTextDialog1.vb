@@ -93,8 +93,8 @@ Public Class WaveToTextDialog1
     Dim htmlTxt As String = ""
     Sub LoadTheDictionaries()
         Try
-            ' As a background thread it will not keep the process alive. EnglishDic is filled on
-            ' this thread, so it must finish before Button3 binds it.
+            ' As a background thread it will not keep the process alive. EnglishDic gets the whole
+            ' sorted list in one step at the end, so Button3 never binds a list still being filled.
             Dim th As New Threading.Thread(AddressOf LoadTheDicData)
             th.IsBackground = True
             th.Priority = Threading.ThreadPriority.Normal
@@ -110,17 +110,19 @@ Public Class WaveToTextDialog1
             ' With no word list, EnglishDic stays empty and Button3 shows its "loading" message.
             If isText = False Then Exit Sub
             Dim myDic As New StreamReader(isPath, System.Text.Encoding.Default)
+            Dim words As New ArrayList
             Do While myDic.Peek >= 0
                 Dim readText As String = ""
                 readText = myDic.ReadLine.Trim
                 If readText.Length > 0 Then
-                    EnglishDic.Add(readText)
+                    words.Add(readText)
                 End If
             Loop
             myDic.Close()
-            ' FindString returns the first match, so sorting makes that the alphabetically first
-            ' entry.
-            EnglishDic.Sort()
+            ' FindStringExact returns the first match, so sorting makes that the alphabetically
+            ' first entry.
+            words.Sort()
+            EnglishDic.AddRange(words)
         Catch ex As Exception
 
         End Try
@@ -132,9 +134,9 @@ Public Class WaveToTextDialog1
         Try
             If ListBox1EnglishWord.Items.Count > 0 Then
                 If txt <> String.Empty Then
-                    ' FindString is a case-insensitive prefix match. For example, "hel" finds
-                    ' "hello", which then replaces the typed word.
-                    Dim id As Integer = ListBox1EnglishWord.FindString(txt)
+                    ' FindStringExact is a case-insensitive whole-word match, so "hel" is not taken
+                    ' for "hello" and is marked as misspelled.
+                    Dim id As Integer = ListBox1EnglishWord.FindStringExact(txt)
                     If id <> -1 Then
                         ListBox1EnglishWord.SelectedIndex = id
                         thetext = ListBox1EnglishWord.Items.Item( _
@@ -163,9 +165,9 @@ Public Class WaveToTextDialog1
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Try
-            If ListBox1EnglishWord.Items.Count <= 0 Then
-                ' This binds only once. ArrayList raises no change events, so later additions are
-                ' not shown.
+            If ListBox1EnglishWord.Items.Count <= 0 And EnglishDic.Count > 0 Then
+                ' This binds only once, when the loader has filled the list. ArrayList raises no
+                ' change events, so later additions are not shown.
                 ListBox1EnglishWord.DataSource = EnglishDic
             End If
         Catch ex As Exception

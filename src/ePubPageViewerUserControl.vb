@@ -268,7 +268,7 @@ Public Class ePubPageViewerUserControl
                 allImages.AttachEventHandler("onclick", AddressOf Me.LinkClicked)
             Next allImages_Loopvariable
 
-            allImages.AttachEventHandler("onscroll", AddressOf Me.IE_Bodyscroll)
+            WebBrowser1.Document.Body.AttachEventHandler("onscroll", AddressOf Me.IE_Bodyscroll)
 
         Catch ex As Exception
 
@@ -863,8 +863,8 @@ Public Class ePubPageViewerUserControl
     End Function
     ''' <summary>
     ''' Each tick moves the page down by scrollscalespeed pixels. If ScrollTop has not changed since
-    ''' the last tick, the page is taken to be stalled at its end. After 2 stalled ticks the next
-    ''' page opens. A page shorter than the view cannot scroll at all, so it waits for 20 stalled
+    ''' the last tick, the page is taken to be stalled at its end. After 2 stalled ticks in a row the
+    ''' next page opens. A page shorter than the view cannot scroll at all, so it waits for 20 stalled
     ''' ticks instead. Example: at 1000 ms per tick, a long page turns about 2 s after reaching its
     ''' end and a short page after about 20 s.
     ''' </summary>
@@ -889,6 +889,7 @@ Public Class ePubPageViewerUserControl
                 End If
             Else
                 lastposition = nowpos
+                counttonextpage = 0
             End If
             ' Worked rate: scrollscalespeed 3 at an interval of 2000 ms moves 3 px every 2 s,
             ' which is 90 px a minute.
@@ -1142,8 +1143,9 @@ Public Class ePubPageViewerUserControl
 
             Dim bookmarkfilename As String = deletepathifany & "\bookmark.txt"
 
-            Dim file As New System.IO.StreamWriter(bookmarkfilename, False)
+            ' The offset is read first, so with no page loaded the throw leaves no file open.
             Dim location As Integer = WebBrowser1.Document.Body.ScrollTop
+            Dim file As New System.IO.StreamWriter(bookmarkfilename, False)
             file.WriteLine("file=" & currentpath)
             file.WriteLine("location=" & CStr(location))
             file.WriteLine("pageid=" & ToolStripTextBox1Goto.Text)
@@ -1163,22 +1165,22 @@ Public Class ePubPageViewerUserControl
         Try
 
             Dim bookmarkfilename As String = deletepathifany & "\bookmark.txt"
-            Dim file As New System.IO.StreamReader(bookmarkfilename)
-            While file.Peek >= 0
-                Dim line As String = file.ReadLine
-                If line.StartsWith("file=") Then
-                    resumefile = line.Replace("file=", "").Trim()
-                End If
-                If line.StartsWith("location=") Then
-                    resumelocation = CInt(line.Replace("location=", "").Trim())
-                End If
+            Using file As New System.IO.StreamReader(bookmarkfilename)
+                While file.Peek >= 0
+                    Dim line As String = file.ReadLine
+                    If line.StartsWith("file=") Then
+                        resumefile = line.Replace("file=", "").Trim()
+                    End If
+                    If line.StartsWith("location=") Then
+                        resumelocation = CInt(line.Replace("location=", "").Trim())
+                    End If
 
-                If line.StartsWith("pageid=") Then
-                    resumepageid = CInt(line.Replace("pageid=", "").Trim())
-                End If
+                    If line.StartsWith("pageid=") Then
+                        resumepageid = CInt(line.Replace("pageid=", "").Trim())
+                    End If
 
-            End While
-            file.Close()
+                End While
+            End Using
 
 
             ' The scroll offset and page number are applied in DocumentCompleted once the page has

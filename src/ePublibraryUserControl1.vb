@@ -89,9 +89,12 @@ Public Class ePubLibraryUserControl1
                 ' The Bitmap is built from a temp copy so the image file inside the book folder is
                 ' not held open and the folder can still be deleted. GetTempFileName creates
                 ' "tmpXXXX.tmp", and the appended extension gives a new name such as
-                ' "tmpXXXX.tmp.jpg", so Copy does not collide with it.
-                screenshottmp = Path.GetTempFileName() & System.IO.Path.GetExtension(imagepath)
+                ' "tmpXXXX.tmp.jpg", so Copy does not collide with it. The empty "tmpXXXX.tmp" is
+                ' removed at once, and the copy when the tile is disposed.
+                Dim tmpfile As String = Path.GetTempFileName()
+                screenshottmp = tmpfile & System.IO.Path.GetExtension(imagepath)
                 System.IO.File.Copy(imagepath, screenshottmp)
+                File.Delete(tmpfile)
 
                 SplitContainer2.Panel1.BackgroundImage = New Bitmap(screenshottmp, True)
             Else
@@ -116,7 +119,10 @@ Public Class ePubLibraryUserControl1
             DivEpubItemsArray = New ArrayList
             ' epublibrary must be the folder of an unpacked book without a trailing backslash,
             ' since "\" is appended before META-INF.
-            Dim doc As XElement = XElement.Load(New StreamReader(File.OpenRead(tmpPath & "\META-INF\container.xml")))
+            Dim doc As XElement
+            Using reader As New StreamReader(File.OpenRead(tmpPath & "\META-INF\container.xml"))
+                doc = XElement.Load(reader)
+            End Using
 
             Dim TitlefullPath = From href In doc.Descendants(rootfile) Select New With {.fullpath = href.Attribute("full-path").Value}
             For Each img In TitlefullPath
@@ -128,7 +134,10 @@ Public Class ePubLibraryUserControl1
             full_opf_file_path = full_opf_file_path.Replace("/", "\")
             PathToEpubContainer = Path.GetDirectoryName(tmpPath & "\" & full_opf_file_path)
 
-            Dim doc1 As XElement = XElement.Load(New StreamReader(File.OpenRead(tmpPath & "\" & full_opf_file_path)))
+            Dim doc1 As XElement
+            Using reader As New StreamReader(File.OpenRead(tmpPath & "\" & full_opf_file_path))
+                doc1 = XElement.Load(reader)
+            End Using
 
             Dim metadatalist = From opfPage In doc1.Elements(TagName) Select opfPage
             For Each metadata In metadatalist
@@ -343,7 +352,7 @@ Public Class ePubLibraryUserControl1
                 Me.Dispose()
             End If
         Catch ex As Exception
-
+            MsgBox("sorry, the ePub eBook could not be removed." & vbNewLine & vbNewLine & ex.Message, MsgBoxStyle.Exclamation, "ePub eBook library")
         End Try
 
     End Sub
@@ -417,11 +426,15 @@ Public Class ePubLibraryUserControl1
                 Dim answer As DialogResult
                 answer = MsgBox("sure you want to remove this ePub eBook from library?" & vbNewLine & vbNewLine & System.IO.Path.GetFileName(tmpPath), MsgBoxStyle.YesNo, "ePub eBook library")
                 If answer = Windows.Forms.DialogResult.Yes Then
-                    IO.Directory.Delete(tmpPath, True)
-                    RaiseEvent DeleteEpub()
+                    Try
+                        IO.Directory.Delete(tmpPath, True)
+                        RaiseEvent DeleteEpub()
 
 
-                    Me.Dispose()
+                        Me.Dispose()
+                    Catch ex As Exception
+                        MsgBox("sorry, the ePub eBook could not be removed." & vbNewLine & vbNewLine & ex.Message, MsgBoxStyle.Exclamation, "ePub eBook library")
+                    End Try
                 End If
 
             Case DialogResult.OK
@@ -437,6 +450,17 @@ Public Class ePubLibraryUserControl1
                 End If
 
         End Select
+        test.Dispose()
 
+    End Sub
+
+    Private Sub ePubLibraryUserControl1_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+        ' The cover's temp copy is released with the tile.
+        Try
+            If SplitContainer2.Panel1.BackgroundImage IsNot Nothing Then SplitContainer2.Panel1.BackgroundImage.Dispose()
+            If screenshottmp.Length > 0 Then File.Delete(screenshottmp)
+        Catch ex As Exception
+
+        End Try
     End Sub
 End Class

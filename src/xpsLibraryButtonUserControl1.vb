@@ -85,9 +85,12 @@ Public Class xpsLibraryButtonUserControl1
             If File.Exists(imagepath) Then
                 ' The cover is drawn from a temp copy, so the bitmap keeps its lock on that copy
                 ' and not on the cache screenshot. This lets the cache folder be deleted while the
-                ' tile still shows the cover.
-                screenshottmp = System.IO.Path.GetTempFileName() + System.IO.Path.GetExtension(imagepath)
+                ' tile still shows the cover. The empty file GetTempFileName creates is removed at
+                ' once, and the copy when the tile is disposed.
+                Dim tmpfile As String = System.IO.Path.GetTempFileName()
+                screenshottmp = tmpfile + System.IO.Path.GetExtension(imagepath)
                 File.Copy(imagepath, screenshottmp)
+                File.Delete(tmpfile)
                 SplitContainer1.Panel1.BackgroundImage = New Bitmap(screenshottmp, True)
             Else
                 SplitContainer1.Panel1.BackgroundImage = New Bitmap(strpicturebutton)
@@ -102,20 +105,20 @@ Public Class xpsLibraryButtonUserControl1
         Try
             Dim filepath As String = xpscachepathstring & "\booksubject.txt"
             If File.Exists(filepath) Then
-                Dim ReadFile As New System.IO.StreamReader(filepath)
+                Using ReadFile As New System.IO.StreamReader(filepath)
 
-                Dim line As String
-                Dim k As Integer = 0
-                Do While ReadFile.Peek >= 0
-                    line = ReadFile.ReadLine
-                    If line.StartsWith("subject=") Then
-                        k = line.Replace("subject=", "").Trim
-                    End If
-                    If line.StartsWith("subjecttext=") Then
-                        subjecttext = line.Replace("subjecttext=", "").Trim
-                    End If
-                Loop
-                ReadFile.Close()
+                    Dim line As String
+                    Dim k As Integer = 0
+                    Do While ReadFile.Peek >= 0
+                        line = ReadFile.ReadLine
+                        If line.StartsWith("subject=") Then
+                            k = line.Replace("subject=", "").Trim
+                        End If
+                        If line.StartsWith("subjecttext=") Then
+                            subjecttext = line.Replace("subjecttext=", "").Trim
+                        End If
+                    Loop
+                End Using
 
             End If
         Catch ex As Exception
@@ -146,9 +149,13 @@ Public Class xpsLibraryButtonUserControl1
                 Dim msgdeteled As DialogResult = MsgBox("sure you want to remove this ebook from library?", MsgBoxStyle.YesNo)
 
                 If msgdeteled = DialogResult.Yes Then
-                    IO.Directory.Delete(xpscachepathstring, True) '// delete the cache folder.
-                    ' Disposing removes the tile now that its cache folder is gone.
-                    Me.Dispose() '// xpslibrary should be removed.
+                    Try
+                        IO.Directory.Delete(xpscachepathstring, True) '// delete the cache folder.
+                        ' Disposing removes the tile now that its cache folder is gone.
+                        Me.Dispose() '// xpslibrary should be removed.
+                    Catch ex As Exception
+                        MsgBox("sorry, the ebook could not be removed." & vbNewLine & vbNewLine & ex.Message, MsgBoxStyle.Exclamation)
+                    End Try
                 End If
 
 
@@ -177,7 +184,17 @@ Public Class xpsLibraryButtonUserControl1
 
 
         End Select
+        mybook.Dispose()
 
+    End Sub
+
+    Private Sub xpsLibraryButtonUserControl1_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
+        ' The cover's temp copy is released with the tile.
+        Try
+            If SplitContainer1.Panel1.BackgroundImage IsNot Nothing Then SplitContainer1.Panel1.BackgroundImage.Dispose()
+            If screenshottmp.Length > 0 Then File.Delete(screenshottmp)
+        Catch ex As Exception
+        End Try
     End Sub
 
 

@@ -303,6 +303,10 @@ Namespace System.Speech.Synthesis
             output = Nothing
         End Sub
 
+        Public Sub SetOutputToDefaultAudioDevice()
+            SetOutputToNull()
+        End Sub
+
         Public Sub Dispose() Implements IDisposable.Dispose
             SpeakAsyncCancelAll()
             SyncLock queue

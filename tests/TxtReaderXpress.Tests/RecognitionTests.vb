@@ -89,6 +89,26 @@ Public Class RecognitionTests
     End Sub
 
     <Fact>
+    Public Sub SpellingCheckKeepsAWordThatOnlyBeginsAListWord()
+        Dim checkedText As String = Nothing
+        Using w As New WaveToTextDialog1
+            AddHandler w.Shown, Sub()
+                                    ' As processing a file does: the check panel opens and the word list loads.
+                                    w.GroupBox2.Enabled = True
+                                    w.SplitContainer1.Panel2Collapsed = False
+                                    w.LoadTheDicData()
+                                    w.RichTextBox1.Text = "hello wor"
+                                    w.Button3.PerformClick()
+                                    checkedText = w.RichTextBox1.Text
+                                    w.Close()
+                                End Sub
+            w.ShowDialog()
+        End Using
+        ' "wor" is not in the word list, though "word" is.
+        Assert.Equal("hello wor", checkedText.Trim)
+    End Sub
+
+    <Fact>
     Public Sub DictationFromTheMicrophoneAppendsToTheRichTextTab()
         WithMicrophone(Sub(f)
                            Dim rtb As RichTextBox = NewRichTextTab(f)

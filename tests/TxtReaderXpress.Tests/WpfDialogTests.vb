@@ -1,8 +1,9 @@
 Imports TxtReaderXpress
 
 ''' <summary>
-''' The WinForms parts of the WPF jobs: the watermark and eBook details dialogs, and the WinForms
-''' tabs of CreateTabPageClient, whose WPF parts do not load under Mono.
+''' The WinForms parts of the WPF jobs: the watermark, paper size and eBook details dialogs, the
+''' library's ePub tile, and the WinForms tabs of CreateTabPageClient, whose WPF parts do not load
+''' under Mono.
 ''' </summary>
 Public Class WpfDialogTests
 
@@ -73,6 +74,87 @@ Public Class WpfDialogTests
         End Using
         Assert.Equal("History", shown)
         Assert.Equal(before, File.GetLastWriteTimeUtc(subjectfile))
+    End Sub
+
+    ''' <summary>Clicks the control as a mouse click does, whether or not its form is shown.</summary>
+    Private Shared Sub Click(ByVal c As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, New Object() {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>The text of Mono's message box.</summary>
+    Private Shared Function MessageText(ByVal m As Form) As String
+        Return CStr(m.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(m))
+    End Function
+
+    <Fact>
+    Public Sub PaperSizeDialogTakesOKOnlyWithNumbers()
+        ' Its Load names System.Printing (WPF), so under Mono the dialog is driven without being shown.
+        Dim message As String = Nothing
+        Using d As New ChangeXPSpaperSizeDialog1
+            d.TextBox1width.Text = "wide"
+            d.TextBox1height.Text = "842"
+            ResourceTests.Answer(Sub(m)
+                                     message = MessageText(m)
+                                     m.Close()
+                                 End Sub)
+            Click(d.OK_Button)
+            Assert.Equal("The width and height must be numbers.", message)
+            Assert.Equal(DialogResult.None, d.DialogResult)
+            d.TextBox1width.Text = "600"
+            Click(d.OK_Button)
+            Assert.Equal(DialogResult.OK, d.DialogResult)
+            Assert.Equal(600, d.Getwidth)
+            Assert.Equal(842, d.Getheight)
+        End Using
+    End Sub
+
+    ''' <summary>An unpacked ePub book folder with its container and package files.</summary>
+    Private Shared Function NewEpubFolder() As String
+        Dim book As String = Path.Combine(Path.GetTempPath(), "epubbook " & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(Path.Combine(book, "META-INF"))
+        Directory.CreateDirectory(Path.Combine(book, "OEBPS"))
+        File.WriteAllText(Path.Combine(book, "META-INF", "container.xml"), "<container xmlns=""urn:oasis:names:tc:opendocument:xmlns:container""><rootfiles><rootfile full-path=""OEBPS/content.opf""/></rootfiles></container>")
+        File.WriteAllText(Path.Combine(book, "OEBPS", "content.opf"), "<package xmlns=""http://www.idpf.org/2007/opf"" xmlns:dc=""http://purl.org/dc/elements/1.1/""><metadata><dc:title>Small Book</dc:title></metadata><manifest/></package>")
+        Return book
+    End Function
+
+    <Fact>
+    Public Sub EpubTileReadsTheBookAndLeavesItsFilesClosed()
+        Dim book As String = NewEpubFolder()
+        Dim tile As New ePubLibraryUserControl1
+        tile.openEpubdocument(book)
+        Assert.Equal("Small Book", tile.Label1title.Text)
+        For Each f As String In {Path.Combine(book, "META-INF", "container.xml"), Path.Combine(book, "OEBPS", "content.opf")}
+            File.Open(f, FileMode.Open, FileAccess.ReadWrite, FileShare.None).Close()
+        Next
+        tile.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub EpubTileSaysWhenItsBookCannotBeRemoved()
+        Dim book As String = NewEpubFolder()
+        Dim message As String = Nothing
+        Using host As New Form
+            Dim tile As New ePubLibraryUserControl1
+            tile.openEpubdocument(book)
+            host.Controls.Add(tile)
+            host.Show()
+            ' The folder went from the disk after the library was listed.
+            Directory.Delete(book, True)
+            ResourceTests.Answer(Sub(d)
+                                     ResourceTests.Answer(Sub(yesno)
+                                                              ResourceTests.Answer(Sub(m)
+                                                                                       message = MessageText(m)
+                                                                                       m.Close()
+                                                                                   End Sub)
+                                                              ResourceTests.Press(yesno, "Yes")
+                                                          End Sub)
+                                     DirectCast(d, eBookDetailsDialog1).Button2remove.PerformClick()
+                                 End Sub)
+            Click(tile.SplitContainer2.Panel1)
+            Assert.StartsWith("sorry, the ePub eBook could not be removed.", message)
+            Assert.False(tile.IsDisposed)
+        End Using
     End Sub
 
     <Fact>
