@@ -192,8 +192,9 @@ Partial Public Class Form1
             RichTextBox1Sentence.Text = readWords
         Catch ex As Exception
             ' On any failure the synthesizer is replaced by a new one. The chosen voice, rate and
-            ' volume are lost, and nothing is spoken on that click.
+            ' volume are lost, and nothing is spoken on that click. The old one is disposed.
             Try
+                If spDotNet3 IsNot Nothing Then spDotNet3.Dispose()
                 spDotNet3 = New System.Speech.Synthesis.SpeechSynthesizer
             Catch ex2 As Exception
 

@@ -458,7 +458,8 @@ Partial Public Class Form1
                 ' Assigning a WithEvents field re-attaches its Handles handlers, so the new
                 ' synthesizer still raises StateChanged, SpeakProgress and SpeakCompleted. A rate
                 ' outside -10..10, a label text that is not a number, or a failed voice selection
-                ' ends up here.
+                ' ends up here. The old synthesizer is disposed first.
+                If spDotNet2 IsNot Nothing Then spDotNet2.Dispose()
                 spDotNet2 = New Speech.Synthesis.SpeechSynthesizer
             Catch ex2 As Exception
 
@@ -482,6 +483,7 @@ Partial Public Class Form1
         Catch ex As Exception
             Try
                 ' The same recovery as in TypeWhileSpeech2, applied to spDotNet.
+                If spDotNet IsNot Nothing Then spDotNet.Dispose()
                 spDotNet = New Speech.Synthesis.SpeechSynthesizer
             Catch ex2 As Exception
 
