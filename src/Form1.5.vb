@@ -252,7 +252,8 @@ Partial Public Class Form1
                     Dim CountBackword As Integer = 0
 
                     ''Works on second paragraph start
-                    For i As Integer = currentCursorPoint To RichTextBox1.TextLength
+                    ' With the caret at 0 there is no character before it, so the search starts at 1.
+                    For i As Integer = Math.Max(currentCursorPoint, 1) To RichTextBox1.TextLength
 
                         If detectisitanewline(RichTextBox1.Text(i - 1)) = True Then
                             'for counting second paragarph
