@@ -45,6 +45,14 @@ Public Class SpeechTests
         Return words
     End Function
 
+    ''' <summary>Starts Read, pauses it once "two" is highlighted and waits until Resume is offered.</summary>
+    Private Shared Sub ReadAndPauseAtTwo(ByVal f As Form1, ByVal rtf As RichTextBox)
+        f.ToolStripButton3.PerformClick()
+        Assert.True(Pump(Function() rtf.SelectedText = "two"))
+        f.ToolStripButton4.PerformClick()
+        Assert.True(Pump(Function() f.ToolStripButton19.Enabled))
+    End Sub
+
     Private Shared Sub Key(ByVal rtf As RichTextBox, ByVal c As Char)
         GetType(Control).GetMethod("OnKeyPress", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(rtf, New Object() {New KeyPressEventArgs(c)})
     End Sub
@@ -65,10 +73,7 @@ Public Class SpeechTests
     <Fact>
     Public Sub PauseHoldsTheWordResumeGoesOnAndStopEndsTheRead()
         WithDocument("One two three four five six seven eight nine ten.", Sub(f, rtf)
-                                                                                 f.ToolStripButton3.PerformClick()
-                                                                                 Assert.True(Pump(Function() rtf.SelectedText = "two"))
-                                                                                 f.ToolStripButton4.PerformClick()
-                                                                                 Assert.True(Pump(Function() f.ToolStripButton19.Enabled))
+                                                                                 ReadAndPauseAtTwo(f, rtf)
                                                                                  Dim held As String = rtf.SelectedText
                                                                                  Pump(Function() False, 700)
                                                                                  Assert.Equal(held, rtf.SelectedText)
@@ -175,10 +180,7 @@ Public Class SpeechTests
     <Fact>
     Public Sub StopWhileAReadIsPausedEndsItSoTheNextReadSpeaks()
         WithDocument("One two three four five six seven eight nine ten.", Sub(f, rtf)
-                                                                                 f.ToolStripButton3.PerformClick()
-                                                                                 Assert.True(Pump(Function() rtf.SelectedText = "two"))
-                                                                                 f.ToolStripButton4.PerformClick()
-                                                                                 Assert.True(Pump(Function() f.ToolStripButton19.Enabled))
+                                                                                 ReadAndPauseAtTwo(f, rtf)
                                                                                  ' Reading the result box while paused offers Stop.
                                                                                  f.ToolStripTextBox1Result.Text = "one two three four five six seven eight"
                                                                                  f.ToolStripSplitButton1.PerformButtonClick()
@@ -194,10 +196,7 @@ Public Class SpeechTests
     <Fact>
     Public Sub ReadAfterAPausedReadThatAnotherVoiceEndedSpeaksAgain()
         WithDocument("One two three four five six seven eight nine ten.", Sub(f, rtf)
-                                                                                 f.ToolStripButton3.PerformClick()
-                                                                                 Assert.True(Pump(Function() rtf.SelectedText = "two"))
-                                                                                 f.ToolStripButton4.PerformClick()
-                                                                                 Assert.True(Pump(Function() f.ToolStripButton19.Enabled))
+                                                                                 ReadAndPauseAtTwo(f, rtf)
                                                                                  ' The result voice speaks and, done, offers Read again.
                                                                                  f.ToolStripTextBox1Result.Text = "apple"
                                                                                  f.ToolStripSplitButton1.PerformButtonClick()
