@@ -164,7 +164,7 @@ Public Class ChangeXPSpaperSizeDialog1
     ''' This runs on LostFocus, not on every keystroke. A value under 500, such as 420, reverts to
     ''' the original. Text that isn't a number makes CDbl throw, and the text is left unchanged.
     ''' </summary>
-    Private Sub TextBox1height_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1height.LostFocus
+    Private Sub TextBox1height_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1height.LostFocus
         Try
             If CDbl(Me.TextBox1height.Text) < 500 Then
                 Me.TextBox1height.Text = setpaperheight
@@ -174,7 +174,7 @@ Public Class ChangeXPSpaperSizeDialog1
         End Try
     End Sub
 
-    Private Sub TextBox1width_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1width.LostFocus
+    Private Sub TextBox1width_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1width.LostFocus
         Try
             If CDbl(Me.TextBox1width.Text) < 500 Then
                 Me.TextBox1width.Text = setpaperwidth
