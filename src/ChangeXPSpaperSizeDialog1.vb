@@ -101,7 +101,6 @@ Public Class ChangeXPSpaperSizeDialog1
                 Me.ComboBox1.SelectedIndex = 0
             End If
 
-            Dim pageMediaSize As New System.Printing.PageMediaSize(System.Printing.PageMediaSizeName.ISOA3)
             TextBox1height.Text = setpaperheight
             TextBox1width.Text = setpaperwidth
         Catch ex As Exception

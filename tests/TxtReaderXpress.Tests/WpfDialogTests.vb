@@ -88,7 +88,7 @@ Public Class WpfDialogTests
 
     <Fact>
     Public Sub PaperSizeDialogTakesOKOnlyWithNumbers()
-        ' Its Load names System.Printing (WPF), so under Mono the dialog is driven without being shown.
+        ' The dialog is driven without being shown.
         Dim message As String = Nothing
         Using d As New ChangeXPSpaperSizeDialog1
             d.TextBox1width.Text = "wide"
