@@ -376,9 +376,9 @@ Partial Public Class Form1
             End With
             ' OpenLinkPath opens the link's path in a new tab through OpenTheFileToTabPage.
             AddHandler eBook.OpenLinkPath, AddressOf EbookLinkToTabpage
-            ' The control raises DeletaTable with its own table ID, which matches the "p" names
+            ' The control raises DeleteTable with its own table ID, which matches the "p" names
             ' written by the add handlers.
-            AddHandler eBook.DeletaTable, AddressOf eBookDeleteTable
+            AddHandler eBook.DeleteTable, AddressOf eBookDeleteTable
             With SplitContainer7eBook.Panel2
                 .Controls.Add(eBook)
                 .CreateControl()

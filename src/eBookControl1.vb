@@ -8,10 +8,10 @@ Public Class eBookControl1
     Private sLink As String = ""
 
     Public Event OpenLinkPath(ByVal path As String)
-    Public Event DeletaTable(ByVal id As String)
+    Public Event DeleteTable(ByVal id As String)
 
     ''' <summary>
-    ''' The name of the link's table in data.xml, such as "p3"; DeletaTable carries it.
+    ''' The name of the link's table in data.xml, such as "p3"; DeleteTable carries it.
     ''' </summary>
     WriteOnly Property SetTableID() As String
         Set(ByVal value As String)
@@ -47,7 +47,7 @@ Public Class eBookControl1
     End Sub
 
     Private Sub Button1Delete_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1Delete.Click
-        RaiseEvent DeletaTable(sTableID)
+        RaiseEvent DeleteTable(sTableID)
         ' Disposing takes the control out of the panel; Form1 does not remove it.
         Me.Dispose()
     End Sub
