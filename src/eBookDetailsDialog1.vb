@@ -32,7 +32,7 @@ Public Class eBookDetailsDialog1
         End Set
     End Property
 
-    WriteOnly Property setDesciption() As String
+    WriteOnly Property setDescription() As String
         Set(ByVal value As String)
             Me.TextBox1description.Text = value
         End Set

@@ -419,7 +419,7 @@ Public Class ePubLibraryUserControl1
         test.setTitle = dctitle
         test.setBookImage = screenshottmp
         test.setAuthor = dccreator
-        test.setDesciption = dcdescription
+        test.setDescription = dcdescription
         Select Case test.ShowDialog()
             Case DialogResult.Abort
 

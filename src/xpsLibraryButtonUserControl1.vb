@@ -139,7 +139,7 @@ Public Class xpsLibraryButtonUserControl1
         mybook.setBookType = "xps"
         mybook.setBookImage = screenshottmp
         mybook.setTitle = IO.Path.GetFileNameWithoutExtension(originalxpspath)
-        mybook.setDesciption = (descriptionText)
+        mybook.setDescription = (descriptionText)
         mybook.setCachepath = xpscachepathstring
         ' Abort means remove and OK means open. Cancel may carry a new category, and an empty
         ' getBooksubject means nothing changed.
