@@ -7,10 +7,10 @@ Public Class XPSorRTFDialog
         Set(ByVal value As String)
             '// based on document type , it will set convert default format.
             '// cause rtf could be converted to xps, so we need to check out wheter doctype equals rtf.
-            Dim kd As String = System.IO.Path.GetExtension(value)
+            Dim extension As String = System.IO.Path.GetExtension(value)
             ' Only .docx keeps the built-in reader. Any other extension, matched without regard to
             ' case, falls back to XPS and disables that choice.
-            Select Case kd.ToLower
+            Select Case extension.ToLower
                 Case ".docx"
                     RadioButton3.Checked = True
 
