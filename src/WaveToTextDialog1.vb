@@ -9,10 +9,8 @@ Public Class WaveToTextDialog1
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
 
         Try 'save the file
-            Dim myFileSave As String
             ' The file is overwritten on every OK. Passing only a path to SaveFile writes RTF.
-            myFileSave = Application.StartupPath & "\wavTotxt.rtf"
-            RichTextBox1.SaveFile(myFileSave)
+            RichTextBox1.SaveFile(Application.StartupPath & "\wavTotxt.rtf")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information, "")
         End Try
@@ -105,11 +103,11 @@ Public Class WaveToTextDialog1
     End Sub
     Sub LoadTheDicData()
         Try
-            Dim IsPath As String = Application.StartupPath & "\dictionaries\English\English Word List.txt"
-            Dim isText As Boolean = IO.File.Exists(isPath)
+            Dim wordListPath As String = Application.StartupPath & "\dictionaries\English\English Word List.txt"
+            Dim wordListExists As Boolean = IO.File.Exists(wordListPath)
             ' With no word list, EnglishDic stays empty and Button3 shows its "loading" message.
-            If isText = False Then Exit Sub
-            Dim myDic As New StreamReader(isPath, System.Text.Encoding.Default)
+            If wordListExists = False Then Exit Sub
+            Dim myDic As New StreamReader(wordListPath, System.Text.Encoding.Default)
             Dim words As New ArrayList
             Do While myDic.Peek >= 0
                 Dim readText As String = ""
