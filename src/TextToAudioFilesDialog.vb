@@ -132,7 +132,7 @@ Public Class TextToAudioFilesDialog
             For Each iv As Synthesis.InstalledVoice In spDotNet.GetInstalledVoices()
                 ' SelectedIndex is set to 0 on every pass, so the first installed voice ends up
                 ' selected.
-                ComboBox1.Items.Add(New String(iv.VoiceInfo.Name))
+                ComboBox1.Items.Add(iv.VoiceInfo.Name)
                 spDotNetTTs.Add(iv.VoiceInfo.Name)
 
                 If ComboBox1.Items.Count > 0 Then
