@@ -124,9 +124,9 @@ Public Class ePubLibraryUserControl1
                 doc = XElement.Load(reader)
             End Using
 
-            Dim TitlefullPath = From href In doc.Descendants(rootfile) Select New With {.fullpath = href.Attribute("full-path").Value}
-            For Each img In TitlefullPath
-                full_opf_file_path = img.fullpath
+            Dim rootfilePaths = From rootfileElement In doc.Descendants(rootfile) Select New With {.fullpath = rootfileElement.Attribute("full-path").Value}
+            For Each entry In rootfilePaths
+                full_opf_file_path = entry.fullpath
             Next
 
             ' The container uses forward slashes, so "OEBPS/content.opf" becomes
@@ -154,11 +154,11 @@ Public Class ePubLibraryUserControl1
             'Create items array list
 
             Dim itemlist = From opfPage In doc1.Descendants(ItemName) Select opfPage
-            For Each subject In itemlist
+            For Each manifestItem In itemlist
 
                 ' An item without id, href or media-type throws here, and the outer Catch then
                 ' skips cover loading as well.
-                Dim GetDivEpubItemsValues = New DivEpubItems(subject.Attribute("id").Value, subject.Attribute("href").Value, subject.Attribute("media-type").Value)
+                Dim GetDivEpubItemsValues = New DivEpubItems(manifestItem.Attribute("id").Value, manifestItem.Attribute("href").Value, manifestItem.Attribute("media-type").Value)
                 DivEpubItemsArray.Add(GetDivEpubItemsValues)
 
 
@@ -403,7 +403,7 @@ Public Class ePubLibraryUserControl1
     End Sub
 
 
-    Private Sub LinkLabel2_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel3.LinkClicked
+    Private Sub LinkLabel3_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel3.LinkClicked
 
         Form1.createTabpage(Form1.TabPageCtrlRichWebPaf.epubpage, tmpPath, True)
     End Sub
@@ -414,13 +414,13 @@ Public Class ePubLibraryUserControl1
     End Sub
 
     Private Sub SplitContainer2_Panel1_click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1Title2.Click, SplitContainer2.Panel1.Click
-        Dim test = New eBookDetailsDialog1
-        test.setBookType = "epub"
-        test.setTitle = dctitle
-        test.setBookImage = screenshottmp
-        test.setAuthor = dccreator
-        test.setDescription = dcdescription
-        Select Case test.ShowDialog()
+        Dim detailsDialog = New eBookDetailsDialog1
+        detailsDialog.setBookType = "epub"
+        detailsDialog.setTitle = dctitle
+        detailsDialog.setBookImage = screenshottmp
+        detailsDialog.setAuthor = dccreator
+        detailsDialog.setDescription = dcdescription
+        Select Case detailsDialog.ShowDialog()
             Case DialogResult.Abort
 
                 Dim answer As DialogResult
@@ -450,7 +450,7 @@ Public Class ePubLibraryUserControl1
                 End If
 
         End Select
-        test.Dispose()
+        detailsDialog.Dispose()
 
     End Sub
 
