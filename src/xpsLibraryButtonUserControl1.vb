@@ -146,9 +146,9 @@ Public Class xpsLibraryButtonUserControl1
         Select Case mybook.ShowDialog
             Case Windows.Forms.DialogResult.Abort
 
-                Dim msgdeteled As DialogResult = MsgBox("sure you want to remove this ebook from library?", MsgBoxStyle.YesNo)
+                Dim answer As DialogResult = MsgBox("sure you want to remove this ebook from library?", MsgBoxStyle.YesNo)
 
-                If msgdeteled = DialogResult.Yes Then
+                If answer = DialogResult.Yes Then
                     Try
                         IO.Directory.Delete(xpscachepathstring, True) '// delete the cache folder.
                         ' Disposing removes the tile now that its cache folder is gone.
@@ -177,9 +177,9 @@ Public Class xpsLibraryButtonUserControl1
 
             Case Windows.Forms.DialogResult.Cancel
 
-                Dim tocpath As String = mybook.getBooksubject
-                If tocpath.Length > 0 Then
-                    RaiseEvent xpssubjectchange(xpscachepathstring, tocpath)
+                Dim newSubject As String = mybook.getBooksubject
+                If newSubject.Length > 0 Then
+                    RaiseEvent xpssubjectchange(xpscachepathstring, newSubject)
                 End If
 
 
