@@ -259,14 +259,13 @@ Public Class ePubPageViewerUserControl
         End Try
 
         Try
-            Dim allImages As HtmlElement = WebBrowser1.Document.Body
-            allImages.AttachEventHandler("onmouseup", AddressOf Me.IE_BodyMouseUp)
+            Dim body As HtmlElement = WebBrowser1.Document.Body
+            body.AttachEventHandler("onmouseup", AddressOf Me.IE_BodyMouseUp)
 
             Dim webPageLinks As HtmlElementCollection = WebBrowser1.Document.Links
-            For Each allImages_Loopvariable As HtmlElement In webPageLinks
-                allImages = allImages_Loopvariable
-                allImages.AttachEventHandler("onclick", AddressOf Me.LinkClicked)
-            Next allImages_Loopvariable
+            For Each link As HtmlElement In webPageLinks
+                link.AttachEventHandler("onclick", AddressOf Me.LinkClicked)
+            Next link
 
             WebBrowser1.Document.Body.AttachEventHandler("onscroll", AddressOf Me.IE_Bodyscroll)
 
@@ -594,8 +593,8 @@ Public Class ePubPageViewerUserControl
         End Try
 
         Try
-            Dim allImages As HtmlElement = WebBrowser2.Document.Body
-            allImages.Style = allImages.Style & ";zoom:80%"
+            Dim body As HtmlElement = WebBrowser2.Document.Body
+            body.Style = body.Style & ";zoom:80%"
 
         Catch ex As Exception
 
@@ -676,7 +675,7 @@ Public Class ePubPageViewerUserControl
     Public Function changeExtension(ByVal originalsrc As String, ByVal dirsrc As String, ByVal ofname As String, ByVal ofext As String) As String
         Dim newsrc As String = originalsrc
         Dim dsrc As String = dirsrc & "\" & ofname & ofext
-        Dim nschmtml As String = dirsrc & "\" & ofname & ".htm"
+        Dim htmPath As String = dirsrc & "\" & ofname & ".htm"
         Try
 
             If ofext.ToLower = ".htm" Then
@@ -690,10 +689,10 @@ Public Class ePubPageViewerUserControl
             ElseIf ofext.ToLower = ".xps" Then
                 newsrc = dsrc
             Else
-                If IO.File.Exists(nschmtml) = False Then
-                    System.IO.File.Copy(dsrc, nschmtml, True)
+                If IO.File.Exists(htmPath) = False Then
+                    System.IO.File.Copy(dsrc, htmPath, True)
                 End If
-                newsrc = nschmtml
+                newsrc = htmPath
             End If
 
         Catch ex As Exception
@@ -848,18 +847,18 @@ Public Class ePubPageViewerUserControl
     ''' when there is no document to measure.
     ''' </summary>
     Public Function checkifthewebareatoosmall() As Boolean
-        Dim tooscaleb As Boolean = False
+        Dim tooSmall As Boolean = False
         Try
-            Dim thewebbrowerheight As Integer = WebBrowser1.Height
-            Dim tagwidth2 As Integer = WebBrowser1.Document.Body.ScrollRectangle.Height
-            Dim toscale As Integer = Math.Round(thewebbrowerheight - (WebBrowser1.Height * 0.03))
-            If tagwidth2 < toscale Then
-                tooscaleb = True
+            Dim browserHeight As Integer = WebBrowser1.Height
+            Dim contentHeight As Integer = WebBrowser1.Document.Body.ScrollRectangle.Height
+            Dim minHeight As Integer = Math.Round(browserHeight - (WebBrowser1.Height * 0.03))
+            If contentHeight < minHeight Then
+                tooSmall = True
             End If
         Catch ex As Exception
 
         End Try
-        Return tooscaleb
+        Return tooSmall
     End Function
     ''' <summary>
     ''' Each tick moves the page down by scrollscalespeed pixels. If ScrollTop has not changed since
