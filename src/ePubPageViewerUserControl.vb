@@ -13,7 +13,7 @@ Public Class ePubPageViewerUserControl
     ''' Book folder reported by the epub control. It holds bookmark.txt and is the folder Remove
     ''' deletes.
     ''' </summary>
-    Dim deletepathifany As String = ""
+    Dim bookFolderPath As String = ""
     Dim epubpageselectednumber As Integer
     ''' <summary>
     ''' Last page index as numeric text; the labels show it plus one.
@@ -143,7 +143,7 @@ Public Class ePubPageViewerUserControl
         End Try
     End Sub
     Public Sub epubfolderpath(ByVal dir1 As String)
-        deletepathifany = dir1
+        bookFolderPath = dir1
     End Sub
     ''' <summary>
     ''' texts must be absolute, because New Uri throws otherwise and there is no catch here.
@@ -520,12 +520,12 @@ Public Class ePubPageViewerUserControl
     ''' </summary>
     Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
         Try
-            If System.IO.Directory.Exists(deletepathifany) = True Then
+            If System.IO.Directory.Exists(bookFolderPath) = True Then
                 Dim response As DialogResult _
-                    = CType(MsgBox("Sure you want to remove this ebook from library?" & vbCrLf & deletepathifany,
+                    = CType(MsgBox("Sure you want to remove this ebook from library?" & vbCrLf & bookFolderPath,
                     MsgBoxStyle.YesNo, "ePub Library"), DialogResult)
                 If response = DialogResult.Yes Then
-                    System.IO.Directory.Delete(deletepathifany, True)
+                    System.IO.Directory.Delete(bookFolderPath, True)
                 End If
             End If
         Catch ex As Exception
@@ -908,13 +908,13 @@ Public Class ePubPageViewerUserControl
     Public Sub gotonextpage()
 
         Try
-            Dim lastpageStr As String = CStr(0)
+            Dim pageSrc As String = CStr(0)
             If CDbl(ToolStripTextBox1Goto.Text) = 0 Then
-                lastpageStr = pagearray(0).ToString()
+                pageSrc = pagearray(0).ToString()
             Else
-                lastpageStr = pagearray(CInt(ToolStripTextBox1Goto.Text)).ToString
+                pageSrc = pagearray(CInt(ToolStripTextBox1Goto.Text)).ToString
             End If
-            OpenPage(lastpageStr, CStr(0))
+            OpenPage(pageSrc, CStr(0))
             ToolStripTextBox1Goto.Text = CStr(CDbl(ToolStripTextBox1Goto.Text) + 1)
 
         Catch ex As Exception
@@ -1106,8 +1106,8 @@ Public Class ePubPageViewerUserControl
 
             ' The box counts from 1, so box 5 opens pagearray(4). A box of 0, or text that is not
             ' a number, throws and is ignored.
-            Dim lastpageStr As String = pagearray(CInt(CDbl(ToolStripTextBox1Goto.Text) - 1)).ToString
-            OpenPage(lastpageStr, CStr(0))
+            Dim pageSrc As String = pagearray(CInt(CDbl(ToolStripTextBox1Goto.Text) - 1)).ToString
+            OpenPage(pageSrc, CStr(0))
 
         Catch ex As Exception
 
@@ -1140,7 +1140,7 @@ Public Class ePubPageViewerUserControl
     Private Sub AddBookmarkToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddBookmarkToolStripMenuItem.Click
         Try
 
-            Dim bookmarkfilename As String = deletepathifany & "\bookmark.txt"
+            Dim bookmarkfilename As String = bookFolderPath & "\bookmark.txt"
 
             ' The offset is read first, so with no page loaded the throw leaves no file open.
             Dim location As Integer = WebBrowser1.Document.Body.ScrollTop
@@ -1163,7 +1163,7 @@ Public Class ePubPageViewerUserControl
     Private Sub ResumeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResumeToolStripMenuItem.Click
         Try
 
-            Dim bookmarkfilename As String = deletepathifany & "\bookmark.txt"
+            Dim bookmarkfilename As String = bookFolderPath & "\bookmark.txt"
             Using file As New System.IO.StreamReader(bookmarkfilename)
                 While file.Peek >= 0
                     Dim line As String = file.ReadLine
@@ -1193,14 +1193,14 @@ Public Class ePubPageViewerUserControl
     Private Sub ToolStripButton9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton9.Click
         Try
 
-            Dim lastpageStr As String = CStr(0)
-            Dim newint As String = CStr(CDbl(ToolStripTextBox1Goto.Text) - 1)
-            ' The box is lowered before the page opens, and the page opened is pagearray(newint -
+            Dim pageSrc As String = CStr(0)
+            Dim newPageNo As String = CStr(CDbl(ToolStripTextBox1Goto.Text) - 1)
+            ' The box is lowered before the page opens, and the page opened is pagearray(newPageNo -
             ' 1). Example: box 4 becomes 3 and opens pagearray(2).
-            If CDbl(newint) > -1 Then
-                ToolStripTextBox1Goto.Text = newint
-                lastpageStr = pagearray(CInt(CDbl(newint) - 1)).ToString()
-                OpenPage(lastpageStr, CStr(0))
+            If CDbl(newPageNo) > -1 Then
+                ToolStripTextBox1Goto.Text = newPageNo
+                pageSrc = pagearray(CInt(CDbl(newPageNo) - 1)).ToString()
+                OpenPage(pageSrc, CStr(0))
             End If
         Catch ex As Exception
 
@@ -1209,15 +1209,15 @@ Public Class ePubPageViewerUserControl
 
     Private Sub ToolStripButton10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton10.Click
         Try
-            Dim lastpageStr As String = CStr(0)
-            Dim newint As String = CStr(CDbl(ToolStripTextBox1Goto.Text) + 1)
+            Dim pageSrc As String = CStr(0)
+            Dim newPageNo As String = CStr(CDbl(ToolStripTextBox1Goto.Text) + 1)
             ' The total label shows the last page index plus one, so the stop value is that label
             ' plus one. Example: with label 10, steps are allowed up to box 10. From box 10 the
             ' new value 11 equals 10 + 1 and nothing opens.
-            If CDbl(newint) <> CDbl(ToolStripLabel2totalpage.Text) + 1 Then
-                ToolStripTextBox1Goto.Text = newint
-                lastpageStr = pagearray(CInt(CDbl(newint) - 1)).ToString()
-                OpenPage(lastpageStr, CStr(0))
+            If CDbl(newPageNo) <> CDbl(ToolStripLabel2totalpage.Text) + 1 Then
+                ToolStripTextBox1Goto.Text = newPageNo
+                pageSrc = pagearray(CInt(CDbl(newPageNo) - 1)).ToString()
+                OpenPage(pageSrc, CStr(0))
             End If
         Catch ex As Exception
 
