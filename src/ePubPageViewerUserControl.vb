@@ -18,7 +18,7 @@ Public Class ePubPageViewerUserControl
     ''' <summary>
     ''' Last page index as numeric text; the labels show it plus one.
     ''' </summary>
-    Dim epubpagetotalnumber As String = CStr(0)
+    Dim epubpagetotalnumber As String = "0"
     Dim sPath As String = ""
     Dim useCache As Boolean = False
     ''' <summary>
@@ -200,7 +200,7 @@ Public Class ePubPageViewerUserControl
     ''' </summary>
     Public Sub epubpagemousein1(ByVal texts As String, ByVal src As String)
         Try
-            OpenPagePreview(src, CStr(0))
+            OpenPagePreview(src, "0")
             Label1.Text = texts
 
             FlowLayoutPanel1.Visible = True
@@ -326,7 +326,7 @@ Public Class ePubPageViewerUserControl
                 WebBrowser1.Stop()
                 WebBrowser1.AllowNavigation = False
                 myLink = myLink.Replace("file:///", "")
-                OpenPage(myLink, CStr(0))
+                OpenPage(myLink, "0")
             Else
                 If myLink.ToLower.EndsWith(".epub") = False Then
                     WebBrowser1.AllowNavigation = False
@@ -604,8 +604,8 @@ Public Class ePubPageViewerUserControl
             Dim getallimgtags As HtmlElementCollection = Me.WebBrowser2.Document.Images
 
             For Each allbodytags In getallimgtags
-                allbodytags.SetAttribute("width", CStr(120))
-                allbodytags.SetAttribute("Height", CStr(120))
+                allbodytags.SetAttribute("width", "120")
+                allbodytags.SetAttribute("Height", "120")
             Next
         Catch ex As Exception
 
@@ -908,13 +908,13 @@ Public Class ePubPageViewerUserControl
     Public Sub gotonextpage()
 
         Try
-            Dim pageSrc As String = CStr(0)
+            Dim pageSrc As String = "0"
             If CDbl(ToolStripTextBox1Goto.Text) = 0 Then
                 pageSrc = pagearray(0).ToString()
             Else
                 pageSrc = pagearray(CInt(ToolStripTextBox1Goto.Text)).ToString
             End If
-            OpenPage(pageSrc, CStr(0))
+            OpenPage(pageSrc, "0")
             ToolStripTextBox1Goto.Text = CStr(CDbl(ToolStripTextBox1Goto.Text) + 1)
 
         Catch ex As Exception
@@ -1107,7 +1107,7 @@ Public Class ePubPageViewerUserControl
             ' The box counts from 1, so box 5 opens pagearray(4). A box of 0, or text that is not
             ' a number, throws and is ignored.
             Dim pageSrc As String = pagearray(CInt(CDbl(ToolStripTextBox1Goto.Text) - 1)).ToString
-            OpenPage(pageSrc, CStr(0))
+            OpenPage(pageSrc, "0")
 
         Catch ex As Exception
 
@@ -1193,14 +1193,14 @@ Public Class ePubPageViewerUserControl
     Private Sub ToolStripButton9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton9.Click
         Try
 
-            Dim pageSrc As String = CStr(0)
+            Dim pageSrc As String = "0"
             Dim newPageNo As String = CStr(CDbl(ToolStripTextBox1Goto.Text) - 1)
             ' The box is lowered before the page opens, and the page opened is pagearray(newPageNo -
             ' 1). Example: box 4 becomes 3 and opens pagearray(2).
             If CDbl(newPageNo) > -1 Then
                 ToolStripTextBox1Goto.Text = newPageNo
                 pageSrc = pagearray(CInt(CDbl(newPageNo) - 1)).ToString()
-                OpenPage(pageSrc, CStr(0))
+                OpenPage(pageSrc, "0")
             End If
         Catch ex As Exception
 
@@ -1209,7 +1209,7 @@ Public Class ePubPageViewerUserControl
 
     Private Sub ToolStripButton10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton10.Click
         Try
-            Dim pageSrc As String = CStr(0)
+            Dim pageSrc As String = "0"
             Dim newPageNo As String = CStr(CDbl(ToolStripTextBox1Goto.Text) + 1)
             ' The total label shows the last page index plus one, so the stop value is that label
             ' plus one. Example: with label 10, steps are allowed up to box 10. From box 10 the
@@ -1217,7 +1217,7 @@ Public Class ePubPageViewerUserControl
             If CDbl(newPageNo) <> CDbl(ToolStripLabel2totalpage.Text) + 1 Then
                 ToolStripTextBox1Goto.Text = newPageNo
                 pageSrc = pagearray(CInt(CDbl(newPageNo) - 1)).ToString()
-                OpenPage(pageSrc, CStr(0))
+                OpenPage(pageSrc, "0")
             End If
         Catch ex As Exception
 
