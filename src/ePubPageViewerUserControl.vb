@@ -13,12 +13,12 @@ Public Class ePubPageViewerUserControl
     ''' Book folder reported by the epub control. It holds bookmark.txt and is the folder Remove
     ''' deletes.
     ''' </summary>
-    Dim deletepathifany As String = ""
+    Dim bookFolderPath As String = ""
     Dim epubpageselectednumber As Integer
     ''' <summary>
     ''' Last page index as numeric text; the labels show it plus one.
     ''' </summary>
-    Dim epubpagetotalnumber As String = CStr(0)
+    Dim epubpagetotalnumber As String = "0"
     Dim sPath As String = ""
     Dim useCache As Boolean = False
     ''' <summary>
@@ -143,7 +143,7 @@ Public Class ePubPageViewerUserControl
         End Try
     End Sub
     Public Sub epubfolderpath(ByVal dir1 As String)
-        deletepathifany = dir1
+        bookFolderPath = dir1
     End Sub
     ''' <summary>
     ''' texts must be absolute, because New Uri throws otherwise and there is no catch here.
@@ -200,7 +200,7 @@ Public Class ePubPageViewerUserControl
     ''' </summary>
     Public Sub epubpagemousein1(ByVal texts As String, ByVal src As String)
         Try
-            OpenPagePreview(src, CStr(0))
+            OpenPagePreview(src, "0")
             Label1.Text = texts
 
             FlowLayoutPanel1.Visible = True
@@ -259,14 +259,13 @@ Public Class ePubPageViewerUserControl
         End Try
 
         Try
-            Dim allImages As HtmlElement = WebBrowser1.Document.Body
-            allImages.AttachEventHandler("onmouseup", AddressOf Me.IE_BodyMouseUp)
+            Dim body As HtmlElement = WebBrowser1.Document.Body
+            body.AttachEventHandler("onmouseup", AddressOf Me.IE_BodyMouseUp)
 
             Dim webPageLinks As HtmlElementCollection = WebBrowser1.Document.Links
-            For Each allImages_Loopvariable As HtmlElement In webPageLinks
-                allImages = allImages_Loopvariable
-                allImages.AttachEventHandler("onclick", AddressOf Me.LinkClicked)
-            Next allImages_Loopvariable
+            For Each link As HtmlElement In webPageLinks
+                link.AttachEventHandler("onclick", AddressOf Me.LinkClicked)
+            Next link
 
             WebBrowser1.Document.Body.AttachEventHandler("onscroll", AddressOf Me.IE_Bodyscroll)
 
@@ -327,7 +326,7 @@ Public Class ePubPageViewerUserControl
                 WebBrowser1.Stop()
                 WebBrowser1.AllowNavigation = False
                 myLink = myLink.Replace("file:///", "")
-                OpenPage(myLink, CStr(0))
+                OpenPage(myLink, "0")
             Else
                 If myLink.ToLower.EndsWith(".epub") = False Then
                     WebBrowser1.AllowNavigation = False
@@ -521,12 +520,12 @@ Public Class ePubPageViewerUserControl
     ''' </summary>
     Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
         Try
-            If System.IO.Directory.Exists(deletepathifany) = True Then
+            If System.IO.Directory.Exists(bookFolderPath) = True Then
                 Dim response As DialogResult _
-                    = CType(MsgBox("Sure you want to remove this ebook from library?" & vbCrLf & deletepathifany,
+                    = CType(MsgBox("Sure you want to remove this ebook from library?" & vbCrLf & bookFolderPath,
                     MsgBoxStyle.YesNo, "ePub Library"), DialogResult)
                 If response = DialogResult.Yes Then
-                    System.IO.Directory.Delete(deletepathifany, True)
+                    System.IO.Directory.Delete(bookFolderPath, True)
                 End If
             End If
         Catch ex As Exception
@@ -594,8 +593,8 @@ Public Class ePubPageViewerUserControl
         End Try
 
         Try
-            Dim allImages As HtmlElement = WebBrowser2.Document.Body
-            allImages.Style = allImages.Style & ";zoom:80%"
+            Dim body As HtmlElement = WebBrowser2.Document.Body
+            body.Style = body.Style & ";zoom:80%"
 
         Catch ex As Exception
 
@@ -605,8 +604,8 @@ Public Class ePubPageViewerUserControl
             Dim getallimgtags As HtmlElementCollection = Me.WebBrowser2.Document.Images
 
             For Each allbodytags In getallimgtags
-                allbodytags.SetAttribute("width", CStr(120))
-                allbodytags.SetAttribute("Height", CStr(120))
+                allbodytags.SetAttribute("width", "120")
+                allbodytags.SetAttribute("Height", "120")
             Next
         Catch ex As Exception
 
@@ -676,7 +675,7 @@ Public Class ePubPageViewerUserControl
     Public Function changeExtension(ByVal originalsrc As String, ByVal dirsrc As String, ByVal ofname As String, ByVal ofext As String) As String
         Dim newsrc As String = originalsrc
         Dim dsrc As String = dirsrc & "\" & ofname & ofext
-        Dim nschmtml As String = dirsrc & "\" & ofname & ".htm"
+        Dim htmPath As String = dirsrc & "\" & ofname & ".htm"
         Try
 
             If ofext.ToLower = ".htm" Then
@@ -690,10 +689,10 @@ Public Class ePubPageViewerUserControl
             ElseIf ofext.ToLower = ".xps" Then
                 newsrc = dsrc
             Else
-                If IO.File.Exists(nschmtml) = False Then
-                    System.IO.File.Copy(dsrc, nschmtml, True)
+                If IO.File.Exists(htmPath) = False Then
+                    System.IO.File.Copy(dsrc, htmPath, True)
                 End If
-                newsrc = nschmtml
+                newsrc = htmPath
             End If
 
         Catch ex As Exception
@@ -848,18 +847,18 @@ Public Class ePubPageViewerUserControl
     ''' when there is no document to measure.
     ''' </summary>
     Public Function checkifthewebareatoosmall() As Boolean
-        Dim tooscaleb As Boolean = False
+        Dim tooSmall As Boolean = False
         Try
-            Dim thewebbrowerheight As Integer = WebBrowser1.Height
-            Dim tagwidth2 As Integer = WebBrowser1.Document.Body.ScrollRectangle.Height
-            Dim toscale As Integer = Math.Round(thewebbrowerheight - (WebBrowser1.Height * 0.03))
-            If tagwidth2 < toscale Then
-                tooscaleb = True
+            Dim browserHeight As Integer = WebBrowser1.Height
+            Dim contentHeight As Integer = WebBrowser1.Document.Body.ScrollRectangle.Height
+            Dim minHeight As Integer = Math.Round(browserHeight - (WebBrowser1.Height * 0.03))
+            If contentHeight < minHeight Then
+                tooSmall = True
             End If
         Catch ex As Exception
 
         End Try
-        Return tooscaleb
+        Return tooSmall
     End Function
     ''' <summary>
     ''' Each tick moves the page down by scrollscalespeed pixels. If ScrollTop has not changed since
@@ -909,13 +908,13 @@ Public Class ePubPageViewerUserControl
     Public Sub gotonextpage()
 
         Try
-            Dim lastpageStr As String = CStr(0)
+            Dim pageSrc As String = "0"
             If CDbl(ToolStripTextBox1Goto.Text) = 0 Then
-                lastpageStr = pagearray(0).ToString()
+                pageSrc = pagearray(0).ToString()
             Else
-                lastpageStr = pagearray(CInt(ToolStripTextBox1Goto.Text)).ToString
+                pageSrc = pagearray(CInt(ToolStripTextBox1Goto.Text)).ToString
             End If
-            OpenPage(lastpageStr, CStr(0))
+            OpenPage(pageSrc, "0")
             ToolStripTextBox1Goto.Text = CStr(CDbl(ToolStripTextBox1Goto.Text) + 1)
 
         Catch ex As Exception
@@ -1107,8 +1106,8 @@ Public Class ePubPageViewerUserControl
 
             ' The box counts from 1, so box 5 opens pagearray(4). A box of 0, or text that is not
             ' a number, throws and is ignored.
-            Dim lastpageStr As String = pagearray(CInt(CDbl(ToolStripTextBox1Goto.Text) - 1)).ToString
-            OpenPage(lastpageStr, CStr(0))
+            Dim pageSrc As String = pagearray(CInt(CDbl(ToolStripTextBox1Goto.Text) - 1)).ToString
+            OpenPage(pageSrc, "0")
 
         Catch ex As Exception
 
@@ -1141,7 +1140,7 @@ Public Class ePubPageViewerUserControl
     Private Sub AddBookmarkToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddBookmarkToolStripMenuItem.Click
         Try
 
-            Dim bookmarkfilename As String = deletepathifany & "\bookmark.txt"
+            Dim bookmarkfilename As String = bookFolderPath & "\bookmark.txt"
 
             ' The offset is read first, so with no page loaded the throw leaves no file open.
             Dim location As Integer = WebBrowser1.Document.Body.ScrollTop
@@ -1164,7 +1163,7 @@ Public Class ePubPageViewerUserControl
     Private Sub ResumeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResumeToolStripMenuItem.Click
         Try
 
-            Dim bookmarkfilename As String = deletepathifany & "\bookmark.txt"
+            Dim bookmarkfilename As String = bookFolderPath & "\bookmark.txt"
             Using file As New System.IO.StreamReader(bookmarkfilename)
                 While file.Peek >= 0
                     Dim line As String = file.ReadLine
@@ -1194,14 +1193,14 @@ Public Class ePubPageViewerUserControl
     Private Sub ToolStripButton9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton9.Click
         Try
 
-            Dim lastpageStr As String = CStr(0)
-            Dim newint As String = CStr(CDbl(ToolStripTextBox1Goto.Text) - 1)
-            ' The box is lowered before the page opens, and the page opened is pagearray(newint -
+            Dim pageSrc As String = "0"
+            Dim newPageNo As String = CStr(CDbl(ToolStripTextBox1Goto.Text) - 1)
+            ' The box is lowered before the page opens, and the page opened is pagearray(newPageNo -
             ' 1). Example: box 4 becomes 3 and opens pagearray(2).
-            If CDbl(newint) > -1 Then
-                ToolStripTextBox1Goto.Text = newint
-                lastpageStr = pagearray(CInt(CDbl(newint) - 1)).ToString()
-                OpenPage(lastpageStr, CStr(0))
+            If CDbl(newPageNo) > -1 Then
+                ToolStripTextBox1Goto.Text = newPageNo
+                pageSrc = pagearray(CInt(CDbl(newPageNo) - 1)).ToString()
+                OpenPage(pageSrc, "0")
             End If
         Catch ex As Exception
 
@@ -1210,15 +1209,15 @@ Public Class ePubPageViewerUserControl
 
     Private Sub ToolStripButton10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton10.Click
         Try
-            Dim lastpageStr As String = CStr(0)
-            Dim newint As String = CStr(CDbl(ToolStripTextBox1Goto.Text) + 1)
+            Dim pageSrc As String = "0"
+            Dim newPageNo As String = CStr(CDbl(ToolStripTextBox1Goto.Text) + 1)
             ' The total label shows the last page index plus one, so the stop value is that label
             ' plus one. Example: with label 10, steps are allowed up to box 10. From box 10 the
             ' new value 11 equals 10 + 1 and nothing opens.
-            If CDbl(newint) <> CDbl(ToolStripLabel2totalpage.Text) + 1 Then
-                ToolStripTextBox1Goto.Text = newint
-                lastpageStr = pagearray(CInt(CDbl(newint) - 1)).ToString()
-                OpenPage(lastpageStr, CStr(0))
+            If CDbl(newPageNo) <> CDbl(ToolStripLabel2totalpage.Text) + 1 Then
+                ToolStripTextBox1Goto.Text = newPageNo
+                pageSrc = pagearray(CInt(CDbl(newPageNo) - 1)).ToString()
+                OpenPage(pageSrc, "0")
             End If
         Catch ex As Exception
 
