@@ -9,8 +9,6 @@ Imports System.Math
 Imports System.Media
 Imports System.Array
 Imports System.IO.StringReader
-Imports Autocomplete
-Imports ZLib
 Imports System.Windows.Input
 Imports System.Management
 Imports System.Xml

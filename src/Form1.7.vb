@@ -4,7 +4,6 @@ Imports System.ComponentModel
 Imports System.Runtime.InteropServices
 Imports System.Speech
 Imports System.Speech.Synthesis
-Imports System.Speech.Synthesis.TtsEngine
 Imports System.Drawing.Text
 Imports System.Drawing.Printing
 Imports System.Threading.Thread
