@@ -281,9 +281,9 @@ Partial Public Class Form1
                         Quest += "Click YES if you understand."
 
                         ' Once the user has answered Yes, the hint is not shown again.
-                        If iknowlah = True Then
+                        If copyHintUnderstood = True Then
                         ElseIf MsgBox(Quest, MsgBoxStyle.YesNo, "document no support export text") = MsgBoxResult.Yes Then
-                            iknowlah = True
+                            copyHintUnderstood = True
                         End If
 
                     End If

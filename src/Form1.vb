@@ -202,7 +202,7 @@ Partial Public Class Form1
     ''' </summary>
     Private bgSpeech As System.Threading.Thread
     Private StartedTextSelectedPosition As Integer
-    Private iknowlah As Boolean
+    Private copyHintUnderstood As Boolean
     Private TempWaveFile As String
     Private findnexttext As Integer
     Private stringToPrint As String
