@@ -149,10 +149,10 @@ Partial Public Class Form1
             ' below do not include it yet.
             Select Case e.KeyChar
                 Case " "
-                    ' A space speaks the field previourWord, which RichSetWordsData sets and
+                    ' A space speaks the field previousWord, which RichSetWordsData sets and
                     ' clears while prediction is on; with it off, the word before the caret.
-                    If Not EnableToolStripMenuItem.Checked Then previourWord = RichTextBox1.Text.Substring(0, RichTextBox1.SelectionStart).Split(" "c, ChrW(10)).Last()
-                    Richtextreadwordifnotfoundindictionary(previourWord)
+                    If Not EnableToolStripMenuItem.Checked Then previousWord = RichTextBox1.Text.Substring(0, RichTextBox1.SelectionStart).Split(" "c, ChrW(10)).Last()
+                    Richtextreadwordifnotfoundindictionary(previousWord)
                 Case "."
                 Case Chr(13)
                     ' Return leaves the whole Sub, so the block that clears TextBox1MouseKey does
@@ -741,7 +741,7 @@ Partial Public Class Form1
             ToolStripLabel7StatueText.Text = "[" + RichTextDetectedWord + "]"
             If RichTextDetectedWord <> " " Then
 
-                previourWord = RichTextDetectedWord
+                previousWord = RichTextDetectedWord
             Else
 
             End If
@@ -836,9 +836,9 @@ Partial Public Class Form1
                         If e.KeyCode = Keys.Enter Then
                         Else
                             TypeWhileSpeech2(masked_item, 100, 0)
-                            ' Clearing previourWord keeps the space handler in
+                            ' Clearing previousWord keeps the space handler in
                             ' RichTextAutoReadWithType from speaking this word again.
-                            previourWord = ""
+                            previousWord = ""
                         End If
 
 
@@ -846,12 +846,12 @@ Partial Public Class Form1
                 Else
                     If ToolStripMenuItem1Typingandspeak.CheckState = CheckState.Unchecked Then
                         If RichTextDetectedWord = " " Then
-                            If ListBox1Autocomplete.FindStringExact(masked_item) < 0 And previourWord.Length > 0 Then
+                            If ListBox1Autocomplete.FindStringExact(masked_item) < 0 And previousWord.Length > 0 Then
                                 If e.KeyCode = Keys.Enter Then
 
                                 Else
-                                    TypeWhileSpeech2(previourWord, 100, 0)
-                                    previourWord = ""
+                                    TypeWhileSpeech2(previousWord, 100, 0)
+                                    previousWord = ""
 
                                 End If
                             End If
@@ -876,13 +876,13 @@ Partial Public Class Form1
 
 
     ''' <summary>
-    ''' Speaks the word and clears the field previourWord, so it is not spoken twice.
+    ''' Speaks the word and clears the field previousWord, so it is not spoken twice.
     ''' </summary>
-    Sub Richtextreadwordifnotfoundindictionary(ByVal previourWord As String)
+    Sub Richtextreadwordifnotfoundindictionary(ByVal previousWord As String)
         Try
 
-            TypeWhileSpeech2(previourWord, 100, 0)
-            Me.previourWord = ""
+            TypeWhileSpeech2(previousWord, 100, 0)
+            Me.previousWord = ""
         Catch ex As Exception
 
         End Try

@@ -189,7 +189,7 @@ Partial Public Class Form1
     Private RichTextDetectedWord As String
     Private RichTextDetectedWordArray As System.Collections.ArrayList
     Private RichTextparagraph As String
-    Private previourWord As String
+    Private previousWord As String
     Private ListboxWordPredictionArrayList As System.Collections.ArrayList
     Private ListboxWordGuessArrayList As System.Collections.ArrayList
     Private selectTheTextFromBookmark As Integer
