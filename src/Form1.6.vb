@@ -109,10 +109,10 @@ Partial Public Class Form1
             ' Backspace and ESC stop the echo voice before the menu check, so speech can be
             ' stopped even with typing echo turned off.
             Select Case e.KeyChar
-                Case ChrW(8) 'backspace
+                Case ChrW(Keys.Back)
                     spDotNet2.SpeakAsyncCancelAll()
 
-                Case ChrW(27) 'escape key
+                Case ChrW(Keys.Escape)
                     spDotNet2.SpeakAsyncCancelAll()
 
 
@@ -123,8 +123,6 @@ Partial Public Class Form1
         If ToolStripMenuItem1Typingandspeak.Checked = False Then Exit Sub
 
         Try
-
-            Dim ss As String = ""
 
             Dim rteditor1 As System.Windows.Forms.RichTextBox = CType(sender, System.Windows.Forms.RichTextBox)
             RichTextBox1Sentence.Text = ""
@@ -137,7 +135,7 @@ Partial Public Class Form1
             End If
 
             Select Case e.KeyChar
-                Case ChrW(32)
+                Case ChrW(Keys.Space)
                     Dim w As String = ""
                     ' KeyPress fires before the space reaches the text, so the last word is the
                     ' one just finished. With "the cat sat" and the caret after "cat", t is "the
@@ -179,7 +177,7 @@ Partial Public Class Form1
                         TextBox1MouseKey.Text = ""
                     Case ChrW(Keys.Tab)
 
-                    Case ChrW(8)
+                    Case ChrW(Keys.Back)
                         If TextBox1MouseKey.TextLength > 0 Then TextBox1MouseKey.Text = TextBox1MouseKey.Text.Remove(TextBox1MouseKey.TextLength - 1, 1)
                     Case Else
                         TextBox1MouseKey.Text &= e.KeyChar
@@ -197,8 +195,7 @@ Partial Public Class Form1
         Try
             ' Both combo boxes take the same index, so they must list voices in the same order. An
             ' index past the end of TTS2ToolStripComboBox2 throws and is swallowed.
-            Dim gind As String = CStr(ToolStripSpWhileTypeComboBox2.SelectedIndex)
-            TTS2ToolStripComboBox2.SelectedIndex = CInt(gind)
+            TTS2ToolStripComboBox2.SelectedIndex = ToolStripSpWhileTypeComboBox2.SelectedIndex
 
         Catch ex As Exception
 
@@ -209,18 +206,14 @@ Partial Public Class Form1
 
     Public ReadOnly Property arrayTabPageIndexfree() As Integer
         Get
-            Dim tp As Integer
             ' The first empty slot is returned. With every slot filled, or an empty list, the
             ' slot past the end is returned, so a caller never reuses a filled one.
             For k As Integer = 0 To arrayTabpage.Count - 1 Step 1
-                Dim oby As Object = arrayTabpage(k)
-                If oby Is Nothing Then
-                    tp = k
-                    Return tp
+                If arrayTabpage(k) Is Nothing Then
+                    Return k
                 End If
             Next
-            tp = arrayTabpage.Count
-            Return tp
+            Return arrayTabpage.Count
 
         End Get
 
@@ -339,16 +332,16 @@ Partial Public Class Form1
 
                     End With
 
-                    Dim epuuc As New ePubPageViewerUserControl
-                    With epuuc
+                    Dim epubViewer As New ePubPageViewerUserControl
+                    With epubViewer
                         .Dock = DockStyle.Fill
                         .OpenEpubFile = sPath
                         .OpenUseCache = epubcache
-                        AddHandler epuuc.SelectedText, AddressOf WpsToSpeech
-                        AddHandler epuuc.sPubTitle, AddressOf UpdateEPubTitle
+                        AddHandler epubViewer.SelectedText, AddressOf WpsToSpeech
+                        AddHandler epubViewer.sPubTitle, AddressOf UpdateEPubTitle
                     End With
 
-                    t.Controls.Add(epuuc)
+                    t.Controls.Add(epubViewer)
 
                     SwitchTooboxWebRich(TabPageCtrlRichWebPaf.epubpage)
                     addintoRecentList(sPath)
@@ -383,8 +376,7 @@ Partial Public Class Form1
                     End With
 
                     Dim rtb As New RichTextBox
-                    Dim rtf As RichTextBox = rtb
-                    With rtf
+                    With rtb
                         .Parent = t
                         .Dock = DockStyle.Fill
                         .AcceptsTab = True
@@ -410,8 +402,8 @@ Partial Public Class Form1
                         ElseIf sPath.ToLower.EndsWith("x") Then
                         Else
 
-                            Dim isecodeFormat As Encoding = GetTextEncodingFormat(sPath)
-                            Dim stextreader As New StreamReader(sPath, isecodeFormat)
+                            Dim textEncoding As Encoding = GetTextEncodingFormat(sPath)
+                            Dim stextreader As New StreamReader(sPath, textEncoding)
                             rtb.Text = stextreader.ReadToEnd
                             stextreader.Close()
 
@@ -430,14 +422,14 @@ Partial Public Class Form1
                     End If
                     SwitchTooboxWebRich(TabPageCtrlRichWebPaf.richtext)
                     addintoRecentList(sPath)
-                    AddHandler rtf.LinkClicked, AddressOf Link_Clicked
-                    AddHandler rtf.KeyPress, AddressOf RichTextAutoReadWithType
-                    AddHandler rtf.KeyUp, AddressOf RichTextAutoText
+                    AddHandler rtb.LinkClicked, AddressOf Link_Clicked
+                    AddHandler rtb.KeyPress, AddressOf RichTextAutoReadWithType
+                    AddHandler rtb.KeyUp, AddressOf RichTextAutoText
 
-                    AddHandler rtf.Click, AddressOf Rtf_Click
-                    AddHandler rtf.MouseDown, AddressOf RTF_MouseDown
-                    AddHandler rtf.DragEnter, AddressOf RichTextBox1_DragEnter
-                    AddHandler rtf.DragDrop, AddressOf richTextBox1_DragDrop
+                    AddHandler rtb.Click, AddressOf Rtf_Click
+                    AddHandler rtb.MouseDown, AddressOf RTF_MouseDown
+                    AddHandler rtb.DragEnter, AddressOf RichTextBox1_DragEnter
+                    AddHandler rtb.DragDrop, AddressOf richTextBox1_DragDrop
 
 
                     ' The label is added after the RichTextBox, so the editor stays at
@@ -468,8 +460,7 @@ Partial Public Class Form1
 
 
                     Dim wb As New WebBrowser
-                    Dim webc = wb
-                    With webc
+                    With wb
                         .Parent = t
                         .Dock = DockStyle.Fill
                         ' Suppresses script error dialogs from pages shown in this tab.
@@ -502,7 +493,6 @@ Partial Public Class Form1
 
                 ' A PDF page adds no controls to the tab.
                 Case TabPageCtrlRichWebPaf.pdfpage
-                    Dim resources As New System.ComponentModel.ComponentResourceManager(GetType(Form1))
 
                 Case TabPageCtrlRichWebPaf.wpfpage
                     With t
@@ -603,9 +593,9 @@ Partial Public Class Form1
         Try
 
             Dim selTabpage As TabPage = TabControl1.Controls(TabControl1.SelectedIndex)
-            Dim tpstrip As WebBrowser = CType(selTabpage.Controls(0), WebBrowser)
+            Dim browser As WebBrowser = CType(selTabpage.Controls(0), WebBrowser)
 
-            Dim htmlDoc As HtmlDocument = tpstrip.Document
+            Dim htmlDoc As HtmlDocument = browser.Document
             Dim ahref As HtmlElement = htmlDoc.ActiveElement
             Dim strLink As String = ahref.GetAttribute("href")
             Dim sLinkTarget As String = ahref.GetAttribute("target")
@@ -668,8 +658,7 @@ Partial Public Class Form1
     Sub TabPage_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         Try
 
-            Dim a As MouseButtons = e.Button
-            Select Case a
+            Select Case e.Button
                 Case MouseButtons.Left
                     MsgBox("left")
                 Case MouseButtons.Right
@@ -685,11 +674,10 @@ Partial Public Class Form1
             ' This button and the two below act only on web tabs; on any other tab they do
             ' nothing.
             Dim selTabpage As TabPage = TabControl1.Controls(TabControl1.SelectedIndex)
-            Dim oby As Object = selTabpage.Tag
-            Select Case oby
+            Select Case selTabpage.Tag
                 Case "web"
-                    Dim tpstrip As WebBrowser = CType(selTabpage.Controls(0), WebBrowser)
-                    tpstrip.GoHome()
+                    Dim browser As WebBrowser = CType(selTabpage.Controls(0), WebBrowser)
+                    browser.GoHome()
             End Select
         Catch ex As Exception
 
@@ -699,11 +687,10 @@ Partial Public Class Form1
     Private Sub ToolStripButton12_Click(sender As Object, e As EventArgs) Handles ToolStripButton12.Click
         Try
             Dim selTabpage As TabPage = TabControl1.Controls(TabControl1.SelectedIndex)
-            Dim oby As Object = selTabpage.Tag
-            Select Case oby
+            Select Case selTabpage.Tag
                 Case "web"
-                    Dim tpstrip As WebBrowser = CType(selTabpage.Controls(0), WebBrowser)
-                    tpstrip.Stop()
+                    Dim browser As WebBrowser = CType(selTabpage.Controls(0), WebBrowser)
+                    browser.Stop()
             End Select
         Catch ex As Exception
 
@@ -713,11 +700,10 @@ Partial Public Class Form1
     Private Sub ToolStripButton13_Click(sender As Object, e As EventArgs) Handles ToolStripButton13.Click
         Try
             Dim selTabpage As TabPage = TabControl1.Controls(TabControl1.SelectedIndex)
-            Dim oby As Object = selTabpage.Tag
-            Select Case oby
+            Select Case selTabpage.Tag
                 Case "web"
-                    Dim tpstrip As WebBrowser = CType(selTabpage.Controls(0), WebBrowser)
-                    tpstrip.GoBack()
+                    Dim browser As WebBrowser = CType(selTabpage.Controls(0), WebBrowser)
+                    browser.GoBack()
             End Select
         Catch ex As Exception
 
