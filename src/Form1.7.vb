@@ -21,10 +21,10 @@ Partial Public Class Form1
             tpage = TabControl1.Controls(TabControl1.SelectedIndex)
             Select Case tpage.Tag
                 Case "web"
-                    Dim bsb As WebBrowser
+                    Dim browser As WebBrowser
                     ' A tab tagged "web" is expected to hold its WebBrowser as the first control.
-                    bsb = tpage.Controls(0)
-                    bsb.GoForward()
+                    browser = tpage.Controls(0)
+                    browser.GoForward()
             End Select
         Catch ex As Exception
         End Try
@@ -36,9 +36,9 @@ Partial Public Class Form1
             tpage = TabControl1.Controls(TabControl1.SelectedIndex)
             Select Case tpage.Tag
                 Case "web"
-                    Dim bsb As WebBrowser
-                    bsb = tpage.Controls(0)
-                    bsb.Refresh()
+                    Dim browser As WebBrowser
+                    browser = tpage.Controls(0)
+                    browser.Refresh()
             End Select
         Catch ex As Exception
         End Try
@@ -51,9 +51,9 @@ Partial Public Class Form1
             tpage = TabControl1.Controls(TabControl1.SelectedIndex)
             Select Case tpage.Tag
                 Case "web"
-                    Dim bsb As WebBrowser
-                    bsb = tpage.Controls(0)
-                    bsb.ShowPageSetupDialog()
+                    Dim browser As WebBrowser
+                    browser = tpage.Controls(0)
+                    browser.ShowPageSetupDialog()
             End Select
         Catch ex As Exception
 
@@ -66,9 +66,9 @@ Partial Public Class Form1
             tpage = TabControl1.Controls(TabControl1.SelectedIndex)
             Select Case tpage.Tag
                 Case "web"
-                    Dim bsb As WebBrowser
-                    bsb = tpage.Controls(0)
-                    bsb.ShowPrintDialog()
+                    Dim browser As WebBrowser
+                    browser = tpage.Controls(0)
+                    browser.ShowPrintDialog()
             End Select
         Catch ex As Exception
 
@@ -81,9 +81,9 @@ Partial Public Class Form1
             tpage = TabControl1.Controls(TabControl1.SelectedIndex)
             Select Case tpage.Tag
                 Case "web"
-                    Dim bsb As WebBrowser
-                    bsb = tpage.Controls(0)
-                    bsb.ShowPrintPreviewDialog()
+                    Dim browser As WebBrowser
+                    browser = tpage.Controls(0)
+                    browser.ShowPrintPreviewDialog()
             End Select
         Catch ex As Exception
 
@@ -96,9 +96,9 @@ Partial Public Class Form1
             tpage = TabControl1.Controls(TabControl1.SelectedIndex)
             Select Case tpage.Tag
                 Case "web"
-                    Dim bsb As WebBrowser
-                    bsb = tpage.Controls(0)
-                    bsb.Print()
+                    Dim browser As WebBrowser
+                    browser = tpage.Controls(0)
+                    browser.Print()
             End Select
         Catch ex As Exception
 
@@ -143,10 +143,10 @@ Partial Public Class Form1
 #Region "Web Labe Text and Document Load Events Handles "
     Public Sub StatusTextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
-            Dim bsb As WebBrowser
-            bsb = sender
+            Dim browser As WebBrowser
+            browser = sender
             With ToolStripLabel7StatueText
-                .Text = bsb.StatusText
+                .Text = browser.StatusText
             End With
         Catch ex As Exception
 
@@ -156,10 +156,10 @@ Partial Public Class Form1
     Public Sub Navigated(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserNavigatedEventArgs)
         Try
             ToolStripProgressBar1.Visible = False
-            Dim bsb As WebBrowser
-            bsb = sender
+            Dim browser As WebBrowser
+            browser = sender
             With ToolStripLabel7StatueText
-                .Text = bsb.StatusText
+                .Text = browser.StatusText
             End With
         Catch ex As Exception
 
@@ -169,10 +169,10 @@ Partial Public Class Form1
     Public Sub Navigating(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserNavigatingEventArgs)
         Try
             ToolStripProgressBar1.Visible = True
-            Dim bsb As WebBrowser
-            bsb = sender
+            Dim browser As WebBrowser
+            browser = sender
             ' The offline notice appears on every navigation while the browser is offline.
-            If bsb.IsOffline Then
+            If browser.IsOffline Then
                 MsgBox("You currently working offline. To connect, please click Work Offline on Internet Explorer file menu.", vbInformation, "")
             End If
             With ToolStripLabel7StatueText
@@ -220,32 +220,28 @@ Partial Public Class Form1
     Private Sub DocumentCompleted(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs)
         Try
             TextBox1sPath.Text = e.Url.ToString()
-            Dim axw As WebBrowser
-            axw = sender
+            Dim browser As WebBrowser
+            browser = sender
             Dim tp As TabPage
-            tp = axw.Parent
+            tp = browser.Parent
             tp.ToolTipText = e.Url.ToString
-            tp.Text = axw.DocumentTitle
+            tp.Text = browser.DocumentTitle
             ' Only addresses ending in .xps change the tab image. Other pages keep the image they
             ' already had.
             If e.Url.ToString.ToLower.EndsWith(".xps") Then
                 tp.ImageIndex = 12
             End If
             ' The mouse-up and link hooks go on the browser whose document has completed.
-            Dim bsb As WebBrowser
-            bsb = axw
-            Dim doc As HtmlDocument = bsb.Document
-            Dim ok As HtmlElement
-            Dim bdylink As HtmlElement = bsb.Document.Body
+            Dim link As HtmlElement
+            Dim body As HtmlElement = browser.Document.Body
 
             ' Mouse-up on the body triggers reading the selection aloud (IE_BodyMouseUp).
-            bdylink.AttachEventHandler("onmouseup", AddressOf IE_BodyMouseUp)
+            body.AttachEventHandler("onmouseup", AddressOf IE_BodyMouseUp)
 
-            Dim linklicks As HtmlElementCollection = bsb.Document.Links
-            For Each ok In linklicks
-                ok.AttachEventHandler("onclick", AddressOf LinkClicked)
+            Dim links As HtmlElementCollection = browser.Document.Links
+            For Each link In links
+                link.AttachEventHandler("onclick", AddressOf LinkClicked)
             Next
-            doc = Nothing
         Catch ex As Exception
 
         End Try
@@ -314,9 +310,9 @@ Partial Public Class Form1
             My.Computer.Clipboard.SetText(" ")
             Dim tpage As TabPage
             tpage = TabControl1.Controls(TabControl1.SelectedIndex)
-            Dim bsb As WebBrowser
-            bsb = tpage.Controls(0)
-            Dim doc As HtmlDocument = bsb.Document
+            Dim browser As WebBrowser
+            browser = tpage.Controls(0)
+            Dim doc As HtmlDocument = browser.Document
             Dim hcmd As Object = Nothing
             doc.ExecCommand("Copy", False, hcmd)
             Dim iehtmlText As String = GetTextDataFromClipboard()
@@ -383,8 +379,8 @@ Partial Public Class Form1
             tpage = sender
 
             GetHtmlTextFromAxWebbrower(tpage)
-            Dim dosText As String = My.Computer.Clipboard.GetText()
-            MsgBox(dosText)
+            Dim clipboardText As String = My.Computer.Clipboard.GetText()
+            MsgBox(clipboardText)
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -399,8 +395,8 @@ Partial Public Class Form1
             Dim doc As HtmlDocument = CType(sender, WebBrowser).Document
             Dim hcmd As Object = Nothing
             doc.ExecCommand("Copy", False, hcmd)
-            Dim dosText As String = My.Computer.Clipboard.GetText()
-            Me.Text = dosText
+            Dim clipboardText As String = My.Computer.Clipboard.GetText()
+            Me.Text = clipboardText
         Catch ex As Exception
         End Try
 
@@ -430,8 +426,7 @@ Partial Public Class Form1
             End With
             ' A cancelled dialog opens nothing.
             If filed.ShowDialog = DialogResult.OK Then
-                Dim structuredataFi As String = filed.FileName
-                OpenTheFileToTabPage(structuredataFi, False)
+                OpenTheFileToTabPage(filed.FileName, False)
             End If
         Catch ex As Exception
 
@@ -451,8 +446,7 @@ Partial Public Class Form1
                 .Filter = "docX eBook(*.docx)|*.docx"
             End With
             If filed.ShowDialog = DialogResult.OK Then
-                Dim structuredataFi As String = filed.FileName
-                OpenTheFileToTabPage(structuredataFi, False)
+                OpenTheFileToTabPage(filed.FileName, False)
             End If
         Catch ex As Exception
 
@@ -484,8 +478,7 @@ Partial Public Class Form1
                 .Filter = "Pdf Document(*.pdf)|*.pdf"
             End With
             If filed.ShowDialog = DialogResult.OK Then
-                Dim structuredataFi As String = filed.FileName
-                convertpdftotext(structuredataFi)
+                convertpdftotext(filed.FileName)
             End If
 
         Catch ex As Exception
@@ -507,21 +500,21 @@ Partial Public Class Form1
             Dim pdftexe As String = "pdftotext.exe"
             ' The converter is started by its full path in the application folder, which is also
             ' the working directory (Mono looks for a bare name in the current directory only).
-            Dim pathincxpdftotext As String = Application.StartupPath
+            Dim pdftotextFolder As String = Application.StartupPath
             ' Both paths are quoted so that spaces in them survive as single arguments.
             Dim argus As String = Chr(34) & spath & "" & Chr(34) & " " & Chr(34) & saveto & Chr(34)
             Dim proStartInfo As New ProcessStartInfo
             With proStartInfo
-                .WorkingDirectory = pathincxpdftotext
-                .FileName = pathincxpdftotext & "\" & pdftexe
+                .WorkingDirectory = pdftotextFolder
+                .FileName = pdftotextFolder & "\" & pdftexe
                 .Arguments = argus
                 .CreateNoWindow = True
                 .WindowStyle = ProcessWindowStyle.Minimized
             End With
-            Dim vpro As Process = Process.Start(proStartInfo)
+            Dim converter As Process = Process.Start(proStartInfo)
             ' WaitForExit and the 3000 ms sleep both run on the UI thread, so the window does not
             ' respond until the converter ends and three more seconds pass.
-            vpro.WaitForExit()
+            converter.WaitForExit()
 
             Sleep(3000)
         Catch ex As Exception
@@ -544,8 +537,7 @@ Partial Public Class Form1
                 .Filter = "ePub eBook(*.epub)|*.epub"
             End With
             If filed.ShowDialog = DialogResult.OK Then
-                Dim structuredataFi As String = filed.FileName
-                OpenTheFileToTabPage(structuredataFi, False)
+                OpenTheFileToTabPage(filed.FileName, False)
             End If
         Catch ex As Exception
 
