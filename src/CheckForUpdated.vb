@@ -1,5 +1,5 @@
 ''' <summary>
-''' Tells of a newer version and what is new in it, as Form1.chechupdate hands them in.
+''' Tells of a newer version and what is new in it, as Form1.CheckForUpdate hands them in.
 ''' </summary>
 Public Class CheckForUpdated
 

@@ -467,7 +467,7 @@ Partial Public Class Form1
 
         End Try
     End Sub
-    Public Sub chechupdate()
+    Public Sub CheckForUpdate()
         Try
             ' The timeout string "60" is converted to a 60 ms ping timeout. If the host does not
             ' answer, no update check is made.
