@@ -124,8 +124,8 @@ Partial Public Class Form1
         LoadeBookFolder()
         Try
             ' IntPtr.Size is 4 in a 32-bit process and 8 in a 64-bit one, so the title shows the
-            ' process bitness. The string-to-number comparison relies on VB's implicit conversion.
-            Select Case IntPtr.Size.ToString
+            ' process bitness.
+            Select Case IntPtr.Size
                 Case 4
                     Me.Text += " ( 32-bit )"
                 Case 8
@@ -148,7 +148,7 @@ Partial Public Class Form1
             ' Each subfolder of eBook is one named collection. If the eBook folder is missing, the
             ' exception is caught and the list stays empty.
             For Each item In Directory.GetDirectories(eBookPath)
-                ToolStripComboBox2eBook.Items.Add(Path.GetFileName(item).ToString)
+                ToolStripComboBox2eBook.Items.Add(Path.GetFileName(item))
             Next
             If ToolStripComboBox2eBook.Items.Count > 0 Then
                 ' Setting the index raises SelectedIndexChanged, which loads the first
@@ -221,10 +221,10 @@ Partial Public Class Form1
     Private Sub AddCurrentOpenDocumentToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AddCurrentOpenDocumentToolStripMenuItem.Click
         Try
             Dim EbookNewitem As eBookAddItemsForm
-            Dim xTable As TabPage
+            Dim selTabpage As TabPage
             Dim currentFile As String
-            xTable = TabControl1.Controls(TabControl1.SelectedIndex)
-            currentFile = xTable.Text
+            selTabpage = TabControl1.Controls(TabControl1.SelectedIndex)
+            currentFile = selTabpage.Text
             ' The tab caption becomes the default title with every character not allowed in a file
             ' name removed.
             Dim invalids() As Char = System.IO.Path.GetInvalidFileNameChars()
@@ -245,8 +245,8 @@ Partial Public Class Form1
                 ' The counter is updated before the new table is added and the file is written, so
                 ' the saved file holds both the raised counter and the link that used it.
                 dsEbook.Tables("counter").Rows(0).Item("TableCounter") = newtableID
-                Dim testable As DataTable = Createebooktable("p" & newtableID, Title, Description, link)
-                dsEbook.Tables.Add(testable)
+                Dim linkTable As DataTable = Createebooktable("p" & newtableID, Title, Description, link)
+                dsEbook.Tables.Add(linkTable)
                 Dim ItemLoad As String = ToolStripComboBox2eBook.Items(ToolStripComboBox2eBook.SelectedIndex).ToString
                 Dim data_path As String = Application.StartupPath & "\eBook\" & ItemLoad & "\data.xml"
                 ' WriteXml writes the whole DataSet over data.xml, not just the new link.
@@ -268,8 +268,8 @@ Partial Public Class Form1
                 Dim link As String = EbookNewitem.GetLink
                 Dim newtableID As String = eBookID()
                 dsEbook.Tables("counter").Rows(0).Item("TableCounter") = newtableID
-                Dim testable As DataTable = Createebooktable("p" & newtableID, Title, Description, link)
-                dsEbook.Tables.Add(testable)
+                Dim linkTable As DataTable = Createebooktable("p" & newtableID, Title, Description, link)
+                dsEbook.Tables.Add(linkTable)
                 Dim ItemLoad As String = ToolStripComboBox2eBook.Items(ToolStripComboBox2eBook.SelectedIndex).ToString
                 Dim data_path As String = Application.StartupPath & "\eBook\" & ItemLoad & "\data.xml"
                 dsEbook.WriteXml(data_path)
@@ -281,39 +281,39 @@ Partial Public Class Form1
     End Sub
     Public Function Createebooktable(ByVal tablename As String, ByVal LinkTitle As String, ByVal LinkDescription As String, ByVal LinkAddress As String) As DataTable
 
-        Dim testable As New DataTable(tablename)
+        Dim table As New DataTable(tablename)
         Try
             ' All three columns reject DBNull. If building the row fails, the table is still
             ' returned, possibly with no row.
-            Dim temp As DataColumn = testable.Columns.Add("LinkTitle", Type.GetType("System.String"))
+            Dim temp As DataColumn = table.Columns.Add("LinkTitle", Type.GetType("System.String"))
             temp.AllowDBNull = False
-            temp = testable.Columns.Add("LinkDescription", Type.GetType("System.String"))
+            temp = table.Columns.Add("LinkDescription", Type.GetType("System.String"))
             temp.AllowDBNull = False
-            temp = testable.Columns.Add("LinkAddress", Type.GetType("System.String"))
+            temp = table.Columns.Add("LinkAddress", Type.GetType("System.String"))
             temp.AllowDBNull = False
 
-            Dim dr As DataRow = testable.NewRow()
+            Dim dr As DataRow = table.NewRow()
             dr.Item("LinkTitle") = LinkTitle
             dr.Item("LinkDescription") = LinkDescription
             dr.Item("LinkAddress") = LinkAddress
-            testable.Rows.Add(dr)
+            table.Rows.Add(dr)
         Catch ex As Exception
 
         End Try
-        Return testable
+        Return table
     End Function
     Public Function CreateebookIDtable(ByVal tablename As String, ByVal TableCounter As String) As DataTable
-        Dim testable As New DataTable(tablename)
+        Dim table As New DataTable(tablename)
         Try
-            Dim temp As DataColumn = testable.Columns.Add("TableCounter", Type.GetType("System.String"))
+            Dim temp As DataColumn = table.Columns.Add("TableCounter", Type.GetType("System.String"))
             temp.AllowDBNull = False
-            Dim dr As DataRow = testable.NewRow()
+            Dim dr As DataRow = table.NewRow()
             dr.Item("TableCounter") = TableCounter
-            testable.Rows.Add(dr)
+            table.Rows.Add(dr)
         Catch ex As Exception
 
         End Try
-        Return testable
+        Return table
 
     End Function
     Public Sub eBookDeleteTable(ByVal IDs As String)
@@ -399,7 +399,6 @@ Partial Public Class Form1
         Try
             Dim newName As String
             Dim eBookPath As String = Application.StartupPath & "\eBook\"
-            Dim eBookPathManipalite As String = Application.StartupPath & "\eBook\"
             newName = InputBox("Enter the new Resource name")
             If newName.Trim.Length > 0 Then
                 eBookPath += newName
@@ -410,11 +409,11 @@ Partial Public Class Form1
                     Dim newBook As New DataSet("eBook")
                     ' A new collection starts with counter "1" and one starter link "p1". The
                     ' first link added after it gets ID "3", as table "p3".
-                    Dim tblID = CreateebookIDtable("counter", "1")
-                    newBook.Tables.Add(tblID)
+                    Dim counterTable = CreateebookIDtable("counter", "1")
+                    newBook.Tables.Add(counterTable)
 
-                    Dim testable = Createebooktable("p1", "TxtReaderXpress", "TxtReaderXpress software can convert any text to audio.", "http://www.vendor.example")
-                    newBook.Tables.Add(testable)
+                    Dim linkTable = Createebooktable("p1", "TxtReaderXpress", "TxtReaderXpress software can convert any text to audio.", "http://www.vendor.example")
+                    newBook.Tables.Add(linkTable)
                     newBook.WriteXml(eBookPath & "\data.xml")
                     ToolStripComboBox2eBook.Items.Add(newName)
                 Else
