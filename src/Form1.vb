@@ -212,7 +212,7 @@ Partial Public Class Form1
     Private TypingSpeedCounter As Integer
     ''' <summary>
     ''' A dictation grammar takes part in recognition only after it is passed to LoadGrammar on the
-    ''' engine above.
+    ''' recognition engine.
     ''' </summary>
     Private dictationGrammar As System.Speech.Recognition.DictationGrammar
     Private ComputeLocalizationDefaultEnglish As System.Data.DataSet
