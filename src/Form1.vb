@@ -189,7 +189,7 @@ Partial Public Class Form1
     Private RichTextDetectedWord As String
     Private RichTextDetectedWordArray As System.Collections.ArrayList
     Private RichTextparagraph As String
-    Private previourWord As String
+    Private previousWord As String
     Private ListboxWordPredictionArrayList As System.Collections.ArrayList
     Private ListboxWordGuessArrayList As System.Collections.ArrayList
     Private selectTheTextFromBookmark As Integer
@@ -202,7 +202,7 @@ Partial Public Class Form1
     ''' </summary>
     Private bgSpeech As System.Threading.Thread
     Private StartedTextSelectedPosition As Integer
-    Private iknowlah As Boolean
+    Private copyHintUnderstood As Boolean
     Private TempWaveFile As String
     Private findnexttext As Integer
     Private stringToPrint As String
@@ -212,7 +212,7 @@ Partial Public Class Form1
     Private TypingSpeedCounter As Integer
     ''' <summary>
     ''' A dictation grammar takes part in recognition only after it is passed to LoadGrammar on the
-    ''' engine above.
+    ''' recognition engine.
     ''' </summary>
     Private dictationGrammar As System.Speech.Recognition.DictationGrammar
     Private ComputeLocalizationDefaultEnglish As System.Data.DataSet
