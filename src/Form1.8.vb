@@ -878,7 +878,7 @@ Partial Public Class Form1
         Try
             ' The side panel expands only while it is narrower than 125 pixels.
             If Me.Panel2Left.Width < 125 Then
-                ExpendTabCtrl2()
+                ExpandTabCtrl2()
             End If
         Catch ex As Exception
 

@@ -12,7 +12,7 @@ Imports System.ComponentModel
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private Sub ExpendTabCtrl2()
+    Private Sub ExpandTabCtrl2()
         Try
 
             ' 420 is the expanded width. contractCtrl2 collapses the panel back to 25.
@@ -31,7 +31,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ToolStripButton20_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        ExpendTabCtrl2()
+        ExpandTabCtrl2()
     End Sub
 
     Private Sub ToolStripButton21_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -39,10 +39,10 @@ Partial Public Class Form1
     End Sub
 
     Sub contractCtrl2()
-        'left contral to explorer
+        'left control to explorer
         Me.Panel2Left.Width = 25
         Me.Splitter3.Enabled = False
-        ' This mirrors ExpendTabCtrl2, hiding TabControl2 under the same OS version test.
+        ' This mirrors ExpandTabCtrl2, hiding TabControl2 under the same OS version test.
         If My.Computer.Info.OSVersion.StartsWith("5") Then
             Me.TabControl2.Alignment = TabAlignment.Top
             Me.TabControl2.Visible = False
@@ -388,8 +388,8 @@ Partial Public Class Form1
             End If
         Catch ex As Exception
         End Try
-        ' This block runs after the printer check only if that check completed without an
-        ' exception.
+        ' This block runs when the printer check found the writer, and also when that check
+        ' threw, because its Catch is empty.
         Try
             Dim curfile As String = AdobeReader & "\"
             Dim pinfo As ProcessStartInfo = New ProcessStartInfo
