@@ -266,7 +266,7 @@ Partial Public Class Form1
     ''' or a first child that isn't a RichTextBox, the exception reaches the calling click
     ''' handler, which then prints nothing.
     ''' </summary>
-    Private Sub ReadFile() Handles PrintDocument1.BeginPrint
+    Private Sub ReadTextToPrint() Handles PrintDocument1.BeginPrint
         Dim tp As TabPage
         tp = TabControl1.Controls.Item(TabControl1.SelectedIndex)
         Dim rtb As RichTextBox
@@ -292,13 +292,13 @@ Partial Public Class Form1
     End Sub
 
     Private Sub printDocument1_EndPrint(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.EndPrint
-        ' Clearing here is safe: ReadFile fills the text again when the next job begins.
+        ' Clearing here is safe: ReadTextToPrint fills the text again when the next job begins.
         stringToPrint = ""
     End Sub
 
     Private Sub PrintFormToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintFormToolStripMenuItem.Click
         Try
-            ReadFile()
+            ReadTextToPrint()
             ' This prints straight to the default settings without showing PrintDialog1.
             PrintDocument1.Print()
         Catch ex As Exception
@@ -307,7 +307,7 @@ Partial Public Class Form1
 
     Private Sub PrintPreviewToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintPreviewToolStripMenuItem.Click
         Try
-            ReadFile()
+            ReadTextToPrint()
             ' Mono's preview leaves its own print controller on the document, so the printer's one
             ' is put back for the next print.
             Dim printer As System.Drawing.Printing.PrintController = PrintDocument1.PrintController
@@ -353,8 +353,7 @@ Partial Public Class Form1
 
     Public Sub addfile(ByVal t As FileManagerTreeView, ByVal en As TreeNode, Optional ByVal GotSubFolder As Boolean = False, Optional ByVal sPath As String = "")
         Dim sFilter As String
-        Dim Files As String()
-        Dim Dirs() As String
+        Dim Patterns() As String
         Dim sPattern As String
 
         Try
@@ -372,10 +371,10 @@ Partial Public Class Form1
                         addSubFolder(en, sMyPath)
                     End If
 
-                    Dirs = sFilter.Split(";")
+                    Patterns = sFilter.Split(";")
 
                     With en
-                        For Each sPattern In Dirs
+                        For Each sPattern In Patterns
                             For Each sFile In System.IO.Directory.GetFiles(sMyPath, sPattern)
                                 Dim n As TreeNode
                                 n = en.Nodes.Add(IO.Path.GetFileName(sFile))
@@ -481,8 +480,6 @@ Partial Public Class Form1
                     n.ImageIndex = 23
                     n = Nothing
 
-                    Dim sTemp As String = ""
-
                     ' The node's text must equal the bookmark subfolder name, because it is joined
                     ' onto BookmarkPath to find the files.
                     Dim sPath1 As String = BookmarkPath & "\" & en.Text
@@ -510,8 +507,6 @@ Partial Public Class Form1
                     n.ImageIndex = 23
                     n = Nothing
 
-                    Dim sTemp As String = ""
-
                     ' This branch reads .xml files from IEFavPath, while the ieFavFile branch
                     ' reads .url files from the user's Favorites folder. Both tag their nodes
                     ' "xmlIEFav".
@@ -533,7 +528,6 @@ Partial Public Class Form1
                     End With
 
                 Case FileManagerTreeView.ieFavFile
-                    Dim sTemp As String = ""
                     ' The node's text is taken as a subfolder name under the Favorites folder.
                     Dim sPath1 As String = System.Environment.GetFolderPath(System.Environment.SpecialFolder.Favorites) & "\" & en.Text
                     With en
@@ -592,13 +586,11 @@ Partial Public Class Form1
 
                 Case FileManagerTreeView.RecentFile
 
-                    Dim sTemp As String = ""
                     ' Entries are read as strings. Ones without an extension are skipped, and the
                     ' rest are trimmed before use.
                     For Each File In RecentFileDocumentArray
-                        sTemp = File
-                        If System.IO.Path.HasExtension(sTemp) Then
-                            addfile(FileManagerTreeView.MyRecentFile, en, False, sTemp.ToString.Trim)
+                        If System.IO.Path.HasExtension(File) Then
+                            addfile(FileManagerTreeView.MyRecentFile, en, False, File.Trim)
                         End If
                     Next
 
@@ -670,7 +662,6 @@ Partial Public Class Form1
                         n = Nothing
                     Next
 
-                    Dim sTemp As String = ""
                     With en
                         For Each sFile In System.IO.Directory.GetFiles(System.Environment.GetFolderPath(System.Environment.SpecialFolder.Favorites), "*.url")
                             Dim n1 As TreeNode
