@@ -23,7 +23,7 @@ Partial Public Class Form1
                addfolder(FileManagerTreeView.Computer, e.Node)
                e.Node.SelectedImageIndex = 8
                ' Clearing the selection lets a later click on this same node raise AfterSelect
-               ' again and reload the drives.
+               ' again, to browse for another folder.
                TreeView1FolderManager.SelectedNode = Nothing
 
             Case "folder"
@@ -140,12 +140,12 @@ Partial Public Class Form1
          Dim PageTabPage As TabPage = TabControl1.Controls(TabControl1.SelectedIndex)
          ' The page's first control is expected to be a RichTextBox. Any other control makes the
          ' cast throw.
-         Dim rictexbox As RichTextBox = PageTabPage.Controls(0)
+         Dim rtb As RichTextBox = PageTabPage.Controls(0)
          If OpenFileDialog2.ShowDialog = DialogResult.OK Then
             Dim img As New Bitmap(OpenFileDialog2.FileName)
             ' The picture goes in through the clipboard, replacing whatever the user had copied.
             My.Computer.Clipboard.SetImage(img)
-            rictexbox.Paste()
+            rtb.Paste()
          End If
       Catch ex As Exception
          ShowMessage(ex.Message, "")
@@ -177,12 +177,12 @@ Partial Public Class Form1
    Private Sub AddBookmarkToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles AddBookmarkToolStripMenuItem.Click
       Try
          Dim PageTabPage As TabPage = TabControl1.Controls(TabControl1.SelectedIndex)
-         Dim rictexbox As RichTextBox = PageTabPage.Controls(0)
+         Dim rtb As RichTextBox = PageTabPage.Controls(0)
          Dim selectionID As Integer = 0
-         If rictexbox.SelectedText.Length > 0 Then
-            selectionID = rictexbox.SelectionStart
+         If rtb.SelectedText.Length > 0 Then
+            selectionID = rtb.SelectionStart
          Else
-            selectionID = rictexbox.SelectionStart
+            selectionID = rtb.SelectionStart
          End If
 
          Dim fullpath As String = TextBox1sPath.Text
@@ -232,7 +232,7 @@ Partial Public Class Form1
    Private Sub ResumeToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles ResumeToolStripMenuItem.Click
       Try
          Dim PageTabPage As TabPage = TabControl1.Controls(TabControl1.SelectedIndex)
-         Dim rictexbox As RichTextBox = PageTabPage.Controls(0)
+         Dim rtb As RichTextBox = PageTabPage.Controls(0)
 
          Dim fullpath As String = TextBox1sPath.Text
          If Not File.Exists(fullpath) Then
@@ -276,9 +276,9 @@ Partial Public Class Form1
          ' position is not taken.
          If Not String.Equals(markedfile, fullpath, StringComparison.OrdinalIgnoreCase) Then Return
 
-         rictexbox.SelectionStart = selectionID
+         rtb.SelectionStart = selectionID
          ' Highlights five characters from the saved position so the reader can find the spot.
-         rictexbox.SelectionLength = 5
+         rtb.SelectionLength = 5
 
       Catch ex As Exception
 
@@ -289,11 +289,11 @@ Partial Public Class Form1
       Try
          Dim selectionID As Integer = 0
          Dim PageTabPage As TabPage = TabControl1.Controls(TabControl1.SelectedIndex)
-         Dim rictexbox As RichTextBox = PageTabPage.Controls(0)
-         If rictexbox.SelectedText.Length > 0 Then
-            selectionID = rictexbox.SelectionStart
+         Dim rtb As RichTextBox = PageTabPage.Controls(0)
+         If rtb.SelectedText.Length > 0 Then
+            selectionID = rtb.SelectionStart
          Else
-            selectionID = rictexbox.SelectionStart
+            selectionID = rtb.SelectionStart
          End If
 
          Dim rtfFileName As String = Path.GetFileName(PageTabPage.Text)
@@ -372,7 +372,7 @@ Partial Public Class Form1
       End Try
    End Sub
 
-   Private Sub TextBox1sPath_Enter(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles TextBox1sPath.KeyDown
+   Private Sub TextBox1sPath_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles TextBox1sPath.KeyDown
       Try
          ' Enter in the address box acts like the navigate button.
          If e.KeyCode = Keys.Enter Then
@@ -384,7 +384,7 @@ Partial Public Class Form1
       End Try
    End Sub
 
-   Private Sub ToolStripButton25_ItemClicked(sender As System.Object, e As System.EventArgs) Handles ToolStripButton25.Click
+   Private Sub ToolStripButton25_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripButton25.Click
       Try
 
          Dim PageTabPage As TabPage = TabControl1.Controls(TabControl1.SelectedIndex)
@@ -479,10 +479,10 @@ Partial Public Class Form1
          Dim PageTabPage As TabPage = TabControl1.Controls(TabControl1.SelectedIndex)
          Select Case PageTabPage.Tag
             Case "web"
-               Dim rtfFileName As String = PageTabPage.Text
+               Dim tabTitle As String = PageTabPage.Text
 
                Dim dataSet As DataSet = New DataSet("ieFav")
-               Dim dataTable As DataTable = New DataTable(rtfFileName)
+               Dim dataTable As DataTable = New DataTable(tabTitle)
                Dim dataColumn As DataColumn
 
                dataColumn = dataTable.Columns.Add("ieFileName", Type.GetType("System.String"))
@@ -493,7 +493,7 @@ Partial Public Class Form1
                dataColumn.AllowDBNull = False
 
                Dim dRow As DataRow = dataTable.NewRow()
-               dRow.Item("ieFileName") = rtfFileName.Trim
+               dRow.Item("ieFileName") = tabTitle.Trim
                ' The address comes from the path box, not the browser, so it is whatever the box
                ' holds at save time.
                dRow.Item("ieUrl") = TextBox1sPath.Text
@@ -507,11 +507,11 @@ Partial Public Class Form1
                   Directory.CreateDirectory(filepath)
                End If
 
-               Dim filename As String = filepath & "\" & rtfFileName & ".xml"
+               Dim filename As String = filepath & "\" & tabTitle & ".xml"
                Dim objStream As StreamWriter = New StreamWriter(filename)
                dataSet.WriteXml(objStream, XmlWriteMode.WriteSchema)
                objStream.Close()
-               ShowMessage(rtfFileName, "Succeeded")
+               ShowMessage(tabTitle, "Succeeded")
          End Select
       Catch ex As Exception
          ShowMessage(ex.Message, "error")
@@ -601,10 +601,6 @@ Partial Public Class Form1
    Sub CreateEnglishDictionary()
       Try
          englishDictionary = New ArrayList
-
-         Dim engDict As ArrayList = englishDictionary
-         ' Only the local is set to Nothing. The field keeps the new empty list.
-         engDict = Nothing
 
       Catch ex As Exception
 
