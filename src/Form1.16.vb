@@ -6,8 +6,8 @@ Partial Public Class Form1
     Private Sub ExportAsPictureToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim tabp As TabPage = TabControl1.Controls(TabControl1.SelectedIndex)
         Dim eh As Integration.ElementHost = tabp.Controls(0)
-        Dim treemain As WpfUserControl = eh.Child
-        Dim pageno As String = treemain.GetWPSCurrentViewPageIDno
+        Dim viewer As WpfUserControl = eh.Child
+        Dim pageno As String = viewer.GetWPSCurrentViewPageIDno
 
         Dim saveFileDialog1 As SaveFileDialog = New SaveFileDialog()
         saveFileDialog1.Filter = "Image Files(*.png)|*.png"
@@ -15,7 +15,7 @@ Partial Public Class Form1
 
         If saveFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             Dim savepath As String = saveFileDialog1.FileName
-            treemain.ExportWPSpageToPicture(pageno, savepath)
+            viewer.ExportWPSpageToPicture(pageno, savepath)
         End If
     End Sub
     Private Sub ExportXPSPageToPNGImageToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportXPSPageToPNGImageToolStripMenuItem.Click
@@ -27,8 +27,8 @@ Partial Public Class Form1
             ' action with its message.
             Dim tabp As TabPage = TabControl1.Controls(TabControl1.SelectedIndex)
             Dim eh As Integration.ElementHost = tabp.Controls(0)
-            Dim treemain As WpfUserControl = eh.Child
-            Dim pageno As String = treemain.GetWPSCurrentViewPageIDno
+            Dim viewer As WpfUserControl = eh.Child
+            Dim pageno As String = viewer.GetWPSCurrentViewPageIDno
 
             Dim saveFileDialog1 As SaveFileDialog = New SaveFileDialog()
             saveFileDialog1.Filter = "Image Files(*.png)|*.png"
@@ -38,7 +38,7 @@ Partial Public Class Form1
                 ' The export takes a zero-based index, as the export-all loop shows: index i is
                 ' saved under the name i + 1. The page number from the viewer is shifted down by
                 ' one. For example, "5" becomes index 4.
-                treemain.ExportWPSpageToPicture(pageno - 1, savepath)
+                viewer.ExportWPSpageToPicture(pageno - 1, savepath)
 
                 MsgBox("Page No : " & pageno & vbNewLine & "Output : " & savepath, MsgBoxStyle.Information, "Successful export xps page to image file")
 
@@ -53,8 +53,8 @@ Partial Public Class Form1
 
             Dim tabp As TabPage = TabControl1.Controls(TabControl1.SelectedIndex)
             Dim eh As Integration.ElementHost = tabp.Controls(0)
-            Dim treemain As WpfUserControl = eh.Child
-            Dim totalpagecount As Integer = treemain.GetWPStotalPageCount
+            Dim viewer As WpfUserControl = eh.Child
+            Dim totalpagecount As Integer = viewer.GetWPStotalPageCount
             Dim folderBrowser As New FolderBrowserDialog()
             folderBrowser.ShowNewFolderButton = True
             If folderBrowser.ShowDialog() = DialogResult.OK Then
@@ -71,7 +71,7 @@ Partial Public Class Form1
                 ' message reports 0 pages.
                 For i As Integer = 0 To totalpagecount - 1
                     sourcexpspath = folder & "\" & name & (i + 1) & ".png"
-                    treemain.ExportWPSpageToPicture(i, sourcexpspath)
+                    viewer.ExportWPSpageToPicture(i, sourcexpspath)
                 Next
                 ToolStripLabel7StatueText.Text = "Done." ' update label
                 MsgBox("Total Page : " & totalpagecount & vbNewLine & "Output : " & folder, MsgBoxStyle.Information, "Successful export all xps page to image file")
@@ -88,15 +88,15 @@ Partial Public Class Form1
 
             Dim tabp As TabPage = TabControl1.Controls(TabControl1.SelectedIndex)
             Dim eh As Integration.ElementHost = tabp.Controls(0)
-            Dim treemain As WpfUserControl = eh.Child
-            Dim pageno As String = treemain.GetWPSCurrentViewPageIDno
+            Dim viewer As WpfUserControl = eh.Child
+            Dim pageno As String = viewer.GetWPSCurrentViewPageIDno
 
             Dim saveFileDialog1 As SaveFileDialog = New SaveFileDialog()
             saveFileDialog1.Filter = "XPS Files(*.xps)|*.xps"
 
             If saveFileDialog1.ShowDialog() = DialogResult.OK Then
                 Dim savepath As String = saveFileDialog1.FileName
-                treemain.ExportWPSpageToXPSdoc(pageno - 1, savepath)
+                viewer.ExportWPSpageToXPSdoc(pageno - 1, savepath)
                 MsgBox("Page No : " & pageno & vbNewLine & "Output : " & savepath, MsgBoxStyle.Information, "Successful export xps page to xps file")
 
             End If
@@ -110,8 +110,8 @@ Partial Public Class Form1
 
             Dim tabp As TabPage = TabControl1.Controls(TabControl1.SelectedIndex)
             Dim eh As Integration.ElementHost = tabp.Controls(0)
-            Dim treemain As WpfUserControl = eh.Child
-            Dim totalpagecount As Integer = treemain.GetWPStotalPageCount
+            Dim viewer As WpfUserControl = eh.Child
+            Dim totalpagecount As Integer = viewer.GetWPStotalPageCount
             Dim folderBrowser As New FolderBrowserDialog()
             folderBrowser.ShowNewFolderButton = True
             If folderBrowser.ShowDialog() = DialogResult.OK Then
@@ -123,7 +123,7 @@ Partial Public Class Form1
                     ' listed alphabetically then follow page order up to 99999 pages, and they
                     ' match the numbered names the merge prompt asks for.
                     sourcexpspath = folder & "\" & String.Format("{0:D5}", i + 1) & ".xps"
-                    treemain.ExportWPSpageToXPSdoc(i, sourcexpspath)
+                    viewer.ExportWPSpageToXPSdoc(i, sourcexpspath)
                 Next
                 ToolStripLabel7StatueText.Text = "Done." ' update label
                 MsgBox("Total Page : " & totalpagecount & vbNewLine & "Output : " & folder, MsgBoxStyle.Information, "Successful export all xps page to xps file")
@@ -142,7 +142,7 @@ Partial Public Class Form1
             If ans = DialogResult.No Then Return
             Dim tabp As TabPage = TabControl1.Controls(TabControl1.SelectedIndex)
             Dim eh As Integration.ElementHost = tabp.Controls(0)
-            Dim treemain As WpfUserControl = eh.Child
+            Dim viewer As WpfUserControl = eh.Child
             Dim count As Integer = 0
 
             Dim folderBrowser As New FolderBrowserDialog()
@@ -152,7 +152,7 @@ Partial Public Class Form1
                 Dim folder As String = folderBrowser.SelectedPath
                 ' Counts only *.xps files at the top of the folder. This count is used only in the
                 ' message, and files later written to the output subfolder are not included.
-                count = System.IO.Directory.GetFiles(folder, "*.xps").Count.ToString()
+                count = System.IO.Directory.GetFiles(folder, "*.xps").Count
 
                 ' The output goes in a subfolder of the source folder. The top-level file search
                 ' does not look into it.
@@ -160,7 +160,7 @@ Partial Public Class Form1
                 If Not System.IO.Directory.Exists(outfolder) Then
                     System.IO.Directory.CreateDirectory(outfolder)
                 End If
-                treemain.RollupAllXpsDocIntoOne(folder, outfolder)
+                viewer.RollupAllXpsDocIntoOne(folder, outfolder)
                 ToolStripLabel7StatueText.Text = "Done." ' update label
                 MsgBox("Total Files : " & count & vbNewLine & "Output : " & outfolder, MsgBoxStyle.Information, "Successful Merge All XPS Document to single file")
 
@@ -174,17 +174,17 @@ Partial Public Class Form1
         Try
             Dim tabp As TabPage = TabControl1.Controls(TabControl1.SelectedIndex)
             Dim eh As Integration.ElementHost = tabp.Controls(0)
-            Dim treemain As WpfUserControl = eh.Child
+            Dim viewer As WpfUserControl = eh.Child
             ' The page total is taken before saving, and this value is the one the message
             ' reports.
-            Dim totalpagecount As Integer = treemain.GetWPStotalPageCount
+            Dim totalpagecount As Integer = viewer.GetWPStotalPageCount
 
             Dim saveFileDialog1 As SaveFileDialog = New SaveFileDialog()
             saveFileDialog1.Filter = "XPS Files(*.xps)|*.xps"
             If saveFileDialog1.ShowDialog() = DialogResult.OK Then
                 Dim savepath As String = saveFileDialog1.FileName
 
-                treemain.SaveCurrentXPSdoc(savepath)
+                viewer.SaveCurrentXPSdoc(savepath)
 
 
                 MsgBox("Total Page : " & totalpagecount & vbNewLine & "Output : " & savepath, MsgBoxStyle.Information, "Successful save xps document")
@@ -212,11 +212,11 @@ Partial Public Class Form1
         Try
             Dim tabp As TabPage = TabControl1.Controls(TabControl1.SelectedIndex)
             Dim eh As Integration.ElementHost = tabp.Controls(0)
-            Dim treemain As WpfUserControl = eh.Child
+            Dim viewer As WpfUserControl = eh.Child
 
             ' The box is filled from the viewer's own page number. The pageid argument is not read
             ' here.
-            ToolStripTextBox1_wpspageno.Text = treemain.GetWPSCurrentViewPageIDno
+            ToolStripTextBox1_wpspageno.Text = viewer.GetWPSCurrentViewPageIDno
             ToolStripLabel9ofTotalPage.Text = "of " & totalno
             ' The text is converted to a number for this test, so page 1 never overwrites the self
             ' bookmark. Text that is not a number throws, and the Catch skips the bookmark.
@@ -231,19 +231,18 @@ Partial Public Class Form1
         Try
             Dim tabp As TabPage = TabControl1.Controls(TabControl1.SelectedIndex)
             Dim eh As Integration.ElementHost = tabp.Controls(0)
-            Dim treemain As WpfUserControl = eh.Child
+            Dim viewer As WpfUserControl = eh.Child
 
             ' Text that is not a number throws here, and nothing is navigated.
             Dim goto_pageno As Integer = ToolStripTextBox1_wpspageno.Text
-            treemain.GotoPageNo = goto_pageno
+            viewer.GotoPageNo = goto_pageno
 
 
             ' This is a short busy loop on the UI thread. It does not yield, so no queued layout
             ' or render work runs during it.
             Threading.Thread.SpinWait(1000)
             ' Writes the number back in canonical form. For example, " 05" is shown as "5".
-            Dim sg As String = goto_pageno
-            ToolStripTextBox1_wpspageno.Text = sg
+            ToolStripTextBox1_wpspageno.Text = goto_pageno
         Catch ex As Exception
         End Try
     End Sub
@@ -260,10 +259,10 @@ Partial Public Class Form1
 
             Dim tabp As TabPage = TabControl1.Controls(TabControl1.SelectedIndex)
             Dim eh As Integration.ElementHost = tabp.Controls(0)
-            Dim treemain As WpfUserControl = eh.Child
-            pageid = treemain.GetWPSCurrentViewPageIDno
+            Dim viewer As WpfUserControl = eh.Child
+            pageid = viewer.GetWPSCurrentViewPageIDno
 
-            Dim tbfilename As String = treemain.getXPSfilename
+            Dim tbfilename As String = viewer.getXPSfilename
             ' One folder per document name keeps each document's bookmark files apart.
             Dim foldername As String = Application.StartupPath & "\xps\" + tbfilename
             If Not IO.Directory.Exists(foldername) Then
@@ -275,8 +274,8 @@ Partial Public Class Form1
             ' False means overwrite, so the file only ever holds the latest page.
             Dim writer As New IO.StreamWriter(foldername, False)
 
-            pageid = treemain.GetWPSCurrentViewPageIDno 'This function will get the page ID of it text(Goto And Selfbookmark with it text ID no)
-            writer.WriteLine("file=" & treemain.getdocumentpath)
+            pageid = viewer.GetWPSCurrentViewPageIDno 'This function will get the page ID of it text(Goto And Selfbookmark with it text ID no)
+            writer.WriteLine("file=" & viewer.getdocumentpath)
             writer.WriteLine("pageid=" & pageid)
 
             writer.Flush()
@@ -298,10 +297,10 @@ Partial Public Class Form1
 
             Dim tabp As TabPage = TabControl1.Controls(TabControl1.SelectedIndex)
             Dim eh As Integration.ElementHost = tabp.Controls(0)
-            Dim treemain As WpfUserControl = eh.Child
-            pageid = treemain.GetWPSCurrentViewPageIDno
+            Dim viewer As WpfUserControl = eh.Child
+            pageid = viewer.GetWPSCurrentViewPageIDno
 
-            Dim tbfilename As String = treemain.getXPSfilename
+            Dim tbfilename As String = viewer.getXPSfilename
             Dim foldername As String = Application.StartupPath & "\xps\" + tbfilename
             If Not IO.Directory.Exists(foldername) Then
                 IO.Directory.CreateDirectory(foldername)
@@ -310,8 +309,8 @@ Partial Public Class Form1
 
             Dim writer As New IO.StreamWriter(foldername, False)
 
-            pageid = treemain.GetWPSCurrentViewPageIDno 'This function will get the page ID of it text(Goto And Selfbookmark with it text ID no)
-            writer.WriteLine("file=" & treemain.getdocumentpath)
+            pageid = viewer.GetWPSCurrentViewPageIDno 'This function will get the page ID of it text(Goto And Selfbookmark with it text ID no)
+            writer.WriteLine("file=" & viewer.getdocumentpath)
             writer.WriteLine("pageid=" & pageid)
 
             writer.Flush()
@@ -329,8 +328,8 @@ Partial Public Class Form1
         Try
             Dim tabp As TabPage = TabControl1.Controls(TabControl1.SelectedIndex)
             Dim eh As Integration.ElementHost = tabp.Controls(0)
-            Dim treemain As WpfUserControl = eh.Child
-            Dim tbfilename As String = treemain.getXPSfilename
+            Dim viewer As WpfUserControl = eh.Child
+            Dim tbfilename As String = viewer.getXPSfilename
             Dim foldername As String = Application.StartupPath & "\xps\" + tbfilename
             ' The folder is created before reading, so it exists afterwards even when there is no
             ' bookmark file yet.
@@ -354,10 +353,9 @@ Partial Public Class Form1
 
             Reader.Close()
 
-            treemain.GotoPageNo = pageid
+            viewer.GotoPageNo = pageid
             Threading.Thread.SpinWait(1000)
-            Dim sg As String = pageid
-            ToolStripTextBox1_wpspageno.Text = sg
+            ToolStripTextBox1_wpspageno.Text = pageid
 
         Catch ex As Exception
         End Try
@@ -367,8 +365,8 @@ Partial Public Class Form1
         Try
             Dim tabp As TabPage = TabControl1.Controls(TabControl1.SelectedIndex)
             Dim eh As Integration.ElementHost = tabp.Controls(0)
-            Dim treemain As WpfUserControl = eh.Child
-            Dim tbfilename As String = treemain.getXPSfilename
+            Dim viewer As WpfUserControl = eh.Child
+            Dim tbfilename As String = viewer.getXPSfilename
             Dim foldername As String = Application.StartupPath & "\xps\" + tbfilename
             If Not IO.Directory.Exists(foldername) Then
                 IO.Directory.CreateDirectory(foldername)
@@ -387,10 +385,9 @@ Partial Public Class Form1
 
             Reader.Close()
 
-            treemain.GotoPageNo = pageid
+            viewer.GotoPageNo = pageid
             Threading.Thread.SpinWait(1000)
-            Dim sg As String = pageid
-            ToolStripTextBox1_wpspageno.Text = sg
+            ToolStripTextBox1_wpspageno.Text = pageid
         Catch ex As Exception
         End Try
     End Sub
@@ -399,8 +396,8 @@ Partial Public Class Form1
         Try
             Dim tabp As TabPage = TabControl1.Controls(TabControl1.SelectedIndex)
             Dim eh As Integration.ElementHost = tabp.Controls(0)
-            Dim treemain As WpfUserControl = eh.Child
-            treemain.DocumentViewer1.FirstPage()
+            Dim viewer As WpfUserControl = eh.Child
+            viewer.DocumentViewer1.FirstPage()
         Catch ex As Exception
         End Try
     End Sub
@@ -409,8 +406,8 @@ Partial Public Class Form1
         Try
             Dim tabp As TabPage = TabControl1.Controls(TabControl1.SelectedIndex)
             Dim eh As Integration.ElementHost = tabp.Controls(0)
-            Dim treemain As WpfUserControl = eh.Child
-            treemain.DocumentViewer1.LastPage()
+            Dim viewer As WpfUserControl = eh.Child
+            viewer.DocumentViewer1.LastPage()
         Catch ex As Exception
         End Try
     End Sub
@@ -419,8 +416,8 @@ Partial Public Class Form1
         Try
             Dim tabp As TabPage = TabControl1.Controls(TabControl1.SelectedIndex)
             Dim eh As Integration.ElementHost = tabp.Controls(0)
-            Dim treemain As WpfUserControl = eh.Child
-            treemain.DocumentViewer1.PreviousPage()
+            Dim viewer As WpfUserControl = eh.Child
+            viewer.DocumentViewer1.PreviousPage()
         Catch ex As Exception
         End Try
     End Sub
@@ -429,8 +426,8 @@ Partial Public Class Form1
         Try
             Dim tabp As TabPage = TabControl1.Controls(TabControl1.SelectedIndex)
             Dim eh As Integration.ElementHost = tabp.Controls(0)
-            Dim treemain As WpfUserControl = eh.Child
-            treemain.DocumentViewer1.NextPage()
+            Dim viewer As WpfUserControl = eh.Child
+            viewer.DocumentViewer1.NextPage()
         Catch ex As Exception
         End Try
     End Sub
@@ -438,18 +435,18 @@ Partial Public Class Form1
         Try
             Dim tabp As TabPage = TabControl1.Controls(TabControl1.SelectedIndex)
             Dim eh As Integration.ElementHost = tabp.Controls(0)
-            Dim treemain As WpfUserControl = eh.Child
+            Dim viewer As WpfUserControl = eh.Child
 
             Dim fontsetting As New System.Windows.Forms.FontDialog
             fontsetting.ShowColor = False
             fontsetting.ShowApply = False
             ' The size of 1 only seeds the dialog. Only the chosen font's name is used afterwards.
-            fontsetting.Font = New System.Drawing.Font(treemain.GetDocumentViewerFont, 1)
+            fontsetting.Font = New System.Drawing.Font(viewer.GetDocumentViewerFont, 1)
             If fontsetting.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 ' Only the family name is carried over. The size and style chosen in the dialog
                 ' are dropped.
                 Dim wpf_font As New System.Windows.Media.FontFamily(fontsetting.Font.Name)
-                treemain.DocumentViewer1.FontFamily = wpf_font
+                viewer.DocumentViewer1.FontFamily = wpf_font
             End If
         Catch ex As Exception
         End Try
@@ -458,9 +455,9 @@ Partial Public Class Form1
         Try
             Dim tabp As TabPage = TabControl1.Controls(TabControl1.SelectedIndex)
             Dim eh As Integration.ElementHost = tabp.Controls(0)
-            Dim treemain As WpfUserControl = eh.Child
+            Dim viewer As WpfUserControl = eh.Child
             ' Each click rotates by a fixed 90.
-            treemain.RotateXpsDoc(90)
+            viewer.RotateXpsDoc(90)
 
         Catch ex As Exception
         End Try
@@ -470,18 +467,18 @@ Partial Public Class Form1
         Try
             Dim tabp As TabPage = TabControl1.Controls(TabControl1.SelectedIndex)
             Dim eh As Integration.ElementHost = tabp.Controls(0)
-            Dim treemain As WpfUserControl = eh.Child
+            Dim viewer As WpfUserControl = eh.Child
 
             Dim changewpsxpspagesize As New ChangeXPSpaperSizeDialog1
             With changewpsxpspagesize
-                .paperheight = treemain.getdocumentHeight
-                .paperwidth = treemain.getdocumentWidth()
+                .paperheight = viewer.getdocumentHeight
+                .paperwidth = viewer.getdocumentWidth()
             End With
 
             If changewpsxpspagesize.ShowDialog() = DialogResult.OK Then
                 Dim getwidth As Integer = changewpsxpspagesize.Getwidth
                 Dim getheight As Integer = changewpsxpspagesize.Getheight
-                treemain.ChangeXpspapersize(getwidth, getheight)
+                viewer.ChangeXpspapersize(getwidth, getheight)
             End If
         Catch ex As Exception
         End Try
@@ -491,13 +488,13 @@ Partial Public Class Form1
         Try
             Dim tabp As TabPage = TabControl1.Controls(TabControl1.SelectedIndex)
             Dim eh As Integration.ElementHost = tabp.Controls(0)
-            Dim treemain As WpfUserControl = eh.Child
+            Dim viewer As WpfUserControl = eh.Child
             Dim dialog1 As New CreateWatermarkDialog1
             If dialog1.ShowDialog() = DialogResult.OK Then
                 Dim watermarktext As String = dialog1.getwatermarktext
                 Dim getcolor As Drawing.Color = dialog1.getcolor
 
-                treemain.CreateWpsWatermark(getcolor, watermarktext)
+                viewer.CreateWpsWatermark(getcolor, watermarktext)
             End If
         Catch ex As Exception
 
