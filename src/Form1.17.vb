@@ -44,19 +44,19 @@ Partial Public Class Form1
                 Case "pdf"
                 Case "web"
 
-                    Dim txtbox As WebBrowser = t.Controls.Item(0)
+                    Dim browser As WebBrowser = t.Controls.Item(0)
 
 
-                    Dim docx As HtmlDocument = txtbox.Document
+                    Dim htmlDoc As HtmlDocument = browser.Document
                     Dim valueStr As Object = "3"
                     Dim emptyObj As Object = Nothing
                     ' Select all first, because FontSize only changes the current selection.
                     ' Without this, only the text the user had selected would change size.
-                    docx.ExecCommand("SelectAll", False, emptyObj)
+                    htmlDoc.ExecCommand("SelectAll", False, emptyObj)
                     ' FontSize takes the HTML scale 1 to 7, so "3" through "7" here are scale
                     ' steps, not points or pixels.
-                    docx.ExecCommand("FontSize", False, valueStr)
-                    docx.ExecCommand("Unselect", False, emptyObj)
+                    htmlDoc.ExecCommand("FontSize", False, valueStr)
+                    htmlDoc.ExecCommand("Unselect", False, emptyObj)
 
             End Select
         Catch ex As Exception
@@ -75,15 +75,15 @@ Partial Public Class Form1
                 Case "pdf"
                 Case "web"
 
-                    Dim txtbox As WebBrowser = t.Controls.Item(0)
+                    Dim browser As WebBrowser = t.Controls.Item(0)
 
 
-                    Dim docx As HtmlDocument = txtbox.Document
+                    Dim htmlDoc As HtmlDocument = browser.Document
                     Dim valueStr As Object = "4"
                     Dim emptyObj As Object = Nothing
-                    docx.ExecCommand("SelectAll", False, emptyObj)
-                    docx.ExecCommand("FontSize", False, valueStr)
-                    docx.ExecCommand("Unselect", False, emptyObj)
+                    htmlDoc.ExecCommand("SelectAll", False, emptyObj)
+                    htmlDoc.ExecCommand("FontSize", False, valueStr)
+                    htmlDoc.ExecCommand("Unselect", False, emptyObj)
 
             End Select
         Catch ex As Exception
@@ -101,15 +101,15 @@ Partial Public Class Form1
 
                 Case "pdf"
                 Case "web"
-                    Dim txtbox As WebBrowser = t.Controls.Item(0)
+                    Dim browser As WebBrowser = t.Controls.Item(0)
 
 
-                    Dim docx As HtmlDocument = txtbox.Document
+                    Dim htmlDoc As HtmlDocument = browser.Document
                     Dim valueStr As Object = "5"
                     Dim emptyObj As Object = Nothing
-                    docx.ExecCommand("SelectAll", False, emptyObj)
-                    docx.ExecCommand("FontSize", False, valueStr)
-                    docx.ExecCommand("Unselect", False, emptyObj)
+                    htmlDoc.ExecCommand("SelectAll", False, emptyObj)
+                    htmlDoc.ExecCommand("FontSize", False, valueStr)
+                    htmlDoc.ExecCommand("Unselect", False, emptyObj)
 
             End Select
         Catch ex As Exception
@@ -126,15 +126,15 @@ Partial Public Class Form1
 
                 Case "pdf"
                 Case "web"
-                    Dim txtbox As WebBrowser = t.Controls.Item(0)
+                    Dim browser As WebBrowser = t.Controls.Item(0)
 
 
-                    Dim docx As HtmlDocument = txtbox.Document
+                    Dim htmlDoc As HtmlDocument = browser.Document
                     Dim valueStr As Object = "6"
                     Dim emptyObj As Object = Nothing
-                    docx.ExecCommand("SelectAll", False, emptyObj)
-                    docx.ExecCommand("FontSize", False, valueStr)
-                    docx.ExecCommand("Unselect", False, emptyObj)
+                    htmlDoc.ExecCommand("SelectAll", False, emptyObj)
+                    htmlDoc.ExecCommand("FontSize", False, valueStr)
+                    htmlDoc.ExecCommand("Unselect", False, emptyObj)
 
             End Select
         Catch ex As Exception
@@ -153,15 +153,15 @@ Partial Public Class Form1
                 Case "pdf"
                 Case "web"
 
-                    Dim txtbox As WebBrowser = t.Controls.Item(0)
+                    Dim browser As WebBrowser = t.Controls.Item(0)
 
 
-                    Dim docx As HtmlDocument = txtbox.Document
+                    Dim htmlDoc As HtmlDocument = browser.Document
                     Dim valueStr As Object = "7"
                     Dim emptyObj As Object = Nothing
-                    docx.ExecCommand("SelectAll", False, emptyObj)
-                    docx.ExecCommand("FontSize", False, valueStr)
-                    docx.ExecCommand("Unselect", False, emptyObj)
+                    htmlDoc.ExecCommand("SelectAll", False, emptyObj)
+                    htmlDoc.ExecCommand("FontSize", False, valueStr)
+                    htmlDoc.ExecCommand("Unselect", False, emptyObj)
 
             End Select
         Catch ex As Exception
@@ -179,11 +179,11 @@ Partial Public Class Form1
 
                 Case "pdf"
                 Case "web"
-                    Dim txtbox As WebBrowser = t.Controls.Item(0)
+                    Dim browser As WebBrowser = t.Controls.Item(0)
 
                     ' The leading ";" separates this from existing declarations. The later zoom
                     ' overrides earlier ones, but the style string grows with each click.
-                    txtbox.Document.Body.Style += ";zoom:50%"
+                    browser.Document.Body.Style += ";zoom:50%"
 
             End Select
         Catch ex As Exception
@@ -202,9 +202,9 @@ Partial Public Class Form1
                 Case "pdf"
                 Case "web"
 
-                    Dim txtbox As WebBrowser = t.Controls.Item(0)
+                    Dim browser As WebBrowser = t.Controls.Item(0)
 
-                    txtbox.Document.Body.Style += ";zoom:80%"
+                    browser.Document.Body.Style += ";zoom:80%"
 
             End Select
         Catch ex As Exception
@@ -222,9 +222,9 @@ Partial Public Class Form1
 
                 Case "pdf"
                 Case "web"
-                    Dim txtbox As WebBrowser = t.Controls.Item(0)
+                    Dim browser As WebBrowser = t.Controls.Item(0)
 
-                    txtbox.Document.Body.Style += ";zoom:100%"
+                    browser.Document.Body.Style += ";zoom:100%"
 
             End Select
         Catch ex As Exception
@@ -244,9 +244,9 @@ Partial Public Class Form1
                 Case "pdf"
                 Case "web"
 
-                    Dim txtbox As WebBrowser = t.Controls.Item(0)
+                    Dim browser As WebBrowser = t.Controls.Item(0)
 
-                    txtbox.Document.Body.Style += ";zoom:120%"
+                    browser.Document.Body.Style += ";zoom:120%"
 
             End Select
         Catch ex As Exception
@@ -265,9 +265,9 @@ Partial Public Class Form1
                 Case "pdf"
                 Case "web"
 
-                    Dim txtbox As WebBrowser = t.Controls.Item(0)
+                    Dim browser As WebBrowser = t.Controls.Item(0)
 
-                    txtbox.Document.Body.Style += ";zoom:150%"
+                    browser.Document.Body.Style += ";zoom:150%"
 
             End Select
         Catch ex As Exception
@@ -286,9 +286,9 @@ Partial Public Class Form1
                 Case "pdf"
                 Case "web"
 
-                    Dim txtbox As WebBrowser = t.Controls.Item(0)
+                    Dim browser As WebBrowser = t.Controls.Item(0)
 
-                    txtbox.Document.Body.Style += ";zoom:200%"
+                    browser.Document.Body.Style += ";zoom:200%"
 
             End Select
         Catch ex As Exception
@@ -472,7 +472,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Public Sub loaddefualtautocompleteDictionaryEnglishDefaultDatabase()
+    Public Sub loaddefaultautocompleteDictionaryEnglishDefaultDatabase()
         Try
 
 
@@ -490,27 +490,27 @@ Partial Public Class Form1
 
                 ' Create a new file stream in read mode.
                 Dim streamreader As New StreamReader(filePath, System.Text.Encoding.Unicode)
-                Dim SourceStream As String
+                Dim line As String
                 ' Read lines until we reach the end of file.
                 Do While streamreader.Peek() >= 0
 
 
 
-                    SourceStream = streamreader.ReadLine.Trim
+                    line = streamreader.ReadLine.Trim
 
                     ' Blank and whitespace-only lines are skipped.
-                    If SourceStream.Length > 0 Then
+                    If line.Length > 0 Then
 
 
-                        Dim indexcolonchar As Integer = SourceStream.IndexOf("=", 0)
+                        Dim equalsIndex As Integer = line.IndexOf("=", 0)
                         ' A line without "=" becomes a word with an empty translation, so it can
                         ' still be offered for autocomplete.
-                        If indexcolonchar <> -1 Then
-                            Dim foreignword As String = SourceStream.Substring(0, indexcolonchar).Trim
+                        If equalsIndex <> -1 Then
+                            Dim foreignword As String = line.Substring(0, equalsIndex).Trim
                             ' The slice starts at the "=" itself, so Replace strips it, along with
                             ' any other "=" in the translation. Trim runs before Replace, so "a =
                             ' b" gives the word "a" and the translation " b" with a leading space.
-                            Dim translateword As String = SourceStream.Substring(indexcolonchar, SourceStream.Length - indexcolonchar).Trim
+                            Dim translateword As String = line.Substring(equalsIndex, line.Length - equalsIndex).Trim
                             Dim itm As New Form1.DivDictionary(foreignword.Trim, translateword.Replace("=", ""))
 
 
@@ -518,7 +518,7 @@ Partial Public Class Form1
                             ' entry a second time. The list must already exist before this runs.
                             autocompleteDictionaryEnglishDefaultDatabase.Add(itm)
                         Else
-                            Dim itm As New Form1.DivDictionary(SourceStream.Trim, "".Replace("=", ""))
+                            Dim itm As New Form1.DivDictionary(line.Trim, "")
                             autocompleteDictionaryEnglishDefaultDatabase.Add(itm)
                         End If
                     End If
@@ -543,29 +543,29 @@ Partial Public Class Form1
 
                 ' Create a new file stream in read mode.
                 Dim streamreader As New StreamReader(filePath, System.Text.Encoding.Unicode)
-                Dim SourceStream As String
+                Dim line As String
                 ' Read lines until we reach the end of file.
                 Do While streamreader.Peek() >= 0
 
 
 
-                    SourceStream = streamreader.ReadLine.Trim
+                    line = streamreader.ReadLine.Trim
 
-                    If SourceStream.Length > 0 Then
+                    If line.Length > 0 Then
 
 
-                        Dim indexcolonchar As Integer = SourceStream.IndexOf("=", 0)
-                        If indexcolonchar <> -1 Then
-                            Dim foreignword As String = SourceStream.Substring(0, indexcolonchar).Trim
+                        Dim equalsIndex As Integer = line.IndexOf("=", 0)
+                        If equalsIndex <> -1 Then
+                            Dim foreignword As String = line.Substring(0, equalsIndex).Trim
                             ' The slice starts at the "=" itself, so Replace strips it, along with
                             ' any other "=" in the translation. Trim runs before Replace, so "a =
                             ' b" gives the word "a" and the translation " b" with a leading space.
-                            Dim translateword As String = SourceStream.Substring(indexcolonchar, SourceStream.Length - indexcolonchar).Trim
+                            Dim translateword As String = line.Substring(equalsIndex, line.Length - equalsIndex).Trim
                             Dim itm As New Form1.DivDictionary(foreignword.Trim, translateword.Replace("=", ""))
 
                             autocompleteDictionaryDatabase.Add(itm)
                         Else
-                            Dim itm As New Form1.DivDictionary(SourceStream.Trim, "".Replace("=", ""))
+                            Dim itm As New Form1.DivDictionary(line.Trim, "")
                             autocompleteDictionaryDatabase.Add(itm)
                         End If
                     End If

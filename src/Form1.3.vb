@@ -100,7 +100,7 @@ Partial Public Class Form1
         Try
             ' The pop-up's dictionaries are the folders under eDictionaries; the first is chosen.
             autocompleteDictionaryEnglishDefaultDatabase = New ArrayList
-            loaddefualtautocompleteDictionaryEnglishDefaultDatabase()
+            loaddefaultautocompleteDictionaryEnglishDefaultDatabase()
             Dim eDictionaryFolders As String() = Directory.GetDirectories(eDictionaries)
             Array.Sort(eDictionaryFolders)
             For Each folder As String In eDictionaryFolders
