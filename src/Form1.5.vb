@@ -762,7 +762,7 @@ Partial Public Class Form1
 
                     If CheckBox1showallWordPrediction.CheckState = CheckState.Unchecked Then
 
-                        If DirectCast(item, String).StartsWith(masked_item) Then
+                        If item.StartsWith(masked_item) Then
 
                             RichTextDetectedWordArray.Add(item)
 
@@ -932,8 +932,7 @@ Partial Public Class Form1
             If (masked_item.Length > 0) Then
                 ' The query runs lazily inside the For Each. A failing cast or lookup there throws
                 ' before the rebinding, so the catch leaves the old list shown.
-                Dim db_query1 = From word As DivDictionary In autocompleteDictionaryDatabase _
-                                Let item As DivDictionary = DirectCast(word, DivDictionary) _
+                Dim db_query1 = From item As DivDictionary In autocompleteDictionaryDatabase _
                                 Where item.getdivWord.StartsWith(masked_item, StringComparison.CurrentCultureIgnoreCase) _
                                 Select item
 
