@@ -755,10 +755,7 @@ Partial Public Class Form1
                                 Where item.StartsWith(masked_item, StringComparison.CurrentCultureIgnoreCase) _
                                 Select item
 
-                Dim query1 = From elem In db_query1 _
-                             Select elem
-
-                For Each item In query1
+                For Each item In db_query1
 
                     If CheckBox1showallWordPrediction.CheckState = CheckState.Unchecked Then
 
@@ -900,10 +897,7 @@ Partial Public Class Form1
                                 Where DirectCast(item, String).StartsWith(masked_item, StringComparison.CurrentCultureIgnoreCase) _
                                 Select item
 
-                Dim query1 = From elem In db_query1 _
-                             Select elem
-
-                For Each item In query1
+                For Each item In db_query1
 
 
                     ListboxWordPredictionArrayList.Add(item)
@@ -936,10 +930,7 @@ Partial Public Class Form1
                                 Where item.getdivWord.StartsWith(masked_item, StringComparison.CurrentCultureIgnoreCase) _
                                 Select item
 
-                Dim query1 = From elem In db_query1 _
-                             Select elem
-
-                For Each item As DivDictionary In query1
+                For Each item As DivDictionary In db_query1
 
 
                     ListboxWordGuessArrayList.Add(item.getdivWord)
