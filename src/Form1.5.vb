@@ -101,7 +101,7 @@ Partial Public Class Form1
             RichTextBox1Sentence.Text = ""
             ' Backspace stops only the second synthesizer. Escape stops both, dropping queued
             ' speech as well as current speech.
-            If AscW(e.KeyChar) = 8 Then
+            If AscW(e.KeyChar) = Keys.Back Then
                 If (spDotNet2.State = SynthesizerState.Speaking) Then
                     spDotNet2.SpeakAsyncCancelAll()
                 Else
@@ -110,7 +110,7 @@ Partial Public Class Form1
                 End If
             End If
 
-            If AscW(e.KeyChar) = 27 Then
+            If AscW(e.KeyChar) = Keys.Escape Then
                 If (spDotNet2.State = SynthesizerState.Speaking) Then
                     spDotNet2.SpeakAsyncCancelAll()
                 Else
@@ -317,7 +317,6 @@ Partial Public Class Form1
                         ''''Checking last word have space or not start
                         If (SecondParagraphText(CountBackword - 1) = " ") Then
                             Dim secondParagraphLastWordDetcFlg = False
-                            Dim secondCalcuationStart As Integer = 0
                             Dim secondDeteCount = CountBackword - 1
 
                             ' Stops on the previous space or at index 0. secondDeteCount is left
@@ -348,7 +347,6 @@ Partial Public Class Form1
                         End If
 
                         If (SecondParagraphText.Length = CountBackword) Then
-                            Dim lastFullDeteCountStart As Integer = 0
                             Dim detetctcount = CountBackword - 1
                             Dim secondParagraphLastFullWordDetcFlg As Boolean = False
                             While (Not secondParagraphLastFullWordDetcFlg)
@@ -385,7 +383,6 @@ Partial Public Class Form1
 
                             Dim secondParagraphLastWordDetcFlg As Boolean = False
                             Dim secondDeteCount = CountBackword - 1
-                            Dim secondCalcuationStart As Integer = 0
 
                             While (Not secondParagraphLastWordDetcFlg)
                                 If (secondDeteCount <> 0) Then
@@ -506,12 +503,12 @@ Partial Public Class Form1
         End Try
     End Sub
     ''Rich TextAuto changes on 16-Feb2017 start
-    Sub RichTextWordsDetectAction(ByVal DetectedWord As String, ByVal startpoint As String, ByVal textlenght As String, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Sub RichTextWordsDetectAction(ByVal DetectedWord As String, ByVal startpoint As String, ByVal textLength As String, ByVal e As System.Windows.Forms.KeyEventArgs)
         ' Order matters: RichSetWordsData normalises RichTextDetectedWord and fills the list
         ' before the replace range is stored.
         RichTextDetectedWord = DetectedWord
         RichSetWordsData(e)
-        RichTextReplaceLocation(startpoint, textlenght)
+        RichTextReplaceLocation(startpoint, textLength)
     End Sub
     Sub RichTextAutoTextold2(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         Try
@@ -875,11 +872,11 @@ Partial Public Class Form1
     ''' <summary>
     ''' Speaks the word and clears the field previourWord, so it is not spoken twice.
     ''' </summary>
-    Sub Richtextreadwordifnotfoundindictionary(ByVal previourWord As String)
+    Sub Richtextreadwordifnotfoundindictionary(ByVal word As String)
         Try
 
-            TypeWhileSpeech2(previourWord, 100, 0)
-            Me.previourWord = ""
+            TypeWhileSpeech2(word, 100, 0)
+            previourWord = ""
         Catch ex As Exception
 
         End Try
