@@ -73,7 +73,7 @@ Partial Public Class Form1
                 Directory.CreateDirectory(IEFavPath)
             End If
             showhideSentence()
-            LoadSpdotNet3()
+            LoadVoiceNames()
             LoadEnglsihWordLiast()
             GetSampleEncoding()
             listAllGoogleDictionaryLang()

@@ -248,15 +248,15 @@ Partial Public Class Form1
     Private WithEvents spDotNet3 As Speech.Synthesis.SpeechSynthesizer
     ' Iterate through the set of voices and display them.
 
-    Private Sub LoadSpdotNet3()
+    Private Sub LoadVoiceNames()
 
         Try
             ' Voice names are read from spDotNet. spDotNetTTs and both combo boxes receive them in
             ' the same order, which keeps their indices parallel.
             For Each v As InstalledVoice In spDotNet.GetInstalledVoices
                 spDotNetTTs.Add(v.VoiceInfo.Name)
-                ToolStripSpWhileTypeComboBox2.Items.Add(New String(v.VoiceInfo.Name))
-                TTS2ToolStripComboBox2.Items.Add(New String(v.VoiceInfo.Name))
+                ToolStripSpWhileTypeComboBox2.Items.Add(v.VoiceInfo.Name)
+                TTS2ToolStripComboBox2.Items.Add(v.VoiceInfo.Name)
                 ' This selects the first voice as soon as one exists.
                 If ToolStripSpWhileTypeComboBox2.Items.Count > 0 Then
                     ToolStripSpWhileTypeComboBox2.SelectedIndex = 0
@@ -342,11 +342,9 @@ Partial Public Class Form1
     Public Sub spDotNet2_SpeakProgress(ByVal sender As Object, ByVal e As System.Speech.Synthesis.SpeakProgressEventArgs) Handles spDotNet2.SpeakProgress, spDotNet3.SpeakProgress
 
 
-        Dim ss As String
         Try
 
-            ss = GroupBox4ReadingArea.Text
-            Select Case ss
+            Select Case GroupBox4ReadingArea.Text
                 Case "Reading"
                     GroupBox4ReadingArea.Text = "Reading --"
 
@@ -398,8 +396,7 @@ Partial Public Class Form1
                     rtfbox.SelectionLength = e.CharacterCount
             End Select
 
-            Dim ss As String = GroupBox4ReadingArea.Text
-            Select Case ss
+            Select Case GroupBox4ReadingArea.Text
                 Case "Reading"
                     GroupBox4ReadingArea.Text = "Reading --"
 
@@ -542,8 +539,7 @@ Partial Public Class Form1
                         ' If the comparison throws, the character just before the caret is spoken
                         ' instead.
                         Dim selstart As Integer = rtb.SelectionStart
-                        Dim temptxt As String = rtb.Text.Substring(selstart - 1, 1).Trim
-                        AddedText = temptxt
+                        AddedText = rtb.Text.Substring(selstart - 1, 1).Trim
                     End Try
                 Else
                     AddedText = rtb.Text
