@@ -16,9 +16,6 @@ Imports System.Speech.Recognition
 Imports System.Collections.Generic
 Imports System.Text.RegularExpressions
 Imports System.Media
-Imports TxtReaderXpress.TextMining2.Sastrawi
-Imports TxtReaderXpress.TextMining2.Sastrawi.Stemmer
-Imports TxtReaderXpress.TextMining2.Sastrawi.Stemmer.Context
 
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
@@ -104,7 +101,7 @@ Partial Public Class Form1
     ''' Lists the dictionaries (the folders under StartupPath\dictionaries) in ToolStripDictionaries
     ''' and chooses English, which loads the English word list; the update item loads it again.
     ''' </summary>
-    Sub LoadEnglsihWordLiast() Handles UpdatedEnglishWordListToolStripMenuItem.Click
+    Sub LoadEnglishWordList() Handles UpdatedEnglishWordListToolStripMenuItem.Click
         Try
             ToolStripDictionaries.Items.Clear()
             For Each folder As String In Directory.GetDirectories(Application.StartupPath & "\dictionaries")
@@ -269,10 +266,10 @@ Partial Public Class Form1
     End Sub
     
     ''' <summary>
-    ''' A non-empty Seaching overrides both the list selection and the text box. The text box is
+    ''' A non-empty searchText overrides both the list selection and the text box. The text box is
     ''' used only when nothing is selected in the list.
     ''' </summary>
-    Public Sub GoogleDicViewResultInWebBrower(lbox As ListBox, Optional Seaching As String = "")
+    Public Sub GoogleDicViewResultInWebBrowser(lbox As ListBox, Optional searchText As String = "")
         Try
             Dim s As String = ""
             If lbox.SelectedItem Is Nothing Then
@@ -280,8 +277,8 @@ Partial Public Class Form1
             Else
                 s = lbox.Items(lbox.SelectedIndex).ToString
             End If
-            If Seaching.Length > 0 Then
-                s = Seaching
+            If searchText.Length > 0 Then
+                s = searchText
             End If
             ' The combo index is used directly as an index into GoogleDictionaryLang, so both must
             ' stay in the same order.
@@ -512,9 +509,9 @@ Partial Public Class Form1
         Try
             Select Case TabControl4.SelectedIndex
                 Case 0
-                    GoogleDicViewResultInWebBrower(ListBox1EnglishWord)
+                    GoogleDicViewResultInWebBrowser(ListBox1EnglishWord)
                 Case 1
-                    GoogleDicViewResultInWebBrower(ListBox1WordPrediction)
+                    GoogleDicViewResultInWebBrowser(ListBox1WordPrediction)
             End Select
         Catch ex As Exception
 
@@ -536,14 +533,14 @@ Partial Public Class Form1
         Try
             Dim s As String = ListBox1EnglishWord.Items(ListBox1EnglishWord.SelectedIndex).ToString
             Dim Lang As String = GoogleDictionaryLang(ToolStripComboBox2GoogleDictionaryLang.SelectedIndex)
-            TranslateTextGoogleDictinary(s, Lang)
+            TranslateTextGoogleDictionary(s, Lang)
 
         Catch ex As Exception
 
         End Try
     End Sub   
    
-    Public Sub TranslateTextGoogleDictinary(ByVal input As String, ByVal languagePair1 As String)
+    Public Sub TranslateTextGoogleDictionary(ByVal input As String, ByVal languagePair1 As String)
         Try
             Dim uri As New StringBuilder
             With uri
@@ -593,7 +590,7 @@ Partial Public Class Form1
 
 
     End Sub
-    Public Sub ResetWebBroweser()
+    Public Sub ResetWebBrowser()
         Try
             ' ScriptErrorsSuppressed is set before any navigation, so the new control never shows
             ' script error dialogs. DocumentCompleted is attached again because handlers belong to
@@ -688,7 +685,7 @@ Partial Public Class Form1
     ''' separate phrases. For example, "red" and "dark, blue" yield "red", "dark" and " blue".
     ''' </summary>
     Public Function EnglishWordStringbuilderChoices() As Choices
-        Dim colors = New Choices()
+        Dim wordChoices = New Choices()
         Dim s1 As New StringBuilder
         For i As Integer = 0 To DicDatabase.Count - 1
             With s1
@@ -699,8 +696,8 @@ Partial Public Class Form1
             End With
         Next
         Dim s() As String = s1.ToString.Split(",")
-        colors.Add(s)
-        Return colors
+        wordChoices.Add(s)
+        Return wordChoices
     End Function
 
 

@@ -74,7 +74,7 @@ Partial Public Class Form1
             End If
             showhideSentence()
             LoadVoiceNames()
-            LoadEnglsihWordLiast()
+            LoadEnglishWordList()
             GetSampleEncoding()
             listAllGoogleDictionaryLang()
             listAllGoogleTransCode()
