@@ -25,13 +25,13 @@ Partial Public Class Form1
 
                 ' For the line "French 'fr'" the split gives "French ", "fr" and "", so the name
                 ' is "French" and the code is "fr".
-                Dim oldLine() As String = LineContents.Split(New Char() {"'"c})
+                Dim lineParts() As String = LineContents.Split(New Char() {"'"c})
                 ' Lines without an apostrophe add nothing anywhere, so the three lists keep the
                 ' same count.
-                If oldLine.Length > 1 Then
-                    GoogleLangID.Add(oldLine(1).Trim)
-                    ToolStripComboBox2GoogleTransFrom.Items.Add(oldLine(0).Trim)
-                    ToolStripComboBox2GoogleTransTo.Items.Add(oldLine(0).Trim)
+                If lineParts.Length > 1 Then
+                    GoogleLangID.Add(lineParts(1).Trim)
+                    ToolStripComboBox2GoogleTransFrom.Items.Add(lineParts(0).Trim)
+                    ToolStripComboBox2GoogleTransTo.Items.Add(lineParts(0).Trim)
                 End If
             Loop
             fs.Close()
@@ -331,11 +331,10 @@ Partial Public Class Form1
 
     End Sub
     ''' <summary>
-    ''' The text to look up is Seaching when it is given. Otherwise it is the selected list item,
+    ''' The text to look up is searchText when it is given. Otherwise it is the selected list item,
     ''' and with no selection it is the trimmed text of TextBox1MouseKey.
     ''' </summary>
-    Public Sub GoogleTranslateSelectedText(ByVal lbox As ListBox, Optional Seaching As String = "")
-        Dim Valid As Boolean = True
+    Public Sub GoogleTranslateSelectedText(ByVal lbox As ListBox, Optional searchText As String = "")
         Dim InputText As String = ""
 
         If lbox.SelectedItem Is Nothing Then
@@ -343,8 +342,8 @@ Partial Public Class Form1
         Else
             InputText = lbox.Items(lbox.SelectedIndex).ToString
         End If
-        If Seaching.Length > 0 Then
-            InputText = Seaching
+        If searchText.Length > 0 Then
+            InputText = searchText
         End If
 
         Try
@@ -355,7 +354,7 @@ Partial Public Class Form1
                 Case False
                     Me.ToolStripLabel7StatueText.Text = "not connected!"
                     Exit Try
-                Case Valid
+                Case True
             End Select
         Catch ex As Exception
 
@@ -508,16 +507,16 @@ Partial Public Class Form1
     'wave to text
     Private Sub ToolStripMenuItem7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem7.Click
         Try
-            Dim gg As New WaveToTextDialog1
-            gg.ShowDialog()
-            If gg.DialogResult = Windows.Forms.DialogResult.OK Then
+            Dim dialog As New WaveToTextDialog1
+            dialog.ShowDialog()
+            If dialog.DialogResult = Windows.Forms.DialogResult.OK Then
                 ' Waits one second on the UI thread, then opens the fixed-name file in the startup
                 ' folder. The same name is reused on every run.
                 Thread.Sleep(1000)
-                Dim filequ As String = Application.StartupPath & "\wavTotxt.rtf"
+                Dim filePath As String = Application.StartupPath & "\wavTotxt.rtf"
 
 
-                OpenTheFileToTabPage(filequ, False)
+                OpenTheFileToTabPage(filePath, False)
             End If
 
         Catch ex As Exception
@@ -528,14 +527,14 @@ Partial Public Class Form1
     'voice to text
     Private Sub ToolStripMenuItem8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem8.Click
         Try
-            Dim gg As New VoiceToTextDialog1
-            gg.ShowDialog()
-            If gg.DialogResult = Windows.Forms.DialogResult.OK Then
+            Dim dialog As New VoiceToTextDialog1
+            dialog.ShowDialog()
+            If dialog.DialogResult = Windows.Forms.DialogResult.OK Then
                 Thread.Sleep(1000)
                 ' Same fixed-name pattern as wave to text, with its own file.
-                Dim filequ As String = Application.StartupPath & "\voiceTotxt.rtf"
+                Dim filePath As String = Application.StartupPath & "\voiceTotxt.rtf"
 
-                OpenTheFileToTabPage(filequ, False)
+                OpenTheFileToTabPage(filePath, False)
             End If
 
         Catch ex As Exception
@@ -551,8 +550,8 @@ Partial Public Class Form1
             ' With no tab open, or another control, the cast or index throws and the command does
             ' nothing.
             Dim tpage As TabPage = TabControl1.Controls(TabControl1.SelectedIndex)
-            Dim str As RichTextBox = tpage.Controls(0)
-            str.Copy()
+            Dim rtb As RichTextBox = tpage.Controls(0)
+            rtb.Copy()
 
         Catch ex As Exception
 
@@ -563,8 +562,8 @@ Partial Public Class Form1
         Try
 
             Dim tpage As TabPage = TabControl1.Controls(TabControl1.SelectedIndex)
-            Dim str As RichTextBox = tpage.Controls(0)
-            str.Cut()
+            Dim rtb As RichTextBox = tpage.Controls(0)
+            rtb.Cut()
 
         Catch ex As Exception
 
@@ -574,8 +573,8 @@ Partial Public Class Form1
     Private Sub ToolStripMenuItem9Paste_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem9Paste.Click
         Try
             Dim tpage As TabPage = TabControl1.Controls(TabControl1.SelectedIndex)
-            Dim str As RichTextBox = tpage.Controls(0)
-            str.Paste()
+            Dim rtb As RichTextBox = tpage.Controls(0)
+            rtb.Paste()
         Catch ex As Exception
 
         End Try
@@ -584,14 +583,14 @@ Partial Public Class Form1
     Private Sub ToolStripMenuItem9Picture_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem9Picture.Click
         Try
             Dim tpage As TabPage = TabControl1.Controls(TabControl1.SelectedIndex)
-            Dim str As RichTextBox = tpage.Controls(0)
+            Dim rtb As RichTextBox = tpage.Controls(0)
 
             If OpenFileDialog2.ShowDialog = Windows.Forms.DialogResult.OK Then
                 ' The picture goes in by way of the clipboard, so whatever the user had copied is
                 ' replaced by the image.
                 Dim img As New System.Drawing.Bitmap(OpenFileDialog2.FileName)
                 My.Computer.Clipboard.SetImage(img)
-                str.Paste()
+                rtb.Paste()
             End If
         Catch ex As Exception
             ShowMessage(ex.Message, "")
@@ -602,8 +601,8 @@ Partial Public Class Form1
         Try
 
             Dim tpage As TabPage = TabControl1.Controls(TabControl1.SelectedIndex)
-            Dim str As RichTextBox = tpage.Controls(0)
-            str.Undo()
+            Dim rtb As RichTextBox = tpage.Controls(0)
+            rtb.Undo()
 
         Catch ex As Exception
 
@@ -614,8 +613,8 @@ Partial Public Class Form1
         Try
 
             Dim tpage As TabPage = TabControl1.Controls(TabControl1.SelectedIndex)
-            Dim str As RichTextBox = tpage.Controls(0)
-            str.Redo()
+            Dim rtb As RichTextBox = tpage.Controls(0)
+            rtb.Redo()
 
         Catch ex As Exception
 
@@ -630,12 +629,12 @@ Partial Public Class Form1
             Dim tag = tpage.Tag
             Select Case tag
                 Case "rtf"
-                    Dim str As RichTextBox = tpage.Controls(0)
+                    Dim rtb As RichTextBox = tpage.Controls(0)
                     ' Toggles bullets for the selected paragraphs.
-                    If str.SelectionBullet = True Then
-                        str.SelectionBullet = False
+                    If rtb.SelectionBullet = True Then
+                        rtb.SelectionBullet = False
                     Else
-                        str.SelectionBullet = True
+                        rtb.SelectionBullet = True
                     End If
                     Exit Try
             End Select
@@ -650,16 +649,16 @@ Partial Public Class Form1
             Dim tag = tpage.Tag
             Select Case tag
                 Case "rtf"
-                    Dim str As RichTextBox = tpage.Controls(0)
+                    Dim rtb As RichTextBox = tpage.Controls(0)
 
 
                     ' The dialog opens on the selection's current font and colour. Text changes
                     ' only on OK.
-                    Me.FontDialog1.Font = str.SelectionFont
-                    Me.FontDialog1.Color = str.SelectionColor
+                    Me.FontDialog1.Font = rtb.SelectionFont
+                    Me.FontDialog1.Color = rtb.SelectionColor
                     If Me.FontDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
-                        str.SelectionFont = Me.FontDialog1.Font
-                        str.SelectionColor = Me.FontDialog1.Color
+                        rtb.SelectionFont = Me.FontDialog1.Font
+                        rtb.SelectionColor = Me.FontDialog1.Color
                     End If
                     Exit Try
             End Select
@@ -678,10 +677,10 @@ Partial Public Class Form1
             Dim tag = tpage.Tag
             Select Case tag
                 Case "rtf"
-                    Dim str As RichTextBox = tpage.Controls(0)
+                    Dim rtb As RichTextBox = tpage.Controls(0)
 
                     If Me.ColorDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
-                        str.SelectionColor = Me.ColorDialog1.Color
+                        rtb.SelectionColor = Me.ColorDialog1.Color
 
                     End If
                     Exit Try
@@ -698,11 +697,11 @@ Partial Public Class Form1
             Dim tag = tpage.Tag
             Select Case tag
                 Case "rtf"
-                    Dim str As RichTextBox = tpage.Controls(0)
+                    Dim rtb As RichTextBox = tpage.Controls(0)
 
                     ' Inserts today's date in the current culture's short format, replacing any
                     ' selection.
-                    str.SelectedText = Today.Date.ToShortDateString
+                    rtb.SelectedText = Today.Date.ToShortDateString
 
                     Exit Try
             End Select
