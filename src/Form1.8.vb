@@ -41,7 +41,7 @@ Partial Public Class Form1
             ' Tab pages are the control's children in order, so the selected index picks the shown
             ' page; an index of -1 throws and is swallowed.
             Dim TabPage As TabPage = tabs.Controls(tabs.SelectedIndex)
-            Dim strtha2 As String
+            Dim pagePath As String
             ' The page Tag decides which toolbar set shows and whether the path box may be edited;
             ' only web pages allow typing an address.
             Select Case TabPage.Tag
@@ -90,10 +90,10 @@ Partial Public Class Form1
 
             ' The tooltip is the stored path for every page type, so it overwrites whatever a case
             ' put in the path box.
-            strtha2 = TabPage.ToolTipText
+            pagePath = TabPage.ToolTipText
 
-            If strtha2.Length > 0 Then
-                Me.TextBox1sPath.Text = strtha2
+            If pagePath.Length > 0 Then
+                Me.TextBox1sPath.Text = pagePath
             Else
                 TextBox1sPath.Text = ""
             End If
@@ -452,17 +452,15 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click, PlayToolStripMenuItem1.Click
-        Dim OrignAce As Boolean = True
 
         ' Unchecked uses the older threaded path; checked speaks through the synthesizers.
-        ' OrignAce is always True, so its case is the checked one.
         Select Case Me.ToolStripMenuItem16.Checked
 
             Case False
 
                 GetStartToPlaySpeechOld()
 
-            Case OrignAce
+            Case True
 
                 GetStartToPlaySpeech()
 
@@ -471,7 +469,6 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton4.Click, PauseToolStripMenuItem1.Click
-        Dim OrignAce As Boolean = True
         Try
             Select Case Me.ToolStripMenuItem16.Checked
                 Case False
@@ -486,7 +483,7 @@ Partial Public Class Form1
                     Me.ResumeToolStripMenuItem7.Enabled = True
                     Me.StopToolStripMenuItem1.Enabled = False
 
-                Case OrignAce
+                Case True
 
                     ' Each synthesizer is checked on its own, so only one that is speaking is
                     ' paused and the others are left as they are.
@@ -508,7 +505,6 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click, StopToolStripMenuItem1.Click
-        Dim OrignAce As Boolean = True
         Try
             Select Case Me.ToolStripMenuItem16.Checked
                 Case False
@@ -529,7 +525,7 @@ Partial Public Class Form1
                     Me.ToolStripComboBox1.Enabled = True
                     Me.ToolStripSpWhileTypeComboBox2.Enabled = True
 
-                Case OrignAce
+                Case True
                     ' A paused synthesizer is cancelled too, so its speech neither resumes later nor
                     ' holds back the next read.
                     If Me.spDotNet.State <> System.Speech.Synthesis.SynthesizerState.Ready Then
@@ -550,7 +546,6 @@ Partial Public Class Form1
     End Sub
 
     Private Sub ToolStripButton19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton19.Click, ResumeToolStripMenuItem7.Click
-        Dim OrignAce As Boolean = True
         Try
             Select Case Me.ToolStripMenuItem16.Checked
                 Case False
@@ -564,7 +559,7 @@ Partial Public Class Form1
                     Me.ResumeToolStripMenuItem7.Enabled = False
                     Me.StopToolStripMenuItem1.Enabled = True
 
-                Case OrignAce
+                Case True
                     ' Only a synthesizer that is paused is resumed; one that is speaking or idle
                     ' is not touched.
                     If Me.spDotNet.State = System.Speech.Synthesis.SynthesizerState.Paused Then
