@@ -15,7 +15,6 @@ Imports System.Runtime.InteropServices
 Imports System.Speech
 Imports System.Speech.Synthesis
 Imports System.Speech.Recognition
-Imports System.Speech.AudioFormat
 
 Imports System.Media
 Imports System.Web
@@ -194,34 +193,34 @@ Partial Public Class Form1
             txt = txt.ToLower
             ' The selected tab's first child control must be a RichTextBox; any other control
             ' makes the cast fail and the spoken text is dropped in the catch.
-            Dim tpRTBTP1 As TabPage = TabControl1.Controls(TabControl1.SelectedIndex)
-            Dim RTBTP1 As RichTextBox = tpRTBTP1.Controls.Item(0)
+            Dim tp As TabPage = TabControl1.Controls(TabControl1.SelectedIndex)
+            Dim rtb As RichTextBox = tp.Controls.Item(0)
             ' A command matches only when it is the whole recognised phrase; "pc enter please" is
             ' inserted as plain text.
             ' Each phrase is appended, so the document keeps its formatting and pictures.
             Select Case txt
                 Case "pc enter"
-                    RTBTP1.AppendText(vbNewLine)
+                    rtb.AppendText(vbNewLine)
                 Case "pc new-line"
-                    RTBTP1.AppendText(vbNewLine)
+                    rtb.AppendText(vbNewLine)
                 Case "pc space"
 
-                    RTBTP1.AppendText(" ")
+                    rtb.AppendText(" ")
                 Case "pc tab"
-                    RTBTP1.AppendText(vbTab)
+                    rtb.AppendText(vbTab)
                 Case "pc date"
                     ' The date is formatted by the current culture.
-                    RTBTP1.AppendText(DateTime.Now.ToString)
+                    rtb.AppendText(DateTime.Now.ToString)
                 Case Else
                     ' Ordinary text always goes at the end of the document, not at the caret,
                     ' followed by one space so that successive phrases stay apart.
-                    RTBTP1.AppendText(txt + " ")
+                    rtb.AppendText(txt + " ")
 
 
             End Select
             ' The caret is moved to the end, after the inserted words.
-            RTBTP1.SelectionStart = RTBTP1.TextLength
-            RTBTP1.SelectionLength = 0
+            rtb.SelectionStart = rtb.TextLength
+            rtb.SelectionLength = 0
         Catch ex As Exception
         End Try
     End Sub
