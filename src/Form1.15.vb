@@ -375,7 +375,7 @@ Partial Public Class Form1
         ' Each phrase is followed by one space, so "hello" then "world" gives "hello world ".
         activeWindowTextbox.AppendText(currentText & " ")
     End Sub
-    Private Sub OnAudioStreamEnd(ByVal StreamNumber As Integer, ByVal StreamPosition As Object, ByVal someBool As Boolean) Handles speechRecoContext.EndStream
+    Private Sub OnAudioStreamEnd(ByVal StreamNumber As Integer, ByVal StreamPosition As Object, ByVal StreamReleased As Boolean) Handles speechRecoContext.EndStream
         ' Dictation is deactivated before it is unloaded at the end of the file. The grammar
         ' object itself stays in the field until the next transcription replaces it.
         grammar.DictationSetState(SpeechLib.SpeechRuleState.SGDSInactive)
