@@ -73,8 +73,8 @@ Partial Public Class Form1
                 Directory.CreateDirectory(IEFavPath)
             End If
             showhideSentence()
-            LoadSpdotNet3()
-            LoadEnglsihWordLiast()
+            LoadVoiceNames()
+            LoadEnglishWordList()
             GetSampleEncoding()
             listAllGoogleDictionaryLang()
             listAllGoogleTransCode()
