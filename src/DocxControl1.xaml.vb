@@ -88,7 +88,7 @@ Public Class docxControl1
     Sub openWordDocx(ByVal filename As String)
         Dim myFlowDocument = New FlowDocument()
         Dim doc As XElement = Nothing
-        Dim ImageCallparameter As Uri
+        Dim RelsURI As Uri
         Dim DocURI As Uri
         Dim docPart As PackagePart
         Dim oPackage As Package = Nothing
@@ -96,7 +96,7 @@ Public Class docxControl1
             oPackage = Package.Open(filename, FileMode.Open, FileAccess.Read)
 
             ' The relationships part maps r:embed ids to the target paths of the images.
-            ImageCallparameter = New Uri("/word/_rels/document.xml.rels", UriKind.Relative)
+            RelsURI = New Uri("/word/_rels/document.xml.rels", UriKind.Relative)
             DocURI = New Uri("/word/document.xml", UriKind.Relative)
             docPart = oPackage.GetPart(DocURI)
             doc = XElement.Load(New StreamReader(docPart.GetStream))
@@ -106,13 +106,13 @@ Public Class docxControl1
             ' its own line.
             Dim doc_s() As String = str.Split(vbLf)
             Dim tmptxt As String = ""
-            Dim tmpPTxt As String = ""
+            Dim pictureID As String = ""
             For i = 0 To doc_s.Count - 1
                 ' Trim removes the indentation from ToString and any line-break character left
                 ' over by the split, so the StartsWith checks see the tag at the start.
                 Dim tmp As String = doc_s(i).Trim
                 If tmp.StartsWith("<a:blip r:embed=") Then
-                    tmpPTxt = GetPictureID(tmp)
+                    pictureID = GetPictureID(tmp)
                 End If
                 If tmp.StartsWith("<w:t") Then
                     Dim cIndex As Integer = tmp.IndexOf(">", 0)
@@ -124,23 +124,22 @@ Public Class docxControl1
                 ' A closing paragraph tag flushes the text gathered since the previous one into a
                 ' single 20-point paragraph.
                 If tmp.StartsWith("</w:p>") Then
-                    If tmpPTxt.Length > 0 Then
+                    If pictureID.Length > 0 Then
                         Dim xfile As String = ""
                         Dim jpgPicUri As Uri
                         Dim imgPart As PackagePart
-                        Dim p1 As XElement = XElement.Load(New StreamReader(oPackage.GetPart(ImageCallparameter).GetStream))
+                        Dim p1 As XElement = XElement.Load(New StreamReader(oPackage.GetPart(RelsURI).GetStream))
                         Dim PictureDatas As String() = p1.ToString.Split(vbLf)
                         For j = 0 To PictureDatas.Count - 1
                             Dim PictureData As String = PictureDatas(j)
                             ' Matched with its quotes, so "rId1" does not find the line of "rId10".
-                            If PictureData.IndexOf("""" & tmpPTxt & """", 0) <> -1 Then
+                            If PictureData.IndexOf("""" & pictureID & """", 0) <> -1 Then
                                 xfile = GetPictureName(PictureData)
                                 Exit For
                             End If
                         Next
                         jpgPicUri = New Uri("/word/" & xfile, UriKind.Relative)
                         imgPart = oPackage.GetPart(jpgPicUri)
-                        Dim tmpParagraph As New Windows.Documents.Paragraph
 
                         Dim imgBmp = System.Windows.Media.Imaging.BitmapFrame.Create(imgPart.GetStream, Windows.Media.Imaging.BitmapCreateOptions.None, Windows.Media.Imaging.BitmapCacheOption.OnLoad)
                         Dim myImage = New System.Windows.Controls.Image
@@ -148,15 +147,15 @@ Public Class docxControl1
                         myFlowDocument.Blocks.Add(New Windows.Documents.BlockUIContainer(myImage))
                     Else
                         Dim tmpParagraph As New Windows.Documents.Paragraph
-                        Dim myrun21 As New Windows.Documents.Run(tmptxt)
-                        myrun21.FontSize = Double.Parse(20)
-                        tmpParagraph.Inlines.Add(myrun21)
+                        Dim textRun As New Windows.Documents.Run(tmptxt)
+                        textRun.FontSize = 20
+                        tmpParagraph.Inlines.Add(textRun)
                         myFlowDocument.Blocks.Add(tmpParagraph)
                     End If
                     ' Both buffers are cleared after each paragraph, so the next paragraph
                     ' starts empty.
                     tmptxt = ""
-                    tmpPTxt = ""
+                    pictureID = ""
                 End If
             Next
             ' The viewer's document is replaced only after the whole part has been read, so any
@@ -202,15 +201,15 @@ Public Class docxControl1
 
                 Dim tmpParagraph As New Windows.Documents.Paragraph
                 ' p.Value joins every text node in the paragraph with no separator between runs.
-                Dim myrun21 As New Windows.Documents.Run(p.Value)
+                Dim textRun As New Windows.Documents.Run(p.Value)
                 If fonts IsNot Nothing Then
-                    myrun21.FontFamily = New System.Windows.Media.FontFamilyConverter().ConvertFrom(fonts.Value)
+                    textRun.FontFamily = New System.Windows.Media.FontFamilyConverter().ConvertFrom(fonts.Value)
                 End If
 
                 If sz IsNot Nothing Then
-                    myrun21.FontSize = Double.Parse(sz.Value) / 2
+                    textRun.FontSize = Double.Parse(sz.Value) / 2
                 End If
-                tmpParagraph.Inlines.Add(myrun21)
+                tmpParagraph.Inlines.Add(textRun)
                 myFlowDocument.Blocks.Add(tmpParagraph)
             Next
             FlowDocumentScrollViewer1.Document = myFlowDocument
@@ -244,15 +243,15 @@ Public Class docxControl1
                 Dim sz = PPR.Descendants(w + "sz").Select(Function(s) s.FirstAttribute).FirstOrDefault()
 
                 Dim tmpParagraph As New Windows.Documents.Paragraph
-                Dim myrun21 As New Windows.Documents.Run(p.Value)
+                Dim textRun As New Windows.Documents.Run(p.Value)
                 If fonts IsNot Nothing Then
-                    myrun21.FontFamily = New System.Windows.Media.FontFamilyConverter().ConvertFrom(fonts.Value)
+                    textRun.FontFamily = New System.Windows.Media.FontFamilyConverter().ConvertFrom(fonts.Value)
                 End If
 
                 If sz IsNot Nothing Then
-                    myrun21.FontSize = Double.Parse(sz.Value) / 2
+                    textRun.FontSize = Double.Parse(sz.Value) / 2
                 End If
-                tmpParagraph.Inlines.Add(myrun21)
+                tmpParagraph.Inlines.Add(textRun)
                 myFlowDocument.Blocks.Add(tmpParagraph)
             Next
             FlowDocumentScrollViewer1.Document = myFlowDocument
@@ -268,7 +267,7 @@ Public Class docxControl1
     ''' filtered further on.
     ''' </summary>
     Private Sub FlowDocumentScrollViewer1_PreviewMouseUp(sender As Object, e As System.Windows.Input.MouseButtonEventArgs) Handles FlowDocumentScrollViewer1.PreviewMouseUp
-        GetXpsSelectText1()
+        RaiseTextSelected()
     End Sub
 
 
@@ -276,7 +275,7 @@ Public Class docxControl1
         Return FlowDocumentScrollViewer1.Selection.Text.Trim
     End Function
 
-    Private Sub GetXpsSelectText1()
+    Private Sub RaiseTextSelected()
         Try
             Dim tpStart As TextPointer = FlowDocumentScrollViewer1.Selection.Start
             Dim tpEnd As TextPointer = FlowDocumentScrollViewer1.Selection.End
