@@ -8,11 +8,11 @@ Imports System.Windows.Documents
 Imports System.Windows.Controls
 
 ''' <summary>
-''' User control that shows a .docx in a scroll viewer and raises WowTextSelected with the trimmed
+''' User control that shows a .docx in a scroll viewer and raises TextSelected with the trimmed
 ''' mouse selection.
 ''' </summary>
 Public Class docxControl1
-    Public Event WowTextSelected(ByVal Status As String)
+    Public Event TextSelected(ByVal text As String)
 
     ''' <summary>
     ''' Any exception is swallowed and gives "".
@@ -283,7 +283,7 @@ Public Class docxControl1
             Dim str As String = tr.Text
             str = str.Trim
             ' A selection of only whitespace raises nothing.
-            If str.Length > 0 Then RaiseEvent WowTextSelected(str)
+            If str.Length > 0 Then RaiseEvent TextSelected(str)
         Catch ex As System.Exception
             MsgBox(ex.Message)
         End Try

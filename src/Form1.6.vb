@@ -564,7 +564,7 @@ Partial Public Class Form1
 
         t.Controls.Add(ehs)
         wpfc.OpenDocument(sPath)
-        AddHandler wpfc.WowTextSelected, AddressOf WpsToSpeech
+        AddHandler wpfc.TextSelected, AddressOf WpsToSpeech
         AddHandler wpfc.PageViewNo, AddressOf WpsPageViewNo
         AddHandler wpfc.XpsDocPath, AddressOf wpsXpsDocPath
     End Sub
@@ -580,7 +580,7 @@ Partial Public Class Form1
         t.Controls.Add(ehs)
         wpfc.openWordDocx(sPath)
 
-        AddHandler wpfc.WowTextSelected, AddressOf WpsToSpeech
+        AddHandler wpfc.TextSelected, AddressOf WpsToSpeech
     End Sub
     Private Sub LinkClicked2(ByVal sender As Object, ByVal e As EventArgs)
         Dim lnk As HtmlElement = WebBrowser1.Document.ActiveElement

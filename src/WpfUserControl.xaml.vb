@@ -14,7 +14,7 @@ Imports System.Windows.Xps.Packaging
 ''' page index of the exports, which is 0-based.
 ''' </summary>
 Public Class WpfUserControl
-    Public Event WowTextSelected(ByVal text As String)
+    Public Event TextSelected(ByVal text As String)
     Public Event PageViewNo(ByVal pageid As String, ByVal totalno As String)
     Public Event XpsDocPath(ByVal path As String)
 
@@ -149,7 +149,7 @@ Public Class WpfUserControl
     Private Sub DocumentViewer1_PreviewMouseUp(ByVal sender As Object, ByVal e As MouseButtonEventArgs) Handles DocumentViewer1.PreviewMouseUp
         Try
             Dim text As String = GetSelectionText()
-            If text.Length > 0 Then RaiseEvent WowTextSelected(text)
+            If text.Length > 0 Then RaiseEvent TextSelected(text)
         Catch ex As Exception
         End Try
     End Sub
