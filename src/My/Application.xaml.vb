@@ -29,7 +29,7 @@ Partial Class MyApplication
     ' The network addresses changed, so update the status.
     Private WithEvents NetworkChange As NetworkChange
 
-    Public Sub OnAvaiabilityChanged(ByVal sender As Object, ByVal args As NetworkAvailabilityEventArgs) Handles NetworkChange.NetworkAvailabilityChanged
+    Public Sub OnAvailabilityChanged(ByVal sender As Object, ByVal args As NetworkAvailabilityEventArgs) Handles NetworkChange.NetworkAvailabilityChanged
         UpdateStatus(args.IsAvailable)
     End Sub
 
@@ -82,7 +82,7 @@ Partial Class MyApplication
 
             ' IntPtr.Size is 4 in a 32-bit process and 8 in a 64-bit one, so the executable
             ' matching the current bitness is relaunched from the program's own folder.
-            Select Case IntPtr.Size().ToString
+            Select Case IntPtr.Size
                 Case 4
                     Process.Start(System.Windows.Forms.Application.StartupPath & "\TxtReaderXpress 32bit.exe")
                 Case 8
@@ -111,8 +111,8 @@ Partial Class MyApplication
         clientname = My.User.Name.Split("\"c)
 
         Try
-            Dim ppp As String = System.Windows.Forms.Application.StartupPath & "\TxtReaderXpress.pdb"
-            If File.Exists(ppp) Then
+            Dim pdbPath As String = System.Windows.Forms.Application.StartupPath & "\TxtReaderXpress.pdb"
+            If File.Exists(pdbPath) Then
                 With Form1
                     .Text = .Text & "-debug-"
                 End With
@@ -128,9 +128,9 @@ Partial Class MyApplication
         Try
             ' The cache folder beside the program is deleted on every start. Errors such as locked
             ' files are ignored so startup continues.
-            Dim cc As String = System.Windows.Forms.Application.StartupPath & "\cache\"
-            If System.IO.Directory.Exists(cc) Then
-                System.IO.Directory.Delete(cc, True)
+            Dim cacheFolder As String = System.Windows.Forms.Application.StartupPath & "\cache\"
+            If System.IO.Directory.Exists(cacheFolder) Then
+                System.IO.Directory.Delete(cacheFolder, True)
             End If
         Catch ex As Exception
         End Try
