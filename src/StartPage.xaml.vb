@@ -17,7 +17,7 @@ Public Class StartPage
     Protected Structure DivEpubItems
         Private divsubject As String
         Private divValue As String
-        Private divcreater As String
+        Private divcreator As String
         Private divpublisher As String
         Private divcontributor As String
         Private dividentifier As String
@@ -28,7 +28,7 @@ Public Class StartPage
         Public Sub New(ByVal dcsubject As String, ByVal spath As String, ByVal dccreator As String, ByVal dcpublisher As String, ByVal dccontributor As String, ByVal dcidentifier As String, ByVal dcsource As String, ByVal dcrelation As String, ByVal dccoverage As String)
             divsubject = dcsubject
             divValue = spath
-            divcreater = dccreator
+            divcreator = dccreator
             divpublisher = dcpublisher
             divcontributor = dccontributor
             dividentifier = dcidentifier
@@ -46,9 +46,9 @@ Public Class StartPage
                 Return divValue
             End Get
         End Property
-        Public ReadOnly Property getdivcreater() As String
+        Public ReadOnly Property getdivcreator() As String
             Get
-                Return divcreater
+                Return divcreator
             End Get
         End Property
         Public ReadOnly Property getdivpublisher() As String
@@ -127,7 +127,7 @@ Public Class StartPage
     Dim dsxpsrow As DataRow
     Dim recentlist As New ArrayList
     ''' <summary>
-    ''' Set only by BingAllxps. It lets the XPS "List All" selection rebuild the panel only after
+    ''' Set only by BindAllxps. It lets the XPS "List All" selection rebuild the panel only after
     ''' the category list exists.
     ''' </summary>
     Dim isxpssubjectloaded As Boolean = False
@@ -153,7 +153,7 @@ Public Class StartPage
     ''' Subjects already added to ComboBox1Categories, used to keep that list free of duplicates.
     ''' </summary>
     Dim CategoriesArray As New ArrayList
-    Dim CategorySeletedItem As ArrayList
+    Dim CategorySelectedItem As ArrayList
 
     Public Sub GetApplicationStartup()
         ' Uses the main module's file name rather than the working directory, so paths resolve
@@ -402,7 +402,7 @@ Public Class StartPage
         ComboBox1Categories.Items.Add("List All")
         ListAllePub()
         ' Builds the author list from whatever ePubCategories holds once ListAllePub returns.
-        BingAll()
+        BindAll()
         isStartUpLoad = False
 
     End Sub
@@ -433,22 +433,22 @@ Public Class StartPage
     ''' "unknow". Seeding the list with "List All" keeps a creator of that exact name from appearing
     ''' twice.
     ''' </summary>
-    Public Sub BingAll()
+    Public Sub BindAll()
         Try
             Dim ePubProperty As IEnumerable(Of DivEpubItems) = From div As DivEpubItems In ePubCategories Select div
-            Dim sentence As String = ""
+            Dim author As String = ""
             ComboBox1Authors.Items.Clear()
             Dim checkduplicate As New ArrayList
             checkduplicate.Add("List All")
             ComboBox1Authors.Items.Add("List All")
             For Each div As DivEpubItems In ePubProperty
-                sentence = div.getdivcreater.ToString.Trim
-                If sentence.Length() <= 0 Then
-                    sentence = "unknow"
+                author = div.getdivcreator.ToString.Trim
+                If author.Length() <= 0 Then
+                    author = "unknow"
                 End If
-                If checkduplicate.IndexOf(sentence) = -1 Then
-                    checkduplicate.Add(sentence)
-                    ComboBox1Authors.Items.Add(sentence)
+                If checkduplicate.IndexOf(author) = -1 Then
+                    checkduplicate.Add(author)
+                    ComboBox1Authors.Items.Add(author)
                 End If
             Next
         Catch ex As Exception
@@ -461,10 +461,9 @@ Public Class StartPage
     ''' Rebuilds the XPS category combo from XPSCategories with exact-match de-duplication. It
     ''' raises a message box on failure, unlike the silent ePub version.
     ''' </summary>
-    Public Sub BingAllxps()
+    Public Sub BindAllxps()
         Try
             Dim xpsProperty As IEnumerable(Of DivXPSItems) = From div As DivXPSItems In XPSCategories Select div
-            Dim sentence As String = ""
             ComboBox1xpscategory.Items.Clear()
             Dim checkduplicate As New ArrayList
             checkduplicate.Add("List All")
@@ -515,8 +514,8 @@ Public Class StartPage
         Catch ex As Exception
 
         End Try
-        ' Set outside the Try, so a failed listing still counts as loaded, and TabItems2 will not
-        ' retry it.
+        ' Set outside the Try, so a failed listing still counts as loaded, and TabItem2_GotFocus will
+        ' not retry it.
         CompleteLoadxps = True
     End Sub
 
@@ -583,18 +582,18 @@ Public Class StartPage
     ''' </summary>
     Public Function xpsdetailchecksubjectexist(ByVal newsubject As String) As Boolean
         Dim searchcategories As String = newsubject
-        Dim bx As Boolean = False
+        Dim found As Boolean = False
         Try
-            Dim ePubProperty = From div As DivXPSItems In XPSCategories Where div.getdivcategory = searchcategories
-            For Each div1 As DivXPSItems In ePubProperty
+            Dim xpsProperty = From div As DivXPSItems In XPSCategories Where div.getdivcategory = searchcategories
+            For Each div1 As DivXPSItems In xpsProperty
                 If div1.getdivcategory.ToString = searchcategories Then
-                    bx = True
+                    found = True
                 End If
             Next
         Catch ex As Exception
 
         End Try
-        Return bx
+        Return found
     End Function
 
     ''' <summary>
@@ -640,15 +639,15 @@ Public Class StartPage
 
     Public Function getCategories(ByVal id As String) As Boolean
         Dim searchcategories As String = id
-        Dim bx As Boolean = False
+        Dim found As Boolean = False
         ' Substring match: an id of "Art" also matches the subject "Martial Arts".
         Dim rs = (From div As DivEpubItems In ePubCategories Where div.getdivsubject.ToString.Contains(searchcategories) Select div)
         ' With no match, FirstOrDefault gives an empty item whose subject is Nothing.
         Dim txt1 As String = If(rs.FirstOrDefault.getdivsubject, "")
         If txt1.Trim.Length > 0 Then
-            bx = True
+            found = True
         End If
-        Return bx
+        Return found
     End Function
 
     Public Sub getDeletedUpdate()
@@ -753,7 +752,7 @@ Public Class StartPage
 
     Private Sub ComboBox1Categories_SelectionChanged(ByVal sender As System.Object, ByVal e As System.Windows.Controls.SelectionChangedEventArgs) Handles ComboBox1Categories.SelectionChanged
         Try
-            CategorySeletedItem = New ArrayList
+            CategorySelectedItem = New ArrayList
             ' While the combo is cleared, SelectedIndex is -1. Indexing then throws, and the empty
             ' Catch ends the handler with no changes.
             Dim searchcategories As String = ComboBox1Categories.Items(ComboBox1Categories.SelectedIndex).ToString
@@ -764,7 +763,7 @@ Public Class StartPage
                         cachefiles.Child.Controls.Clear()
                         ComboBox1Authors.Items.Clear()
                         ListAllePub()
-                        BingAll()
+                        BindAll()
                         cachefiles.UpdateLayout()
                     End If
                 Case Else
@@ -780,8 +779,8 @@ Public Class StartPage
                         authorcollection.Add("List All")
                         ComboBox1Authors.Items.Add("List All")
                         For Each div As DivEpubItems In rs
-                            CategorySeletedItem.Add(div.getdivValue.ToString)
-                            txt1 = div.getdivcreater.ToString.Trim
+                            CategorySelectedItem.Add(div.getdivValue.ToString)
+                            txt1 = div.getdivcreator.ToString.Trim
                             If txt1.Length() <= 0 Then
                                 txt1 = "unknow"
                             End If
@@ -790,7 +789,7 @@ Public Class StartPage
                                 ComboBox1Authors.Items.Add(txt1)
                             End If
                         Next
-                        For Each divitem In CategorySeletedItem
+                        For Each divitem In CategorySelectedItem
                             ' Books whose folder has been deleted since start-up are skipped.
                             ' Their metadata stays in ePubCategories.
                             If IO.Directory.Exists(divitem.ToString) Then
@@ -854,7 +853,7 @@ Public Class StartPage
     ''' </summary>
     Private Sub ComboBox1Authors_SelectionChanged(ByVal sender As System.Object, ByVal e As System.Windows.Controls.SelectionChangedEventArgs) Handles ComboBox1Authors.SelectionChanged
         Try
-            CategorySeletedItem = New ArrayList
+            CategorySelectedItem = New ArrayList
             ' No category chosen yet counts as "List All".
             Dim searchcategories As String = If(ComboBox1Categories.SelectedItem, "List All").ToString
             Dim searchauthors As String = ComboBox1Authors.Items(ComboBox1Authors.SelectedIndex).ToString
@@ -870,7 +869,7 @@ Public Class StartPage
                                 ' and is swallowed.
                                 ComboBox1Authors.Items.Clear()
                                 ListAllePub()
-                                BingAll()
+                                BindAll()
                                 cachefiles.UpdateLayout()
                             Case Else
                                 Dim rs = (From div As DivEpubItems In ePubCategories Where div.getdivsubject.ToString.Contains(searchcategories) Select div)
@@ -879,8 +878,8 @@ Public Class StartPage
                                 authorcollection.Add("List All")
                                 ComboBox1Authors.Items.Add("List All")
                                 For Each div As DivEpubItems In rs
-                                    CategorySeletedItem.Add(div.getdivValue.ToString)
-                                    txt1 = div.getdivcreater.ToString.Trim
+                                    CategorySelectedItem.Add(div.getdivValue.ToString)
+                                    txt1 = div.getdivcreator.ToString.Trim
                                     If txt1.Length() <= 0 Then
                                         txt1 = "unknow"
                                     End If
@@ -889,7 +888,7 @@ Public Class StartPage
                                         ComboBox1Authors.Items.Add(txt1)
                                     End If
                                 Next
-                                For Each divitem In CategorySeletedItem
+                                For Each divitem In CategorySelectedItem
                                     CreateUpdateCtrl(divitem.ToString)
                                 Next
                         End Select
@@ -900,21 +899,21 @@ Public Class StartPage
                         Select Case searchcategories
                             Case "List All"
                                 ' Author matching is by substring, so "Ann" also matches "Anne".
-                                Dim rs = (From div As DivEpubItems In ePubCategories Where div.getdivcreater.ToString.Contains(searchauthors) Select div)
+                                Dim rs = (From div As DivEpubItems In ePubCategories Where div.getdivcreator.ToString.Contains(searchauthors) Select div)
                                 For Each div As DivEpubItems In rs
-                                    CategorySeletedItem.Add(div.getdivValue.ToString)
+                                    CategorySelectedItem.Add(div.getdivValue.ToString)
                                 Next
-                                For Each divitem In CategorySeletedItem
+                                For Each divitem In CategorySelectedItem
                                     CreateUpdateCtrl(divitem.ToString)
                                 Next
                             Case Else
                                 ' Needs both matches: the subject contains the category and the
                                 ' creator contains the author.
-                                Dim rs = (From div As DivEpubItems In ePubCategories Where div.getdivsubject.ToString.Contains(searchcategories) And div.getdivcreater.ToString.Contains(searchauthors) Select div)
+                                Dim rs = (From div As DivEpubItems In ePubCategories Where div.getdivsubject.ToString.Contains(searchcategories) And div.getdivcreator.ToString.Contains(searchauthors) Select div)
                                 For Each div As DivEpubItems In rs
-                                    CategorySeletedItem.Add(div.getdivValue.ToString)
+                                    CategorySelectedItem.Add(div.getdivValue.ToString)
                                 Next
-                                For Each divitem In CategorySeletedItem
+                                For Each divitem In CategorySelectedItem
                                     CreateUpdateCtrl(divitem.ToString)
                                 Next
                         End Select
@@ -931,17 +930,17 @@ Public Class StartPage
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.Windows.RoutedEventArgs) Handles Button1.Click
         Try
             cachefiles.Child.Controls.Clear()
-            CategorySeletedItem = New ArrayList
+            CategorySelectedItem = New ArrayList
             ' Case-insensitive search. An empty box matches every book, because Contains("") is
             ' always True.
             Dim searchStr As String = TextBox1search.Text.ToLower.Trim
             ' Searches eight metadata fields but not the folder path held in divValue.
-            Dim rs = (From div As DivEpubItems In ePubCategories Where div.getdivsubject.ToString.ToLower.Contains(searchStr) Or div.getdivsource.ToString.ToLower.Contains(searchStr) Or div.getdivrelation.ToLower.ToString.ToLower.Contains(searchStr) Or div.getdivpublisher.ToString.ToLower.Contains(searchStr) Or div.getdividentifier.ToString.ToLower.Contains(searchStr) Or div.getdivcreater.ToString.ToLower.Contains(searchStr) Or div.getdivcoverage.ToString.ToLower.Contains(searchStr) Or div.getdivcontributor.ToString.ToLower.Contains(searchStr) Select div)
+            Dim rs = (From div As DivEpubItems In ePubCategories Where div.getdivsubject.ToString.ToLower.Contains(searchStr) Or div.getdivsource.ToString.ToLower.Contains(searchStr) Or div.getdivrelation.ToLower.ToString.ToLower.Contains(searchStr) Or div.getdivpublisher.ToString.ToLower.Contains(searchStr) Or div.getdividentifier.ToString.ToLower.Contains(searchStr) Or div.getdivcreator.ToString.ToLower.Contains(searchStr) Or div.getdivcoverage.ToString.ToLower.Contains(searchStr) Or div.getdivcontributor.ToString.ToLower.Contains(searchStr) Select div)
 
             For Each div As DivEpubItems In rs
-                CategorySeletedItem.Add(div.getdivValue.ToString)
+                CategorySelectedItem.Add(div.getdivValue.ToString)
             Next
-            For Each divitem In CategorySeletedItem
+            For Each divitem In CategorySelectedItem
                 CreateUpdateCtrl(divitem.ToString)
             Next
             gpePubLibrary.Header = "ePub Library ( " & cachefiles.Child.Controls.Count & " ebooks )"
@@ -974,11 +973,11 @@ Public Class StartPage
     ''' <summary>
     ''' Lists the XPS library lazily, the first time its tab gets focus, rather than at start-up.
     ''' </summary>
-    Sub TabItems2(ByVal sender As System.Object, ByVal e As System.Windows.RoutedEventArgs) Handles TabItem2.GotFocus
+    Sub TabItem2_GotFocus(ByVal sender As System.Object, ByVal e As System.Windows.RoutedEventArgs) Handles TabItem2.GotFocus
         Try
             If Not CompleteLoadxps Then
                 ListAllxps()
-                BingAllxps()
+                BindAllxps()
             End If
 
         Catch ex As Exception
@@ -998,7 +997,7 @@ Public Class StartPage
                         If Not xpsbtncount = cachexpsfiles.Child.Controls.Count Then
                             cachexpsfiles.Child.Controls.Clear()
                             ListAllxps()
-                            BingAllxps()
+                            BindAllxps()
                             ComboBox1xpscategory.SelectedIndex = 0
                         End If
                     End If
