@@ -442,7 +442,7 @@ Public Class StartPage
             checkduplicate.Add("List All")
             ComboBox1Authors.Items.Add("List All")
             For Each div As DivEpubItems In ePubProperty
-                author = div.getdivcreator.ToString.Trim
+                author = div.getdivcreator.Trim
                 If author.Length() <= 0 Then
                     author = "unknow"
                 End If
@@ -641,7 +641,7 @@ Public Class StartPage
         Dim searchcategories As String = id
         Dim found As Boolean = False
         ' Substring match: an id of "Art" also matches the subject "Martial Arts".
-        Dim rs = (From div As DivEpubItems In ePubCategories Where div.getdivsubject.ToString.Contains(searchcategories) Select div)
+        Dim rs = (From div As DivEpubItems In ePubCategories Where div.getdivsubject.Contains(searchcategories) Select div)
         ' With no match, FirstOrDefault gives an empty item whose subject is Nothing.
         Dim txt1 As String = If(rs.FirstOrDefault.getdivsubject, "")
         If txt1.Trim.Length > 0 Then
@@ -771,7 +771,7 @@ Public Class StartPage
                         cachefiles.Child.Controls.Clear()
                         ' Substring match, so choosing "Fiction" also lists books whose subject is
                         ' "Science Fiction".
-                        Dim rs = (From div As DivEpubItems In ePubCategories Where div.getdivsubject.ToString.Contains(searchcategories) Select div)
+                        Dim rs = (From div As DivEpubItems In ePubCategories Where div.getdivsubject.Contains(searchcategories) Select div)
                         ' Narrows the author combo to the authors found in the chosen category,
                         ' again with blanks shown as "unknow".
                         ComboBox1Authors.Items.Clear()
@@ -780,7 +780,7 @@ Public Class StartPage
                         ComboBox1Authors.Items.Add("List All")
                         For Each div As DivEpubItems In rs
                             CategorySelectedItem.Add(div.getdivValue.ToString)
-                            txt1 = div.getdivcreator.ToString.Trim
+                            txt1 = div.getdivcreator.Trim
                             If txt1.Length() <= 0 Then
                                 txt1 = "unknow"
                             End If
@@ -872,14 +872,14 @@ Public Class StartPage
                                 BindAll()
                                 cachefiles.UpdateLayout()
                             Case Else
-                                Dim rs = (From div As DivEpubItems In ePubCategories Where div.getdivsubject.ToString.Contains(searchcategories) Select div)
+                                Dim rs = (From div As DivEpubItems In ePubCategories Where div.getdivsubject.Contains(searchcategories) Select div)
                                 ComboBox1Authors.Items.Clear()
                                 Dim authorcollection As New ArrayList
                                 authorcollection.Add("List All")
                                 ComboBox1Authors.Items.Add("List All")
                                 For Each div As DivEpubItems In rs
                                     CategorySelectedItem.Add(div.getdivValue.ToString)
-                                    txt1 = div.getdivcreator.ToString.Trim
+                                    txt1 = div.getdivcreator.Trim
                                     If txt1.Length() <= 0 Then
                                         txt1 = "unknow"
                                     End If
@@ -899,7 +899,7 @@ Public Class StartPage
                         Select Case searchcategories
                             Case "List All"
                                 ' Author matching is by substring, so "Ann" also matches "Anne".
-                                Dim rs = (From div As DivEpubItems In ePubCategories Where div.getdivcreator.ToString.Contains(searchauthors) Select div)
+                                Dim rs = (From div As DivEpubItems In ePubCategories Where div.getdivcreator.Contains(searchauthors) Select div)
                                 For Each div As DivEpubItems In rs
                                     CategorySelectedItem.Add(div.getdivValue.ToString)
                                 Next
@@ -909,7 +909,7 @@ Public Class StartPage
                             Case Else
                                 ' Needs both matches: the subject contains the category and the
                                 ' creator contains the author.
-                                Dim rs = (From div As DivEpubItems In ePubCategories Where div.getdivsubject.ToString.Contains(searchcategories) And div.getdivcreator.ToString.Contains(searchauthors) Select div)
+                                Dim rs = (From div As DivEpubItems In ePubCategories Where div.getdivsubject.Contains(searchcategories) And div.getdivcreator.Contains(searchauthors) Select div)
                                 For Each div As DivEpubItems In rs
                                     CategorySelectedItem.Add(div.getdivValue.ToString)
                                 Next
@@ -935,7 +935,7 @@ Public Class StartPage
             ' always True.
             Dim searchStr As String = TextBox1search.Text.ToLower.Trim
             ' Searches eight metadata fields but not the folder path held in divValue.
-            Dim rs = (From div As DivEpubItems In ePubCategories Where div.getdivsubject.ToString.ToLower.Contains(searchStr) Or div.getdivsource.ToString.ToLower.Contains(searchStr) Or div.getdivrelation.ToLower.ToString.ToLower.Contains(searchStr) Or div.getdivpublisher.ToString.ToLower.Contains(searchStr) Or div.getdividentifier.ToString.ToLower.Contains(searchStr) Or div.getdivcreator.ToString.ToLower.Contains(searchStr) Or div.getdivcoverage.ToString.ToLower.Contains(searchStr) Or div.getdivcontributor.ToString.ToLower.Contains(searchStr) Select div)
+            Dim rs = (From div As DivEpubItems In ePubCategories Where div.getdivsubject.ToLower.Contains(searchStr) Or div.getdivsource.ToLower.Contains(searchStr) Or div.getdivrelation.ToLower.Contains(searchStr) Or div.getdivpublisher.ToLower.Contains(searchStr) Or div.getdividentifier.ToLower.Contains(searchStr) Or div.getdivcreator.ToLower.Contains(searchStr) Or div.getdivcoverage.ToLower.Contains(searchStr) Or div.getdivcontributor.ToLower.Contains(searchStr) Select div)
 
             For Each div As DivEpubItems In rs
                 CategorySelectedItem.Add(div.getdivValue.ToString)
@@ -1005,7 +1005,7 @@ Public Class StartPage
                     cachexpsfiles.Child.Controls.Clear()
                     ' Substring match on category, as with the ePub filter. Only paths already
                     ' reported through xpsbtndetails or xpsbtnnewsubject can appear.
-                    Dim rs = (From div As DivXPSItems In XPSCategories Where div.getdivcategory.ToString.Contains(searchcategories) Select div)
+                    Dim rs = (From div As DivXPSItems In XPSCategories Where div.getdivcategory.Contains(searchcategories) Select div)
                     Dim finalfilter As New ArrayList
                     For Each endp As DivXPSItems In rs
                         finalfilter.Add(endp.getdivpath)
