@@ -1,5 +1,5 @@
 ' Stand-in for Microsoft Word's automation object (ProgId "Word.Application"; the namespace is the one
-' Form1.17.vb imports), which can't be had here.
+' Form1.ZoomAndDictionaries.vb imports), which can't be had here.
 ' Mono's CreateObject looks the ProgId up among the classes of the .dll/.exe files in the program's
 ' folder, so this library only has to be copied beside the program. It has only the members that
 ' DocxToXPSForm calls. Saving as RTF hands on to pandoc (Debian package pandoc), which reads .docx
