@@ -303,9 +303,9 @@ Partial Public Class Form1
                         DplacementSecondPararLength = SecondParagraphText.Length
 
                         Dim firstParagraphAutoWord = SecondParagraphText.Substring(DplacementSecondPararStart, DplacementSecondPararLength)
-                        Dim DdecisionsecondPargraphStartFinal = backwardwordStart + DplacementSecondPararStart + 1
+                        Dim DecisionsecondPargraphStartFinal = backwardwordStart + DplacementSecondPararStart + 1
 
-                        RichTextWordsDetectAction(firstParagraphAutoWord, DdecisionsecondPargraphStartFinal, RichTextBox1.SelectionStart - DdecisionsecondPargraphStartFinal, e)
+                        RichTextWordsDetectAction(firstParagraphAutoWord, DecisionsecondPargraphStartFinal, RichTextBox1.SelectionStart - DecisionsecondPargraphStartFinal, e)
 
                     End If
 
@@ -374,8 +374,8 @@ Partial Public Class Form1
 
                             Dim secondParagraphFirstAutoWord = SecondParagraphText.Substring(decisionsecondPargraphStartPoint, decisionsecondPargraphLength)
 
-                            Dim DdecisionsecondPargraphStartFinal = backwardwordStart + decisionsecondPargraphStartPoint + 1
-                            RichTextWordsDetectAction(secondParagraphFirstAutoWord, DdecisionsecondPargraphStartFinal, RichTextBox1.SelectionStart - DdecisionsecondPargraphStartFinal, e)
+                            Dim DecisionsecondPargraphStartFinal = backwardwordStart + decisionsecondPargraphStartPoint + 1
+                            RichTextWordsDetectAction(secondParagraphFirstAutoWord, DecisionsecondPargraphStartFinal, RichTextBox1.SelectionStart - DecisionsecondPargraphStartFinal, e)
 
 
                         End If
@@ -424,8 +424,8 @@ Partial Public Class Form1
 
                             Dim secondParagraphFirstAutoWord = SecondParagraphText.Substring(decisionsecondPargraphStartPoint, decisionsecondPargraphLength)
 
-                            Dim DdecisionsecondPargraphStartFinal = backwardwordStart + decisionsecondPargraphStartPoint + 1
-                            RichTextWordsDetectAction(secondParagraphFirstAutoWord, DdecisionsecondPargraphStartFinal, RichTextBox1.SelectionStart - DdecisionsecondPargraphStartFinal, e)
+                            Dim DecisionsecondPargraphStartFinal = backwardwordStart + decisionsecondPargraphStartPoint + 1
+                            RichTextWordsDetectAction(secondParagraphFirstAutoWord, DecisionsecondPargraphStartFinal, RichTextBox1.SelectionStart - DecisionsecondPargraphStartFinal, e)
 
 
                         End If
